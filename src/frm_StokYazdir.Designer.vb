@@ -1,0 +1,399 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_StokYazdir
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_StokYazdir))
+        Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar2 = New DevExpress.XtraBars.Bar
+        Me.BarButtonItem6 = New DevExpress.XtraBars.BarButtonItem
+        Me.BarButtonItem7 = New DevExpress.XtraBars.BarButtonItem
+        Me.Bar3 = New DevExpress.XtraBars.Bar
+        Me.BarButtonItem1 = New DevExpress.XtraBars.BarButtonItem
+        Me.BarButtonItem2 = New DevExpress.XtraBars.BarButtonItem
+        Me.BarButtonItem3 = New DevExpress.XtraBars.BarButtonItem
+        Me.BarButtonItem4 = New DevExpress.XtraBars.BarButtonItem
+        Me.BarButtonItem5 = New DevExpress.XtraBars.BarButtonItem
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl
+        Me.TouchPanel1 = New Resco.Controls.CommonControls.TouchPanel
+        Me.Label2 = New DevExpress.XtraEditors.LabelControl
+        Me.Label1 = New DevExpress.XtraEditors.LabelControl
+        Me.lbl_sKodu = New DevExpress.XtraEditors.LabelControl
+        Me.lbl_sAciklama = New DevExpress.XtraEditors.LabelControl
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.colsAciklama = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colsPrinter = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.sec_sPrinter = New DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+        Me.colsFile = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.sec_sFile = New DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+        Me.colsKodu = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TouchPanel1.SuspendLayout()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sec_sPrinter, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sec_sFile, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManager1
+        '
+        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar2, Me.Bar3})
+        Me.BarManager1.DockControls.Add(Me.barDockControlTop)
+        Me.BarManager1.DockControls.Add(Me.barDockControlBottom)
+        Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
+        Me.BarManager1.DockControls.Add(Me.barDockControlRight)
+        Me.BarManager1.Form = Me
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItem1, Me.BarButtonItem2, Me.BarButtonItem3, Me.BarButtonItem4, Me.BarButtonItem5, Me.BarButtonItem6, Me.BarButtonItem7})
+        Me.BarManager1.MainMenu = Me.Bar2
+        Me.BarManager1.MaxItemId = 7
+        Me.BarManager1.StatusBar = Me.Bar3
+        '
+        'Bar2
+        '
+        Me.Bar2.BarName = "Main menu"
+        Me.Bar2.DockCol = 0
+        Me.Bar2.DockRow = 0
+        Me.Bar2.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar2.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem6), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem7, True)})
+        Me.Bar2.OptionsBar.AllowQuickCustomization = False
+        Me.Bar2.OptionsBar.DrawDragBorder = False
+        Me.Bar2.OptionsBar.MultiLine = True
+        Me.Bar2.OptionsBar.UseWholeRow = True
+        Me.Bar2.Text = "Main menu"
+        '
+        'BarButtonItem6
+        '
+        Me.BarButtonItem6.Caption = "Stok Yazdır"
+        Me.BarButtonItem6.Id = 5
+        Me.BarButtonItem6.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.BarButtonItem6.ItemAppearance.Normal.Options.UseFont = True
+        Me.BarButtonItem6.Name = "BarButtonItem6"
+        '
+        'BarButtonItem7
+        '
+        Me.BarButtonItem7.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.BarButtonItem7.Caption = "Saat"
+        Me.BarButtonItem7.Id = 6
+        Me.BarButtonItem7.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.BarButtonItem7.ItemAppearance.Normal.Options.UseFont = True
+        Me.BarButtonItem7.Name = "BarButtonItem7"
+        '
+        'Bar3
+        '
+        Me.Bar3.BarName = "Status bar"
+        Me.Bar3.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Bottom
+        Me.Bar3.DockCol = 0
+        Me.Bar3.DockRow = 0
+        Me.Bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
+        Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem2, True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem3, True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem4, True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem5)})
+        Me.Bar3.OptionsBar.AllowQuickCustomization = False
+        Me.Bar3.OptionsBar.DrawDragBorder = False
+        Me.Bar3.OptionsBar.UseWholeRow = True
+        Me.Bar3.Text = "Status bar"
+        '
+        'BarButtonItem1
+        '
+        Me.BarButtonItem1.Caption = "Ekle"
+        Me.BarButtonItem1.Id = 0
+        Me.BarButtonItem1.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.BarButtonItem1.ItemAppearance.Normal.Options.UseFont = True
+        Me.BarButtonItem1.Name = "BarButtonItem1"
+        '
+        'BarButtonItem2
+        '
+        Me.BarButtonItem2.Caption = "Düzelt"
+        Me.BarButtonItem2.Id = 1
+        Me.BarButtonItem2.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.BarButtonItem2.ItemAppearance.Normal.Options.UseFont = True
+        Me.BarButtonItem2.Name = "BarButtonItem2"
+        '
+        'BarButtonItem3
+        '
+        Me.BarButtonItem3.Caption = "Sil"
+        Me.BarButtonItem3.Id = 2
+        Me.BarButtonItem3.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.BarButtonItem3.ItemAppearance.Normal.Options.UseFont = True
+        Me.BarButtonItem3.Name = "BarButtonItem3"
+        '
+        'BarButtonItem4
+        '
+        Me.BarButtonItem4.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.BarButtonItem4.Caption = "Tamam"
+        Me.BarButtonItem4.Id = 3
+        Me.BarButtonItem4.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.BarButtonItem4.ItemAppearance.Normal.Options.UseFont = True
+        Me.BarButtonItem4.Name = "BarButtonItem4"
+        '
+        'BarButtonItem5
+        '
+        Me.BarButtonItem5.Caption = "Vazgeç"
+        Me.BarButtonItem5.Id = 4
+        Me.BarButtonItem5.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.BarButtonItem5.ItemAppearance.Normal.Options.UseFont = True
+        Me.BarButtonItem5.Name = "BarButtonItem5"
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Size = New System.Drawing.Size(240, 25)
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 268)
+        Me.barDockControlBottom.Size = New System.Drawing.Size(240, 22)
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 25)
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 243)
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(240, 25)
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 243)
+        '
+        'TouchPanel1
+        '
+        Me.TouchPanel1.BackColor = System.Drawing.SystemColors.Control
+        Me.TouchPanel1.Controls.Add(Me.Label2)
+        Me.TouchPanel1.Controls.Add(Me.Label1)
+        Me.TouchPanel1.Controls.Add(Me.lbl_sKodu)
+        Me.TouchPanel1.Controls.Add(Me.lbl_sAciklama)
+        Me.TouchPanel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.TouchPanel1.HScrollBarProperties.SmallChange = 0
+        Me.TouchPanel1.Location = New System.Drawing.Point(0, 25)
+        Me.TouchPanel1.Name = "TouchPanel1"
+        Me.TouchPanel1.Size = New System.Drawing.Size(240, 47)
+        Me.TouchPanel1.TabIndex = 126
+        Me.TouchPanel1.Text = "TouchPanel1"
+        Me.TouchPanel1.Visible = False
+        Me.TouchPanel1.VScrollBarProperties.SmallChange = 0
+        '
+        'Label2
+        '
+        Me.Label2.Appearance.Font = New System.Drawing.Font("Tahoma", 8.0!)
+        Me.Label2.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.Label2.Location = New System.Drawing.Point(3, 23)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(19, 13)
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "Adı:"
+        '
+        'Label1
+        '
+        Me.Label1.Appearance.Font = New System.Drawing.Font("Tahoma", 8.0!)
+        Me.Label1.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.Label1.Location = New System.Drawing.Point(3, 4)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(28, 13)
+        Me.Label1.TabIndex = 3
+        Me.Label1.Text = "Kodu:"
+        '
+        'lbl_sKodu
+        '
+        Me.lbl_sKodu.Appearance.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.lbl_sKodu.Location = New System.Drawing.Point(52, 4)
+        Me.lbl_sKodu.Name = "lbl_sKodu"
+        Me.lbl_sKodu.Size = New System.Drawing.Size(7, 13)
+        Me.lbl_sKodu.TabIndex = 1
+        Me.lbl_sKodu.Text = "*"
+        '
+        'lbl_sAciklama
+        '
+        Me.lbl_sAciklama.Appearance.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.lbl_sAciklama.Location = New System.Drawing.Point(53, 21)
+        Me.lbl_sAciklama.Name = "lbl_sAciklama"
+        Me.lbl_sAciklama.Size = New System.Drawing.Size(7, 13)
+        Me.lbl_sAciklama.TabIndex = 0
+        Me.lbl_sAciklama.Text = "*"
+        '
+        'GridControl1
+        '
+        Me.GridControl1.DataMember = "Table1"
+        Me.GridControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GridControl1.Location = New System.Drawing.Point(0, 72)
+        Me.GridControl1.MainView = Me.GridView1
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.sec_sFile, Me.sec_sPrinter})
+        Me.GridControl1.Size = New System.Drawing.Size(240, 196)
+        Me.GridControl1.TabIndex = 133
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1})
+        '
+        'GridView1
+        '
+        Me.GridView1.Appearance.FooterPanel.Font = New System.Drawing.Font("Tahoma", 6.0!)
+        Me.GridView1.Appearance.FooterPanel.Options.UseFont = True
+        Me.GridView1.Appearance.HeaderPanel.Font = New System.Drawing.Font("Tahoma", 6.0!)
+        Me.GridView1.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView1.Appearance.Row.Font = New System.Drawing.Font("Tahoma", 6.0!)
+        Me.GridView1.Appearance.Row.Options.UseFont = True
+        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colsAciklama, Me.colsPrinter, Me.colsFile, Me.colsKodu})
+        Me.GridView1.DetailHeight = 160
+        Me.GridView1.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.RowFocus
+        Me.GridView1.GridControl = Me.GridControl1
+        Me.GridView1.GroupFormat = "{0}: {1} {2}"
+        Me.GridView1.GroupPanelText = "Gruplamak İstediğiniz Kolonu Buraya Sürükleyiniz..."
+        Me.GridView1.IndicatorWidth = 45
+        Me.GridView1.Name = "GridView1"
+        Me.GridView1.OptionsBehavior.EditorShowMode = DevExpress.Utils.EditorShowMode.Click
+        Me.GridView1.OptionsCustomization.AllowFilter = False
+        Me.GridView1.OptionsCustomization.AllowGroup = False
+        Me.GridView1.OptionsDetail.ShowDetailTabs = False
+        Me.GridView1.OptionsNavigation.AutoFocusNewRow = True
+        Me.GridView1.OptionsView.ShowAutoFilterRow = True
+        Me.GridView1.OptionsView.ShowFooter = True
+        Me.GridView1.OptionsView.ShowGroupPanel = False
+        Me.GridView1.OptionsView.ShowIndicator = False
+        '
+        'colsAciklama
+        '
+        Me.colsAciklama.Caption = "Açıklama"
+        Me.colsAciklama.FieldName = "sAciklama"
+        Me.colsAciklama.Name = "colsAciklama"
+        Me.colsAciklama.OptionsColumn.AllowFocus = False
+        Me.colsAciklama.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "sAciklama", "{0} Kayıt")})
+        Me.colsAciklama.Visible = True
+        Me.colsAciklama.VisibleIndex = 0
+        Me.colsAciklama.Width = 79
+        '
+        'colsPrinter
+        '
+        Me.colsPrinter.Caption = "Printer"
+        Me.colsPrinter.ColumnEdit = Me.sec_sPrinter
+        Me.colsPrinter.FieldName = "sPrinter"
+        Me.colsPrinter.Name = "colsPrinter"
+        Me.colsPrinter.Visible = True
+        Me.colsPrinter.VisibleIndex = 2
+        Me.colsPrinter.Width = 82
+        '
+        'sec_sPrinter
+        '
+        Me.sec_sPrinter.AutoHeight = False
+        Me.sec_sPrinter.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.sec_sPrinter.Name = "sec_sPrinter"
+        '
+        'colsFile
+        '
+        Me.colsFile.Caption = "Format"
+        Me.colsFile.ColumnEdit = Me.sec_sFile
+        Me.colsFile.FieldName = "sFile"
+        Me.colsFile.Name = "colsFile"
+        Me.colsFile.Visible = True
+        Me.colsFile.VisibleIndex = 1
+        Me.colsFile.Width = 77
+        '
+        'sec_sFile
+        '
+        Me.sec_sFile.AutoHeight = False
+        Me.sec_sFile.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.sec_sFile.Name = "sec_sFile"
+        '
+        'colsKodu
+        '
+        Me.colsKodu.Caption = "Kodu"
+        Me.colsKodu.FieldName = "sKodu"
+        Me.colsKodu.Name = "colsKodu"
+        Me.colsKodu.OptionsColumn.AllowFocus = False
+        '
+        'Timer1
+        '
+        Me.Timer1.Enabled = True
+        Me.Timer1.Interval = 1000
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        '
+        'PrintDialog1
+        '
+        Me.PrintDialog1.UseEXDialog = True
+        '
+        'frm_StokYazdir
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(240, 290)
+        Me.Controls.Add(Me.GridControl1)
+        Me.Controls.Add(Me.TouchPanel1)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frm_StokYazdir"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Stok Yazdır"
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TouchPanel1.ResumeLayout(False)
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sec_sPrinter, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sec_sFile, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TouchPanel1 As Resco.Controls.CommonControls.TouchPanel
+    Friend WithEvents Label2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Label1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lbl_sKodu As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lbl_sAciklama As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colsAciklama As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colsPrinter As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colsFile As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents colsKodu As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents sec_sFile As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents sec_sPrinter As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+End Class
