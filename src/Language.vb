@@ -9,6 +9,9 @@ Public Module Language
     Public TransRowFiltered As DataRow()
     Public TransRow As DataRow()
     Public DayInWeek() As String = New String() {"  السبت", "  الأحد", "  الإثنين", "  الثلاثاء", "  الأربعاء", "  الخميس", "  الجمعة"}
+    Public CurrentCulture As CultureInfo
+    Public CurrentThread As Thread
+    Public CurrentincCod As Integer
 
     Sub ReloadManager(ByVal Lang As System.Globalization.CultureInfo)
         ' Cached resource sets are dropped so that later lookups load strings for the new culture.
@@ -35,7 +38,6 @@ Public Module Language
                     LoadLabel(al.Label)
                 Case "NumericUpDown"
                     Dim al As NumericUpDown = ctrl
-                    LoadLabel(al.Label)
                 Case "SmartMaskedEdit"
                     Dim al As SmartMaskedEdit = ctrl
                     LoadLabel(al.Label)

@@ -655,7 +655,7 @@ Public Class frm_Login
         Dim cnExec As New SqlConnection
         Dim dteGecerlilikTarihi As Date = "31/12/2078"
 
-        cnExec.ConnectionString = "Data Source=203.0.113.10;Initial Catalog=BAYII;Persist Security Info=False;User ID=sa;Password=YOUR_SQL_PASSWORD;Current Language=Türkçe;Packet Size=4096;Application Name=BARKODINSTALL"
+        cnExec.ConnectionString = "Data Source=" & My.Settings.LisansSunucusu & ";Initial Catalog=BAYII;Persist Security Info=False;User ID=sa;Password=YOUR_SQL_PASSWORD;Current Language=Türkçe;Packet Size=4096;Application Name=BARKODINSTALL"
         cmd.Connection = cnExec
         If cnExec.State = ConnectionState.Closed Then
             cnExec.Open()
@@ -698,7 +698,7 @@ Public Class frm_Login
         Dim cnExec As New SqlConnection
         Dim nKayit As Integer = 1
 
-        cnExec.ConnectionString = "Data Source=203.0.113.10;Initial Catalog=BAYII;Persist Security Info=False;User ID=sa;Password=YOUR_SQL_PASSWORD;Current Language=Türkçe;Packet Size=4096;Application Name=BARKODINSTALL"
+        cnExec.ConnectionString = "Data Source=" & My.Settings.LisansSunucusu & ";Initial Catalog=BAYII;Persist Security Info=False;User ID=sa;Password=YOUR_SQL_PASSWORD;Current Language=Türkçe;Packet Size=4096;Application Name=BARKODINSTALL"
         cmd.Connection = cnExec
         If cnExec.State = ConnectionState.Closed Then
             cnExec.Open()
@@ -747,7 +747,7 @@ Public Class frm_Login
         Dim ds As DataSet
         Dim dteGecerlilikTarihi As Date = "31/12/2078"
 
-        cnExec.ConnectionString = "Data Source=203.0.113.20;Initial Catalog=BAYII;Persist Security Info=False;User ID=sa;Password=YOUR_SQL_PASSWORD;Current Language=Türkçe;Packet Size=4096;Application Name=BARKODINSTALL"
+        cnExec.ConnectionString = "Data Source=" & My.Settings.LisansSunucusu & ";Initial Catalog=BAYII;Persist Security Info=False;User ID=sa;Password=YOUR_SQL_PASSWORD;Current Language=Türkçe;Packet Size=4096;Application Name=BARKODINSTALL"
         da.SelectCommand = cmd
         cmd.CommandTimeout = 0
         cmd.Connection = cnExec

@@ -320,7 +320,7 @@ Public Class frm_Main
         Me.Close()
     End Sub
     Private Sub BarButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Dim frm As New FormCalc
+        Dim frm As New frm_Calculator
         frm.ShowDialog()
     End Sub
     ''' <summary>
@@ -330,7 +330,7 @@ Public Class frm_Main
         Me.Close()
     End Sub
     Private Sub BarButtonItem1_ItemClick_1(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
-        Dim frm As New FormCalc
+        Dim frm As New frm_Calculator
         frm.ShowDialog()
     End Sub
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click

@@ -598,7 +598,7 @@ Public Class frm_Perakende
     End Sub
 
     Private Sub BarButtonItem2_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Dim frm As New FormCalc
+        Dim frm As New frm_Calculator
         frm.ShowDialog()
     End Sub
 
@@ -610,7 +610,7 @@ Public Class frm_Perakende
     ''' BarButtonItem1 is the "Hesap Makinası" item on the status bar.
     ''' </summary>
     Private Sub BarButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
-        Dim frm As New FormCalc
+        Dim frm As New frm_Calculator
         frm.ShowDialog()
     End Sub
 

@@ -232,11 +232,11 @@ Public Class frm_Stok_Liste_Gelen
             dg.Select(dg.CurrentRowIndex)
             row = dataset1.Tables(0).Rows(dg.CurrentRowIndex)
 
-            lbl_sKodu.Text = degeruzunlukkontrol(Left(Trim(row("sKodu")), 16), 16)
+            lbl_sKodu.Text = degeruzunlukkontrol(Strings.Left(Trim(row("sKodu")), 16), 16)
             lbl_Mevcut.Text = "M: " & Format(row("lMevcut"), "#,#.##")
             lbl_Bekleyen.Text = "B: " & Format(row("lBekleyen"), "#,#.##")
             lbl_Net.Text = "N: " & Format(row("lNetMevcut"), "#,#.##")
-            lbl_sAciklama.Text = Left(Trim(row("sAciklama")), 50)
+            lbl_sAciklama.Text = Strings.Left(Trim(row("sAciklama")), 50)
 
         End If
 
@@ -391,12 +391,12 @@ Public Class frm_Stok_Liste_Gelen
             dg.Select(dg.CurrentRowIndex)
             row = dataset1.Tables(0).Rows(dg.CurrentRowIndex)
 
-            lbl_sKodu.Text = degeruzunlukkontrol(Left(Trim(row("sKodu")), 16), 16)
+            lbl_sKodu.Text = degeruzunlukkontrol(Strings.Left(Trim(row("sKodu")), 16), 16)
             lbl_Mevcut.Text = "M: " & Format(row("lMevcut"), "#,#.##")
             lbl_Bekleyen.Text = "B: " & Format(row("lBekleyen"), "#,#.##")
             lbl_Net.Text = "N: " & Format(row("lNetMevcut"), "#,#.##")
 
-            lbl_sAciklama.Text = Left(Trim(row("sAciklama")), 50)
+            lbl_sAciklama.Text = Strings.Left(Trim(row("sAciklama")), 50)
 
             row = Nothing
 

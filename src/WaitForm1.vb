@@ -1,0 +1,2 @@
+Public Class WaitForm1
+End Class
