@@ -191,7 +191,7 @@ Namespace DevExpress.XtraBars
 
         ''' <summary>Builds the ToolStrip: right-aligned links are added last-first so they keep their order.</summary>
         Friend Function CreateStrip() As ToolStrip
-            Dim ts As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = Windows.Forms.DockStyle.Top, .Text = Text}
+            Dim ts As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = Windows.Forms.DockStyle.Top, .Text = Text, .Font = Control.DefaultFont}
             Dim right As New List(Of ToolStripItem)
             For Each link In _links
                 If link.Item Is Nothing Then Continue For
@@ -203,10 +203,24 @@ Namespace DevExpress.XtraBars
                 link.Item.Shown.Add(New KeyValuePair(Of ToolStripItem, LinkPersistInfo)(si, link))
                 target.Add(si)
             Next
+            ts.Tag = ts.Items.Cast(Of ToolStripItem).Concat(right).ToArray()
             For i As Integer = right.Count - 1 To 0 Step -1
                 right(i).Alignment = ToolStripItemAlignment.Right
                 ts.Items.Add(right(i))
             Next
+            ' Items that do not fit wrap to a further row instead of hiding in an overflow menu.
+            AddHandler ts.LayoutCompleted, Sub()
+                                               If ts.LayoutStyle = ToolStripLayoutStyle.Flow Then Return
+                                               For Each it As ToolStripItem In ts.Items
+                                                   If it.Placement <> ToolStripItemPlacement.Overflow Then Continue For
+                                                   ts.SuspendLayout()
+                                                   ts.LayoutStyle = ToolStripLayoutStyle.Flow
+                                                   ts.Items.Clear()
+                                                   ts.Items.AddRange(ts.Tag)
+                                                   ts.ResumeLayout()
+                                                   Return
+                                               Next
+                                           End Sub
             Return ts
         End Function
     End Class
@@ -215,7 +229,9 @@ Namespace DevExpress.XtraBars
     Public Class BarDockControl
         Inherits Control
 
+        ''' <summary>Takes the height of its bars; without bars it is hidden.</summary>
         Friend Sub FitToBars()
+            Visible = Controls.Count > 0
             If Dock <> DockStyle.Top AndAlso Dock <> DockStyle.Bottom Then Return
             Dim h As Integer = 0
             For Each c As Control In Controls

@@ -95,13 +95,40 @@ Namespace DevExpress.XtraEditors
                 TabStop = value
             End Set
         End Property
+
+        ' The button draws itself (as the original does), so that short buttons keep their caption.
+        Private _pressed As Boolean
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            _pressed = e.Button = MouseButtons.Left : Invalidate()
+            MyBase.OnMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            _pressed = False : Invalidate()
+            MyBase.OnMouseUp(e)
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            ControlPaint.DrawButton(e.Graphics, ClientRectangle, If(_pressed, ButtonState.Pushed, If(Enabled, ButtonState.Normal, ButtonState.Inactive)))
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
+                                  TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.WordBreak Or TextFormatFlags.NoClipping)
+            If Focused AndAlso ShowFocusCues Then ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(ClientRectangle, -3, -3))
+        End Sub
     End Class
 
     Public Class PanelControl
         Inherits Panel
+        Implements ISupportInitialize
 
         Public Sub New()
             BorderStyle = BorderStyle.FixedSingle
+        End Sub
+
+        Private Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Private Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

@@ -197,11 +197,18 @@ Namespace Resco.Controls.DetailView
             End Try
         End Sub
 
+        ''' <summary>The current row, if it has the DataMember column.</summary>
+        Private Function BoundRow() As DataRow
+            If Owner Is Nothing OrElse String.IsNullOrEmpty(DataMember) Then Return Nothing
+            Dim row As DataRow = Owner.CurrentRow()
+            If row Is Nothing OrElse Not row.Table.Columns.Contains(DataMember) Then Return Nothing
+            Return row
+        End Function
+
         ''' <summary>Writes the editor's value to the row; called on every change.</summary>
         Protected Sub Store()
-            If _showing OrElse Owner Is Nothing Then Return
-            Dim row As DataRow = Owner.CurrentRow()
-            If row Is Nothing OrElse String.IsNullOrEmpty(DataMember) OrElse Not row.Table.Columns.Contains(DataMember) Then Return
+            Dim row As DataRow = BoundRow()
+            If _showing OrElse row Is Nothing Then Return
             Dim value As Object = EditorValue()
             If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "" AndAlso row.Table.Columns(DataMember).DataType IsNot GetType(String)) Then
                 value = DBNull.Value
@@ -214,16 +221,20 @@ Namespace Resco.Controls.DetailView
         End Sub
 
         Private Sub OnEditorEnter(ByVal sender As Object, ByVal e As EventArgs)
-            _valueOnEnter = If(Owner Is Nothing, Nothing, RowValue(Owner.CurrentRow()))
+            _valueOnEnter = RowValue(BoundRow())
         End Sub
 
         Private Sub OnEditorValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
             Dim args As New ValidatingEventArgs(EditorValue())
             RaiseEvent Validating(Me, args)
+            Dim row As DataRow = BoundRow()
+            If row Is Nothing Then Return
             If args.Cancel Then
                 Show(_valueOnEnter)
                 Store()
             End If
+            ' The editor shows what the row holds, e.g. the last number when the text was none.
+            Show(RowValue(row))
         End Sub
     End Class
 

@@ -186,7 +186,10 @@ Namespace Resco.Controls.Keyboard
             If Not String.IsNullOrEmpty(key.Text) Then Return key.Text
             Dim chars As String = KeyChars(key.Keys)
             If chars.Trim() <> "" Then Return chars
-            Return key.Keys.ToString()
+            ' ShiftKey shows as Shift, ControlKey as Control.
+            Dim name As String = key.Keys.ToString()
+            If name.EndsWith("Key") Then name = name.Substring(0, name.Length - 3)
+            Return name
         End Function
 
         ''' <summary>The control that has the focus on this keyboard's form.</summary>
@@ -204,8 +207,9 @@ Namespace Resco.Controls.Keyboard
 
         ''' <summary>
         ''' Types the key into the focused field: text goes into a text box at the caret, Back
-        ''' deletes there, and Enter, Tab, Escape and Delete go as keystrokes. Irregular keys are
-        ''' function keys that only the KeyboardKeyDown and KeyboardKeyUp handlers act on.
+        ''' deletes there, and Back, Enter, Tab, Escape and Delete go to other fields as key
+        ''' presses. Irregular keys are function keys that only the KeyboardKeyDown and
+        ''' KeyboardKeyUp handlers act on.
         ''' </summary>
         Private Sub SendKey(ByVal key As KeyDescriptor)
             If key.IsIrregularKey Then Return
@@ -230,23 +234,32 @@ Namespace Resco.Controls.Keyboard
             End If
             If key.KeyValueSource <> KeyDescriptor.KeyDataSource.Keys Then Return
 
-            Select Case key.Keys And Keys.KeyCode
-                Case Keys.Back
-                    If box Is Nothing Then
-                        SendKeys.Send("{BACKSPACE}")
-                    ElseIf Not box.ReadOnly Then
-                        If box.SelectionLength = 0 AndAlso box.SelectionStart > 0 Then box.Select(box.SelectionStart - 1, 1)
-                        box.SelectedText = ""
-                    End If
-                Case Keys.Enter
-                    SendKeys.Send("{ENTER}")
-                Case Keys.Tab
-                    SendKeys.Send("{TAB}")
-                Case Keys.Escape
-                    SendKeys.Send("{ESC}")
-                Case Keys.Delete
-                    SendKeys.Send("{DEL}")
-            End Select
+            Dim code As Keys = key.Keys And Keys.KeyCode
+            If code = Keys.Back AndAlso box IsNot Nothing Then
+                If box.ReadOnly Then Return
+                If box.SelectionLength = 0 AndAlso box.SelectionStart > 0 Then box.Select(box.SelectionStart - 1, 1)
+                box.SelectedText = ""
+            ElseIf code = Keys.Back OrElse code = Keys.Enter OrElse code = Keys.Tab OrElse code = Keys.Escape OrElse code = Keys.Delete Then
+                PressKey(field, code)
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Hands a key press to the field the way the message loop does: the form's key handling
+        ''' first (e.g. its AcceptButton on Enter), then the field's KeyDown, KeyPress and KeyUp.
+        ''' </summary>
+        Private Shared Sub PressKey(ByVal field As Control, ByVal code As Keys)
+            Const WM_KEYDOWN As Integer = &H100, WM_KEYUP As Integer = &H101, WM_CHAR As Integer = &H102
+            Dim down As Message = Message.Create(field.Handle, WM_KEYDOWN, New IntPtr(code), IntPtr.Zero)
+            If field.PreProcessControlMessage(down) = PreProcessControlState.MessageProcessed Then Return
+            Dim messages As New List(Of Message) From {down}
+            If code <> Keys.Delete Then messages.Add(Message.Create(field.Handle, WM_CHAR, New IntPtr(code), IntPtr.Zero))
+            messages.Add(Message.Create(field.Handle, WM_KEYUP, New IntPtr(code), IntPtr.Zero))
+            Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            For Each m As Message In messages
+                If field.IsDisposed Then Return
+                wndProc.Invoke(field, New Object() {m})
+            Next
         End Sub
 
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
@@ -258,6 +271,12 @@ Namespace Resco.Controls.Keyboard
             Invalidate()
             SendKey(key)
             RaiseEvent KeyboardKeyDown(Me, New KeyPressedEventArgs(key))
+        End Sub
+
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            ' A key whose press hid the keyboard (Enter) is not still down when it shows again.
+            _pressed = Nothing
         End Sub
 
         Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
@@ -316,9 +335,15 @@ Namespace Resco.Controls.Keyboard
             Using format As New StringFormat(StringFormatFlags.NoWrap)
                 format.Alignment = If(key.TextAlignment = Alignment.Right, StringAlignment.Far, StringAlignment.Center)
                 format.LineAlignment = StringAlignment.Center
+                Dim text As String = Caption(key)
+                Dim keyFont As Font = If(key.Font, Font)
+                ' A caption wider than its key is drawn in a smaller font.
+                Dim width As Single = g.MeasureString(text, keyFont).Width
+                Dim fitted As Font = If(width > r.Width - 2 AndAlso r.Width > 4, New Font(keyFont.FontFamily, keyFont.Size * (r.Width - 2) / width, keyFont.Style), Nothing)
                 Using b As New SolidBrush(color)
-                    g.DrawString(Caption(key), If(key.Font, Font), b, r, format)
+                    g.DrawString(text, If(fitted, keyFont), b, r, format)
                 End Using
+                If fitted IsNot Nothing Then fitted.Dispose()
             End Using
         End Sub
     End Class
