@@ -250,8 +250,8 @@ Public Class frm_Calculator
 
         If inputStatus = True Then Exit Sub
         If textbox1.Text.Length > 0 Then
-            valHolder1 = CDbl(textbox1.Text) * -1
-            textbox1.Text = CStr(valHolder1)
+            tmpValue = CDbl(textbox1.Text) * -1
+            textbox1.Text = CStr(tmpValue)
         End If
     End Sub
      
@@ -291,9 +291,8 @@ Public Class frm_Calculator
      
     Private Sub cmdEqual_Click(ByVal sender As System.Object, _
       ByVal e As System.EventArgs) Handles cmdEqual.Click
-        ' Also exits when the left operand is 0, which covers the state before any operator was
-        ' chosen.
-        If textbox1.Text.Length = 0 OrElse valHolder1 = 0 Then Exit Sub
+        ' Exits when no operator has been chosen.
+        If textbox1.Text.Length = 0 OrElse calcFunc = String.Empty Then Exit Sub
         Call CalculateTotals()
         calcFunc = ""
         hasDecimal = False
@@ -388,15 +387,15 @@ Public Class frm_Calculator
             Return m_Operator
         End Get
         Set(ByVal value As OperatorType)
+            m_dSecundNumber = Calculate()
             m_Operator = value
             OnOperatorChanged()
         End Set
     End Property
 
     ''' <summary>
-    ''' Choosing an operator never evaluates a pending one. It only moves the entry into
-    ''' m_dFirstNumber and starts a new entry at 0, so two operators in a row leave m_dFirstNumber
-    ''' at 0.
+    ''' The setter has already evaluated any pending operator into the entry; this moves the entry
+    ''' into m_dFirstNumber and starts a new entry at 0.
     ''' </summary>
     Private Sub OnOperatorChanged()
         m_dFirstNumber = m_dSecundNumber

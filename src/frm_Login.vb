@@ -16,7 +16,6 @@ Public Class frm_Login
     Dim sqlPassword As String = ""
     Dim sqlDatabase As String = "BUSINESS"
     Dim sDatabase As String = "BUSINESS"
-    Dim sBarcodeStd As String = "27"
     Dim sKullanici As String = "Admin"
     Dim ds_tbUsers As DataSet
     Dim ds_tbDatabase As DataSet
@@ -231,9 +230,10 @@ Public Class frm_Login
         ci.DateTimeFormat.DateSeparator = "/"
         ci.DateTimeFormat.ShortDatePattern = "dd/MM/yyyy"
         System.Windows.Forms.Application.CurrentCulture = ci
+        System.Threading.Thread.CurrentThread.CurrentCulture = ci
 
         Try
-            sqlServer = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("SERVER")
+            sqlServer = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("SERVER").ToString
         Catch ex As Exception
             sqlServer = "(LOCAL)"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -242,7 +242,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sqlDatabase = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("DATABASE")
+            sqlDatabase = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("DATABASE").ToString
         Catch ex As Exception
             sqlDatabase = "BUSINESS"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -250,7 +250,7 @@ Public Class frm_Login
             sReg2.SetValue("DATABASE", sqlDatabase)
         End Try
         Try
-            sqlLoginName = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("USER")
+            sqlLoginName = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("USER").ToString
         Catch ex As Exception
             sqlLoginName = "SA"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -258,7 +258,7 @@ Public Class frm_Login
             sReg2.SetValue("USER", sqlLoginName)
         End Try
         Try
-            sqlPassword = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("PASSWORD")
+            sqlPassword = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("PASSWORD").ToString
         Catch ex As Exception
             sqlPassword = "YOUR_SQL_PASSWORD"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -268,7 +268,7 @@ Public Class frm_Login
 
 
         Try
-            sFiyat1 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat1")
+            sFiyat1 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat1").ToString
         Catch ex As Exception
             sFiyat1 = "1"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -277,7 +277,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sFiyat2 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat2")
+            sFiyat2 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat2").ToString
         Catch ex As Exception
             sFiyat2 = "2"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -286,7 +286,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sFiyat3 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat3")
+            sFiyat3 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat3").ToString
         Catch ex As Exception
             sFiyat3 = "3"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -295,7 +295,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sFiyat4 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat4")
+            sFiyat4 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat4").ToString
         Catch ex As Exception
             sFiyat4 = "4"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -304,7 +304,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sFiyatA = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyatA")
+            sFiyatA = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyatA").ToString
         Catch ex As Exception
             sFiyatA = "A"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -313,7 +313,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sFiyatM = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyatM")
+            sFiyatM = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyatM").ToString
         Catch ex As Exception
             sFiyatM = "M"
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -322,7 +322,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sAltFiyatTipi = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sAltFiyatTipi")
+            sAltFiyatTipi = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sAltFiyatTipi").ToString
         Catch ex As Exception
             sAltFiyatTipi = ""
             Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -331,7 +331,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sBarcodeStd = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD")
+            sBarcodeStd = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD").ToString
         Catch ex As Exception
             sBarcodeStd = "28"
             Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -340,7 +340,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sBarcodeStd_Kg = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD_KG")
+            sBarcodeStd_Kg = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD_KG").ToString
         Catch ex As Exception
             sBarcodeStd_Kg = "2"
             Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -349,7 +349,7 @@ Public Class frm_Login
         End Try
 
         Try
-            sBarcodeStd_Gr = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD_GR")
+            sBarcodeStd_Gr = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD_GR").ToString
         Catch ex As Exception
             sBarcodeStd_Gr = "3"
             Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
@@ -733,6 +733,7 @@ Public Class frm_Login
     Public Sub thread_lisanstarihi()
         If Me.IsHandleCreated Then
             _searchThread = New System.Threading.Thread(AddressOf Me.LisansTarihiKontrol)
+            _searchThread.CurrentCulture = System.Windows.Forms.Application.CurrentCulture
             _searching = True
             _searchThread.Start()
         Else
@@ -841,7 +842,7 @@ Public Class frm_Login
         baglan()
     End Sub
 
-    Private Sub BarButtonItem2_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonItem2_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
         If txt_sSifre.Focused = True Then
             InputKeyboard.ToggleKeyboard(Me)
             txt_sSifre.Focus()

@@ -203,22 +203,21 @@ Namespace DevExpress.XtraBars
                 link.Item.Shown.Add(New KeyValuePair(Of ToolStripItem, LinkPersistInfo)(si, link))
                 target.Add(si)
             Next
-            ts.Tag = ts.Items.Cast(Of ToolStripItem).Concat(right).ToArray()
+            Dim inOrder As ToolStripItem() = ts.Items.Cast(Of ToolStripItem).Concat(right).ToArray()
             For i As Integer = right.Count - 1 To 0 Step -1
                 right(i).Alignment = ToolStripItemAlignment.Right
                 ts.Items.Add(right(i))
             Next
             ' Items that do not fit wrap to a further row instead of hiding in an overflow menu.
             AddHandler ts.LayoutCompleted, Sub()
-                                               If ts.LayoutStyle = ToolStripLayoutStyle.Flow Then Return
-                                               For Each it As ToolStripItem In ts.Items
-                                                   If it.Placement <> ToolStripItemPlacement.Overflow Then Continue For
-                                                   ts.SuspendLayout()
-                                                   ts.LayoutStyle = ToolStripLayoutStyle.Flow
-                                                   ts.Items.Clear()
-                                                   ts.Items.AddRange(ts.Tag)
-                                                   ts.ResumeLayout()
-                                                   Return
+                                               If ts.LayoutStyle = ToolStripLayoutStyle.Flow OrElse
+                                                   Not ts.Items.Cast(Of ToolStripItem).Any(Function(it) it.Placement = ToolStripItemPlacement.Overflow) Then Return
+                                               ts.LayoutStyle = ToolStripLayoutStyle.Flow
+                                               ts.CanOverflow = False
+                                               ts.Items.Clear()
+                                               For Each it In inOrder
+                                                   it.Alignment = ToolStripItemAlignment.Left
+                                                   ts.Items.Add(it)
                                                Next
                                            End Sub
             Return ts

@@ -354,6 +354,7 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         Private Sub LayoutBars()
+            If Binding Then Return
             For Each tb As Control In _filterBar.Controls
                 Dim r As Rectangle = Grid.GetColumnDisplayRectangle(CType(tb.Tag, DataGridViewColumn).Index, False)
                 tb.Visible = r.Width > 0

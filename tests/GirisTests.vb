@@ -1,0 +1,150 @@
+''' <summary>
+''' The first screens, behind the licence check: login, the main menu, the calculator and the
+''' on-screen keyboard, each driven as a user drives it.
+''' </summary>
+<TestFixture>
+Public Class GirisTests
+
+    <SetUp>
+    Public Sub Kultur()
+        TestDatabase.GirisKulturu()
+    End Sub
+
+    Private Shared Function AdminNo() As Long
+        Return CLng(TestDatabase.Scalar("SELECT IND FROM APERSONEL WHERE PERSONELADI = 'Admin'"))
+    End Function
+
+    Private Shared Sub Tikla(ByVal dugme As Control)
+        ' As a mouse click does: PerformClick skips buttons that take no focus (AllowFocus = False).
+        Cagir(dugme, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>The login screen as its Load fills it, with the test database and Admin chosen.</summary>
+    Private Shared Function GirisEkrani() As frm_Login
+        Dim f As New frm_Login
+        Cagir(f, "dataload_tbUsers", "")
+        f.txt_sDatabase.Text = TestDatabase.Name
+        f.txt_sKullanici.Text = "Admin"
+        Return f
+    End Function
+
+    Private Shared Function AcikAnaMenu() As frm_Main
+        Return Application.OpenForms.OfType(Of frm_Main)().SingleOrDefault()
+    End Function
+
+    <Test>
+    Public Sub DogruSifreyleGirisAnaMenuyuAcarVeCikisKapatir()
+        Dim f As frm_Login = GirisEkrani()
+        For Each tus As Control In {f.Button5, f.Button6, f.Button7, f.Button8}
+            Tikla(tus)
+        Next
+        Assert.AreEqual("1234", f.txt_sSifre.Text)
+
+        Dim acilan = Cevapla(Sub() BarTikla(f, "Tamam"))
+
+        Assert.IsEmpty(acilan)
+        Dim m As frm_Main = AcikAnaMenu()
+        Assert.IsNotNull(m)
+        Assert.AreEqual("Admin", m.sKullanici)
+        Assert.AreEqual(AdminNo(), CLng(KeyCode.Kullanici))
+        StringAssert.Contains("Initial Catalog=" & TestDatabase.Name, KeyCode.sConnection)
+        Assert.AreEqual("Admin", Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\FENNOVEL\CONNECT").GetValue("sKullanici"))
+
+        BarTikla(m, "Çıkış")
+        Assert.IsNull(AcikAnaMenu())
+        KeyCode.sConnection = TestDatabase.Connection
+    End Sub
+
+    <Test>
+    Public Sub YanlisSifreReddedilirVeTemizleSifreyiSiler()
+        Dim f As frm_Login = GirisEkrani()
+        Tikla(f.Button13)
+        Assert.AreEqual("9", f.txt_sSifre.Text)
+
+        Dim acilan = Cevapla(Sub() BarTikla(f, "Tamam"))
+
+        Assert.AreEqual(1, acilan.Count)
+        StringAssert.Contains("Hatalı Kullanıcı Adı veya Şifre", Metin(acilan(0)))
+        Assert.IsNull(AcikAnaMenu())
+        Tikla(f.Button16)
+        Assert.AreEqual("", f.txt_sSifre.Text)
+    End Sub
+
+    <Test>
+    Public Sub AnaMenuDugmeleriEkranlariniDegerleriyleAcar()
+        KeyCode.Kullanici = AdminNo()
+        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
+        m.Show()
+        Try
+            Dim beklenen() As String = {"frm_Cari_Liste", "frm_Stok_Liste", "frm_Fatura_Liste FA  1", "frm_Fatura_Liste FS  3",
+                "frm_tbSiparis_Liste 1", "frm_tbTalep_Liste 2 0 True", "frm_Fatura_Liste IA  1", "frm_Fatura_Liste FA  1",
+                "frm_Perakende", "frm_Bordro_Liste CG 1", "frm_Fatura_Liste FA  2", "frm_tbTalep_Liste 1 0 True",
+                "frm_Stok_Izle", "frm_tbTalep_Liste 0 1 False", "frm_tbTalep_Liste 0 0 True"}
+            For i As Integer = 1 To 15
+                Dim dugme As Button = CType(m.Controls.Find("SimpleButton" & i, True)(0), Button)
+                Assert.IsNotEmpty(dugme.Text, "SimpleButton" & i)
+                Dim acilan = Cevapla(Sub() Tikla(dugme))
+                Assert.AreEqual(1, acilan.Count, "SimpleButton" & i)
+                Assert.AreEqual(beklenen(i - 1), Tanim(acilan(0)), "SimpleButton" & i)
+                Assert.AreEqual(TestDatabase.Connection, CObj(acilan(0)).sConnection)
+            Next
+            ' The tables frm_Main creates on its first start are there, and its second start went on past them.
+            Assert.AreEqual(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokEkOzellik")))
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
+    Private Shared Function Tanim(ByVal f As Object) As String
+        Select Case f.GetType().Name
+            Case "frm_Fatura_Liste", "frm_Bordro_Liste" : Return f.GetType().Name & " " & f.sFisTipi & " " & f.nGirisCikis
+            Case "frm_tbSiparis_Liste" : Return f.GetType().Name & " " & f.nSiparisTipi
+            Case "frm_tbTalep_Liste" : Return f.GetType().Name & " " & f.sFisTipi & " " & f.nGirisCikis & " " & CType(f, frm_tbTalep_Liste).sec_sIslem.Enabled
+            Case Else : Return f.GetType().Name
+        End Select
+    End Function
+
+    <Test>
+    Public Sub YetkisiOlmayanKullaniciFirmaListesiniAcamaz()
+        KeyCode.Kullanici = AdminNo() + 1000
+        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
+        m.Show()
+        Try
+            Dim acilan = Cevapla(Sub() Tikla(m.SimpleButton1))
+            Assert.AreEqual(1, acilan.Count)
+            StringAssert.Contains("Üzgünüm Yetkiniz Yok!", Metin(acilan(0)))
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Opens the calculator from the main menu's bar, presses the buttons named by their text, and answers what it shows.</summary>
+    Private Shared Function Hesapla(ByVal tuslar As String) As String
+        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
+        m.Show()
+        Dim sonuc As String = Nothing
+        Try
+            Cevapla(Sub() BarTikla(m, "Hesap Makinası"), adim:=Sub(f)
+                                                                    Dim h As frm_Calculator = CType(f, frm_Calculator)
+                                                                    For Each tus As String In tuslar.Split(" "c)
+                                                                        Dim dugme As Control = {h.cmd0, h.cmd1, h.cmd2, h.cmd3, h.cmd4, h.cmd5, h.cmd6, h.cmd7, h.cmd8, h.cmd9,
+                                                                            h.cmdDecimal, h.cmdAdd, h.cmdSubtract, h.cmdMultiply, h.cmdDivide, h.cmdEqual, h.cmdSign}.First(Function(c) c.Text = tus)
+                                                                        Tikla(dugme)
+                                                                    Next
+                                                                    sonuc = h.textbox1.Text
+                                                                End Sub)
+        Finally
+            m.Close()
+        End Try
+        Return sonuc
+    End Function
+
+    <Test>
+    Public Sub HesapMakinasiHesaplar()
+        Assert.AreEqual("50", Hesapla("1 2 . 5 * 4 ="))
+        ' The sign key changes the entry, not the pending left operand: 5 + -3 = 2.
+        Assert.AreEqual("2", Hesapla("5 + 3 +/- ="))
+        ' A left operand of 0 is still a left operand: 0 - 3 = -3.
+        Assert.AreEqual("-3", Hesapla("5 - 5 = - 3 ="))
+    End Sub
+End Class

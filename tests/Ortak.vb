@@ -1,0 +1,110 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+
+''' <summary>
+''' Before all tests: a fresh BUSINESS_TEST database made from src/BUSINESS.sql through the SQL
+''' Server stand-in (run.sh starts it), which the program's global connection then points at.
+''' </summary>
+<SetUpFixture>
+Public Class TestDatabase
+    Public Const Name As String = "BUSINESS_TEST"
+    Public Shared ReadOnly Connection As String = "Data Source=(LOCAL);Initial Catalog=" & Name & ";Persist Security Info=False;User ID=sa ;Password=;Current Language=Türkçe;Packet Size=4096;Application Name=BusinessMobile"
+
+    <OneTimeSetUp>
+    Public Sub Create()
+        ' An exception in a handler fails the test instead of opening Mono's exception dialog.
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
+        Dim script As String = IO.File.ReadAllText(IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "src", "BUSINESS.sql"))
+        Run("master", "IF EXISTS (SELECT * FROM sysdatabases WHERE name = '" & Name & "') DROP DATABASE [" & Name & "]", "CREATE DATABASE [" & Name & "]")
+        Run(Name, Regex.Split(script, "^\s*GO\s*$", RegexOptions.Multiline Or RegexOptions.IgnoreCase))
+        KeyCode.sConnection = Connection
+    End Sub
+
+    ''' <summary>The culture frm_Login's Load sets before the licence check: "." decimals, dd/MM/yyyy dates (NUnit gives each test its own).</summary>
+    Public Shared Sub GirisKulturu()
+        Dim ci As Globalization.CultureInfo = CType(Application.CurrentCulture.Clone(), Globalization.CultureInfo)
+        ci.NumberFormat.NumberDecimalSeparator = "."
+        ci.NumberFormat.NumberGroupSeparator = ","
+        ci.DateTimeFormat.DateSeparator = "/"
+        ci.DateTimeFormat.ShortDatePattern = "dd/MM/yyyy"
+        Application.CurrentCulture = ci
+        Threading.Thread.CurrentThread.CurrentCulture = ci
+    End Sub
+
+    Public Shared Sub Run(ByVal database As String, ByVal ParamArray batches() As String)
+        Using cn As New SqlConnection(Connection.Replace(Name, database))
+            cn.Open()
+            For Each batch As String In batches
+                If batch.Trim <> "" Then
+                    Using cmd As New SqlCommand(batch, cn)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End If
+            Next
+        End Using
+    End Sub
+
+    Public Shared Function Scalar(ByVal sql As String) As Object
+        Using cn As New SqlConnection(Connection), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+End Class
+
+''' <summary>What a user does on screen: clicks, bar items, and answering the windows the code opens modally.</summary>
+Public Module Ekran
+    ''' <summary>
+    ''' Runs the action and closes every modal window it opens, once shown, with the given result
+    ''' (after the optional step on it); answers the windows in the order they opened.
+    ''' </summary>
+    Public Function Cevapla(ByVal action As Action, Optional ByVal sonuc As DialogResult = DialogResult.Cancel, Optional ByVal adim As Action(Of Form) = Nothing) As List(Of Form)
+        Dim acilan As New List(Of Form)
+        Dim onceki As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Visible AndAlso f.Modal AndAlso Not onceki.Contains(f) AndAlso Not acilan.Contains(f) Then
+                                       acilan.Add(f)
+                                       If adim IsNot Nothing Then adim(f)
+                                       f.DialogResult = sonuc
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return acilan
+    End Function
+
+    ''' <summary>The text of a message box (Mono's MessageBoxForm keeps it in a field), or a form's caption.</summary>
+    Public Function Metin(ByVal f As Form) As String
+        Dim alan As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(alan Is Nothing, f.Text, CStr(alan.GetValue(f)))
+    End Function
+
+    ''' <summary>Clicks the bar item that shows the caption, as a user clicks it on its bar.</summary>
+    Public Sub BarTikla(ByVal form As Control, ByVal caption As String)
+        Dim item As ToolStripItem = Araclar(form).SelectMany(Function(ts) ts.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Text = caption)
+        item.PerformClick()
+    End Sub
+
+    Private Function Araclar(ByVal c As Control) As IEnumerable(Of ToolStrip)
+        Dim bulunan As New List(Of ToolStrip)
+        For Each alt As Control In c.Controls
+            If TypeOf alt Is ToolStrip Then bulunan.Add(CType(alt, ToolStrip))
+            bulunan.AddRange(Araclar(alt))
+        Next
+        Return bulunan
+    End Function
+
+    ''' <summary>Calls a private routine of a form, where only a handler behind the licence check calls it.</summary>
+    Public Sub Cagir(ByVal nesne As Object, ByVal ad As String, ByVal ParamArray args() As Object)
+        nesne.GetType().GetMethod(ad, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(nesne, args)
+    End Sub
+End Module
