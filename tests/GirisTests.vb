@@ -147,4 +147,40 @@ Public Class GirisTests
         ' A left operand of 0 is still a left operand: 0 - 3 = -3.
         Assert.AreEqual("-3", Hesapla("5 - 5 = - 3 ="))
     End Sub
+    ''' <summary>Presses a key of the on-screen keyboard at its place in the 240 x 162 layout, with the mouse.</summary>
+    Private Shared Sub TusaBas(ByVal klavye As InputKeyboard, ByVal yer As Rectangle)
+        Dim nokta As New Point((yer.X + yer.Width \ 2) * klavye.Width \ 240, (yer.Y + yer.Height \ 2) * klavye.Height \ 162)
+        Cagir(klavye, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, nokta.X, nokta.Y, 0))
+        Cagir(klavye, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, nokta.X, nokta.Y, 0))
+    End Sub
+
+    <Test>
+    Public Sub KlavyeOdaktakiAlanaTurkceHarfRakamVeSimgeYazar()
+        KeyCode.Kullanici = AdminNo()
+        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
+        m.Show()
+        Dim yazilan As String = Nothing, acikKaldi As Boolean = True
+        Try
+            ' The cheque-slip list opens the keyboard while its search box has the focus.
+            Cevapla(Sub() Tikla(m.SimpleButton10), adim:=Sub(f)
+                                                               Dim liste As frm_Bordro_Liste = CType(f, frm_Bordro_Liste)
+                                                               liste.txt_sAra.Focus()
+                                                               Dim klavye As InputKeyboard = InputKeyboard.InputPanelInstance
+                                                               Assert.IsTrue(liste.Controls.Contains(klavye) AndAlso klavye.Visible)
+                                                               TusaBas(klavye, New Rectangle(1, 89, 30, 31))    ' Shift: small letters
+                                                               TusaBas(klavye, New Rectangle(37, 48, 22, 31))   ' ş
+                                                               TusaBas(klavye, New Rectangle(145, 8, 22, 31))   ' ü
+                                                               TusaBas(klavye, New Rectangle(1, 129, 58, 31))   ' NumLock: digits
+                                                               TusaBas(klavye, New Rectangle(1, 8, 22, 31))     ' 1
+                                                               TusaBas(klavye, New Rectangle(101, 129, 39, 31)) ' @
+                                                               TusaBas(klavye, New Rectangle(181, 129, 58, 31)) ' Enter hides the keyboard
+                                                               yazilan = liste.txt_sAra.Text
+                                                               acikKaldi = klavye.Visible
+                                                           End Sub)
+        Finally
+            m.Close()
+        End Try
+        Assert.AreEqual("şü1@", yazilan)
+        Assert.IsFalse(acikKaldi)
+    End Sub
 End Class
