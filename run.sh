@@ -30,7 +30,7 @@ case "${1:-}" in
     home=$(mktemp -d)
     set +e
     HOME=$home MONO_REGISTRY_PATH=$home/machine xvfb-run -a -s "-screen 0 1024x768x24" \
-      mono ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe \
+      mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" \
       tests/bin/Debug/net48/GalroNex.Tests.dll --noresult --labels=Before | tee /tmp/galronex-tests.log
     rc=${PIPESTATUS[0]}
     set -e

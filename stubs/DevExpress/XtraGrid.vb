@@ -144,9 +144,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.CellValueChanged, Sub(s, e) If Not Binding AndAlso e.RowIndex >= 0 Then _view?.OnCellValueChanged()
             AddHandler Grid.CurrentCellDirtyStateChanged, Sub() If TypeOf Grid.CurrentCell Is DataGridViewCheckBoxCell Then Grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
             AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
-            AddHandler Grid.Click, Sub() _view?.OnClick(False)
-            AddHandler Grid.DoubleClick, Sub() _view?.OnClick(True)
-            AddHandler Grid.KeyDown, Sub(s, e) _view?.OnKeyDown(e)
+            AddHandler Grid.Click, Sub() _view?.OnClick()
             AddHandler Grid.CellFormatting, AddressOf FormatCell
             AddHandler Grid.CellPainting, AddressOf PaintCell
             AddHandler Grid.CellMouseClick, AddressOf CellClicked
@@ -331,7 +329,7 @@ Namespace DevExpress.XtraGrid
                                          FilterFocused = True
                                          _view?.SetFocused(GridView.AutoFilterRowHandle, False, True)
                                      End Sub
-                AddHandler tb.Click, Sub() _view?.OnClick(False)
+                AddHandler tb.Click, Sub() _view?.OnClick()
                 _filterBar.Controls.Add(tb)
                 _filterBar.Height = tb.PreferredHeight
             Next
@@ -648,8 +646,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public Event CellValueChanged As EventHandler(Of CellValueChangedEventArgs)
         Public Event Click As EventHandler
-        Public Event DoubleClick As EventHandler
-        Public Event KeyDown As KeyEventHandler
         Public Event CustomDrawRowIndicator As EventHandler(Of RowIndicatorCustomDrawEventArgs)
         Public Event FocusedRowChanged As EventHandler(Of FocusedRowChangedEventArgs)
 
@@ -741,23 +737,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return _grid.Data(rowHandle).Row
         End Function
 
-        Public Function GetFocusedDataRow() As DataRow
-            Return GetDataRow(FocusedRowHandle)
-        End Function
-
-        Public Function GetRowCellValue(rowHandle As Integer, column As GridColumn) As Object
-            Dim r As DataRow = GetDataRow(rowHandle)
-            If r Is Nothing OrElse Not r.Table.Columns.Contains(column.FieldName) Then Return Nothing
-            Return r(column.FieldName)
-        End Function
-
-        Public Sub SetRowCellValue(rowHandle As Integer, column As GridColumn, value As Object)
-            Dim r As DataRow = GetDataRow(rowHandle)
-            If r Is Nothing OrElse Not r.Table.Columns.Contains(column.FieldName) Then Return
-            r(column.FieldName) = If(value, DBNull.Value)
-            OnCellValueChanged()
-        End Sub
-
         Public Function IsFilterRow(rowHandle As Integer) As Boolean
             Return rowHandle = AutoFilterRowHandle
         End Function
@@ -777,12 +756,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs)
         End Sub
 
-        Friend Sub OnClick(doubleClick As Boolean)
-            If doubleClick Then RaiseEvent DoubleClick(Me, EventArgs.Empty) Else RaiseEvent Click(Me, EventArgs.Empty)
-        End Sub
-
-        Friend Sub OnKeyDown(e As KeyEventArgs)
-            RaiseEvent KeyDown(Me, e)
+        Friend Sub OnClick()
+            RaiseEvent Click(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub OnCustomDrawRowIndicator(e As RowIndicatorCustomDrawEventArgs)
