@@ -26,7 +26,7 @@ services() {
 case "${1:-}" in
   test)
     build tests/GalroNex.Tests.vbproj
-    services
+    services BUSINESS
     home=$(mktemp -d)
     set +e
     HOME=$home MONO_REGISTRY_PATH=$home/machine xvfb-run -a -s "-screen 0 1024x768x24" \
