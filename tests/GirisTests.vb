@@ -40,9 +40,16 @@ Public Class GirisTests
         Next
         Assert.AreEqual("1234", f.txt_sSifre.Text)
 
+        ' With its window made, the login screen also starts the licence-date check after login.
+        Assert.AreNotEqual(IntPtr.Zero, f.Handle)
+
         Dim acilan = Cevapla(Sub() BarTikla(f, "Tamam"))
 
         Assert.IsEmpty(acilan)
+        ' The licence server (the setting points at this machine) refuses, and the check ends quietly.
+        Dim kontrol As Threading.Thread = CType(f.GetType().GetField("_searchThread", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), Threading.Thread)
+        Assert.IsTrue(kontrol.Join(30000))
+        Assert.AreNotEqual("DEMO", KeyCode.sLicensekey)
         Dim m As frm_Main = AcikAnaMenu()
         Assert.IsNotNull(m)
         Assert.AreEqual("Admin", m.sKullanici)
