@@ -78,6 +78,13 @@ Public Class GirisTests
     End Sub
 
     <Test>
+    Public Sub KlavyeDugmesiGirisEkranindaKlavyeyiAcar()
+        Dim f As frm_Login = GirisEkrani()
+        BarTikla(f, "Klavye")
+        Assert.IsTrue(f.Controls.Contains(InputKeyboard.InputPanelInstance) AndAlso InputKeyboard.bVisible)
+    End Sub
+
+    <Test>
     Public Sub AnaMenuDugmeleriEkranlariniDegerleriyleAcar()
         KeyCode.Kullanici = AdminNo()
         Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
