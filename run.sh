@@ -14,7 +14,7 @@ build() {
 
 # PostgreSQL, the SQL Server stand-in on 127.0.0.1:1433 and, if given, database $1 made from the schema if absent.
 services() {
-  pg_ctlcluster 15 main start 2>/dev/null || true
+  pg_lsclusters -h | while read -r version cluster _; do pg_ctlcluster "$version" "$cluster" start 2>/dev/null || true; done
   su postgres -c "psql -qc \"ALTER USER postgres PASSWORD 'postgres'\"" >/dev/null
   if ! (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null; then
     mono "$SQL" > /tmp/galronex-sqlserver.log 2>&1 &
