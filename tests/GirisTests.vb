@@ -154,6 +154,35 @@ Public Class GirisTests
     End Function
 
     <Test>
+    Public Sub HesapMakinasiTusTakimiHesaplarVeSonucuKutuyaYazar()
+        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
+        m.Show()
+        Dim ekran As String = Nothing, kutu As String = Nothing
+        Try
+            Cevapla(Sub() BarTikla(m, "Hesap Makinası"), adim:=Sub(f)
+                                                                    Dim h As frm_Calculator = CType(f, frm_Calculator)
+                                                                    Dim klavye As Resco.Controls.Keyboard.CustomKeyboard = h.CustomKeyboard1
+                                                                    Dim duzen As Resco.Controls.Keyboard.Layout = klavye.KeyboardLayouts(0)
+                                                                    For Each ad As String In {"2", "Plus", "3", "Plus", "4", "Enter", "Display"}
+                                                                        Dim tus As Resco.Controls.Keyboard.KeyDescriptor = duzen.KeyDescriptors.Cast(Of Resco.Controls.Keyboard.KeyDescriptor)().First(Function(k) If(k.IsIrregularKey, k.KeyText, k.Text) = ad)
+                                                                        Dim sx As Double = If(klavye.StretchImage AndAlso duzen.Width > 0, klavye.ClientSize.Width / duzen.Width, 1)
+                                                                        Dim sy As Double = If(klavye.StretchImage AndAlso duzen.Height > 0, klavye.ClientSize.Height / duzen.Height, 1)
+                                                                        Dim x As Integer = CInt((tus.Bounds.X + tus.Bounds.Width / 2) * sx), y As Integer = CInt((tus.Bounds.Y + tus.Bounds.Height / 2) * sy)
+                                                                        Cagir(klavye, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+                                                                        Cagir(klavye, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+                                                                    Next
+                                                                    ekran = duzen.KeyDescriptors(0).Text
+                                                                    kutu = h.textbox1.Text
+                                                                End Sub)
+        Finally
+            m.Close()
+        End Try
+        ' An operator first works out the pending one: 2 + 3 + 4 = 9.
+        Assert.AreEqual("9", ekran.Trim())
+        StringAssert.EndsWith("9; ", kutu)
+    End Sub
+
+    <Test>
     Public Sub HesapMakinasiHesaplar()
         Assert.AreEqual("50", Hesapla("1 2 . 5 * 4 ="))
         ' The sign key changes the entry, not the pending left operand: 5 + -3 = 2.
