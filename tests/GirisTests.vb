@@ -84,29 +84,36 @@ Public Class GirisTests
         Assert.IsTrue(f.Controls.Contains(InputKeyboard.InputPanelInstance) AndAlso InputKeyboard.bVisible)
     End Sub
 
-    <Test>
-    Public Sub AnaMenuDugmeleriEkranlariniDegerleriyleAcar()
-        KeyCode.Kullanici = AdminNo()
+    ''' <summary>frm_Main as login() opens it, for the given user, until the steps are done.</summary>
+    Private Shared Sub AnaMenude(ByVal kullanici As Long, ByVal adimlar As Action(Of frm_Main))
+        KeyCode.Kullanici = kullanici
         Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
         m.Show()
         Try
-            Dim beklenen() As String = {"frm_Cari_Liste", "frm_Stok_Liste", "frm_Fatura_Liste FA  1", "frm_Fatura_Liste FS  3",
-                "frm_tbSiparis_Liste 1", "frm_tbTalep_Liste 2 0 True", "frm_Fatura_Liste IA  1", "frm_Fatura_Liste FA  1",
-                "frm_Perakende", "frm_Bordro_Liste CG 1", "frm_Fatura_Liste FA  2", "frm_tbTalep_Liste 1 0 True",
-                "frm_Stok_Izle", "frm_tbTalep_Liste 0 1 False", "frm_tbTalep_Liste 0 0 True"}
-            For i As Integer = 1 To 15
-                Dim dugme As Button = CType(m.Controls.Find("SimpleButton" & i, True)(0), Button)
-                Assert.IsNotEmpty(dugme.Text, "SimpleButton" & i)
-                Dim acilan = Cevapla(Sub() Tikla(dugme))
-                Assert.AreEqual(1, acilan.Count, "SimpleButton" & i)
-                Assert.AreEqual(beklenen(i - 1), Tanim(acilan(0)), "SimpleButton" & i)
-                Assert.AreEqual(TestDatabase.Connection, CObj(acilan(0)).sConnection)
-            Next
-            ' The tables frm_Main creates on its first start are there, and its second start went on past them.
-            Assert.AreEqual(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokEkOzellik")))
+            adimlar(m)
         Finally
             m.Close()
         End Try
+    End Sub
+
+    <Test>
+    Public Sub AnaMenuDugmeleriEkranlariniDegerleriyleAcar()
+        Dim beklenen() As String = {"frm_Cari_Liste", "frm_Stok_Liste", "frm_Fatura_Liste FA  1", "frm_Fatura_Liste FS  3",
+            "frm_tbSiparis_Liste 1", "frm_tbTalep_Liste 2 0 True", "frm_Fatura_Liste IA  1", "frm_Fatura_Liste FA  1",
+            "frm_Perakende", "frm_Bordro_Liste CG 1", "frm_Fatura_Liste FA  2", "frm_tbTalep_Liste 1 0 True",
+            "frm_Stok_Izle", "frm_tbTalep_Liste 0 1 False", "frm_tbTalep_Liste 0 0 True"}
+        AnaMenude(AdminNo(), Sub(m)
+                                 For i As Integer = 1 To 15
+                                     Dim dugme As Button = CType(m.Controls.Find("SimpleButton" & i, True)(0), Button)
+                                     Assert.IsNotEmpty(dugme.Text, "SimpleButton" & i)
+                                     Dim acilan = Cevapla(Sub() Tikla(dugme))
+                                     Assert.AreEqual(1, acilan.Count, "SimpleButton" & i)
+                                     Assert.AreEqual(beklenen(i - 1), Tanim(acilan(0)), "SimpleButton" & i)
+                                     Assert.AreEqual(TestDatabase.Connection, CObj(acilan(0)).sConnection)
+                                 Next
+                             End Sub)
+        ' The tables frm_Main creates on its first start are there, and its later starts went on past them.
+        Assert.AreEqual(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokEkOzellik")))
     End Sub
 
     Private Shared Function Tanim(ByVal f As Object) As String
@@ -120,67 +127,30 @@ Public Class GirisTests
 
     <Test>
     Public Sub YetkisiOlmayanKullaniciFirmaListesiniAcamaz()
-        KeyCode.Kullanici = AdminNo() + 1000
-        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
-        m.Show()
-        Try
-            Dim acilan = Cevapla(Sub() Tikla(m.SimpleButton1))
-            Assert.AreEqual(1, acilan.Count)
-            StringAssert.Contains("Üzgünüm Yetkiniz Yok!", Metin(acilan(0)))
-        Finally
-            m.Close()
-        End Try
+        AnaMenude(AdminNo() + 1000, Sub(m)
+                                        Dim acilan = Cevapla(Sub() Tikla(m.SimpleButton1))
+                                        Assert.AreEqual(1, acilan.Count)
+                                        StringAssert.Contains("Üzgünüm Yetkiniz Yok!", Metin(acilan(0)))
+                                    End Sub)
     End Sub
 
-    ''' <summary>Opens the calculator from the main menu's bar, presses the buttons named by their text, and answers what it shows.</summary>
+    ''' <summary>Opens the calculator from the main menu's bar and runs the steps on it.</summary>
+    Private Shared Sub HesapMakinasinda(ByVal adimlar As Action(Of frm_Calculator))
+        AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() BarTikla(m, "Hesap Makinası"), adim:=Sub(f) adimlar(CType(f, frm_Calculator))))
+    End Sub
+
+    ''' <summary>Presses the calculator's buttons named by their text and answers what it shows.</summary>
     Private Shared Function Hesapla(ByVal tuslar As String) As String
-        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
-        m.Show()
         Dim sonuc As String = Nothing
-        Try
-            Cevapla(Sub() BarTikla(m, "Hesap Makinası"), adim:=Sub(f)
-                                                                    Dim h As frm_Calculator = CType(f, frm_Calculator)
-                                                                    For Each tus As String In tuslar.Split(" "c)
-                                                                        Dim dugme As Control = {h.cmd0, h.cmd1, h.cmd2, h.cmd3, h.cmd4, h.cmd5, h.cmd6, h.cmd7, h.cmd8, h.cmd9,
-                                                                            h.cmdDecimal, h.cmdAdd, h.cmdSubtract, h.cmdMultiply, h.cmdDivide, h.cmdEqual, h.cmdSign}.First(Function(c) c.Text = tus)
-                                                                        Tikla(dugme)
-                                                                    Next
-                                                                    sonuc = h.textbox1.Text
-                                                                End Sub)
-        Finally
-            m.Close()
-        End Try
+        HesapMakinasinda(Sub(h)
+                             For Each tus As String In tuslar.Split(" "c)
+                                 Tikla({h.cmd0, h.cmd1, h.cmd2, h.cmd3, h.cmd4, h.cmd5, h.cmd6, h.cmd7, h.cmd8, h.cmd9,
+                                        h.cmdDecimal, h.cmdAdd, h.cmdSubtract, h.cmdMultiply, h.cmdDivide, h.cmdEqual, h.cmdSign}.First(Function(c) c.Text = tus))
+                             Next
+                             sonuc = h.textbox1.Text
+                         End Sub)
         Return sonuc
     End Function
-
-    <Test>
-    Public Sub HesapMakinasiTusTakimiHesaplarVeSonucuKutuyaYazar()
-        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
-        m.Show()
-        Dim ekran As String = Nothing, kutu As String = Nothing
-        Try
-            Cevapla(Sub() BarTikla(m, "Hesap Makinası"), adim:=Sub(f)
-                                                                    Dim h As frm_Calculator = CType(f, frm_Calculator)
-                                                                    Dim klavye As Resco.Controls.Keyboard.CustomKeyboard = h.CustomKeyboard1
-                                                                    Dim duzen As Resco.Controls.Keyboard.Layout = klavye.KeyboardLayouts(0)
-                                                                    For Each ad As String In {"2", "Plus", "3", "Plus", "4", "Enter", "Display"}
-                                                                        Dim tus As Resco.Controls.Keyboard.KeyDescriptor = duzen.KeyDescriptors.Cast(Of Resco.Controls.Keyboard.KeyDescriptor)().First(Function(k) If(k.IsIrregularKey, k.KeyText, k.Text) = ad)
-                                                                        Dim sx As Double = If(klavye.StretchImage AndAlso duzen.Width > 0, klavye.ClientSize.Width / duzen.Width, 1)
-                                                                        Dim sy As Double = If(klavye.StretchImage AndAlso duzen.Height > 0, klavye.ClientSize.Height / duzen.Height, 1)
-                                                                        Dim x As Integer = CInt((tus.Bounds.X + tus.Bounds.Width / 2) * sx), y As Integer = CInt((tus.Bounds.Y + tus.Bounds.Height / 2) * sy)
-                                                                        Cagir(klavye, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-                                                                        Cagir(klavye, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-                                                                    Next
-                                                                    ekran = duzen.KeyDescriptors(0).Text
-                                                                    kutu = h.textbox1.Text
-                                                                End Sub)
-        Finally
-            m.Close()
-        End Try
-        ' An operator first works out the pending one: 2 + 3 + 4 = 9.
-        Assert.AreEqual("9", ekran.Trim())
-        StringAssert.EndsWith("9; ", kutu)
-    End Sub
 
     <Test>
     Public Sub HesapMakinasiHesaplar()
@@ -190,39 +160,52 @@ Public Class GirisTests
         ' A left operand of 0 is still a left operand: 0 - 3 = -3.
         Assert.AreEqual("-3", Hesapla("5 - 5 = - 3 ="))
     End Sub
-    ''' <summary>Presses a key of the on-screen keyboard at its place in the 240 x 162 layout, with the mouse.</summary>
-    Private Shared Sub TusaBas(ByVal klavye As InputKeyboard, ByVal yer As Rectangle)
-        Dim nokta As New Point((yer.X + yer.Width \ 2) * klavye.Width \ 240, (yer.Y + yer.Height \ 2) * klavye.Height \ 162)
-        Cagir(klavye, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, nokta.X, nokta.Y, 0))
-        Cagir(klavye, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, nokta.X, nokta.Y, 0))
+
+    ''' <summary>Presses, with the mouse, the key at the given place of the keyboard's active layout.</summary>
+    Private Shared Sub TusaBas(ByVal klavye As Resco.Controls.Keyboard.CustomKeyboard, ByVal yer As Rectangle)
+        Dim duzen As Resco.Controls.Keyboard.Layout = klavye.KeyboardLayouts(klavye.ActiveLayoutIndex)
+        Dim sx As Double = If(klavye.StretchImage AndAlso duzen.Width > 0, klavye.ClientSize.Width / duzen.Width, 1)
+        Dim sy As Double = If(klavye.StretchImage AndAlso duzen.Height > 0, klavye.ClientSize.Height / duzen.Height, 1)
+        Dim x As Integer = CInt((yer.X + yer.Width / 2) * sx), y As Integer = CInt((yer.Y + yer.Height / 2) * sy)
+        Cagir(klavye, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Cagir(klavye, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+    End Sub
+
+    <Test>
+    Public Sub HesapMakinasiTusTakimiHesaplarVeSonucuKutuyaYazar()
+        Dim ekran As String = Nothing, kutu As String = Nothing
+        HesapMakinasinda(Sub(h)
+                             Dim duzen As Resco.Controls.Keyboard.Layout = h.CustomKeyboard1.KeyboardLayouts(0)
+                             For Each ad As String In {"2", "Plus", "3", "Plus", "4", "Enter", "Display"}
+                                 TusaBas(h.CustomKeyboard1, duzen.KeyDescriptors.Cast(Of Resco.Controls.Keyboard.KeyDescriptor)().First(Function(k) If(k.IsIrregularKey, k.KeyText, k.Text) = ad).Bounds)
+                             Next
+                             ekran = duzen.KeyDescriptors(0).Text
+                             kutu = h.textbox1.Text
+                         End Sub)
+        ' An operator first works out the pending one: 2 + 3 + 4 = 9.
+        Assert.AreEqual("9", ekran.Trim())
+        StringAssert.EndsWith("9; ", kutu)
     End Sub
 
     <Test>
     Public Sub KlavyeOdaktakiAlanaTurkceHarfRakamVeSimgeYazar()
-        KeyCode.Kullanici = AdminNo()
-        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
-        m.Show()
         Dim yazilan As String = Nothing, acikKaldi As Boolean = True
-        Try
-            ' The cheque-slip list opens the keyboard while its search box has the focus.
-            Cevapla(Sub() Tikla(m.SimpleButton10), adim:=Sub(f)
-                                                               Dim liste As frm_Bordro_Liste = CType(f, frm_Bordro_Liste)
-                                                               liste.txt_sAra.Focus()
-                                                               Dim klavye As InputKeyboard = InputKeyboard.InputPanelInstance
-                                                               Assert.IsTrue(liste.Controls.Contains(klavye) AndAlso klavye.Visible)
-                                                               TusaBas(klavye, New Rectangle(1, 89, 30, 31))    ' Shift: small letters
-                                                               TusaBas(klavye, New Rectangle(37, 48, 22, 31))   ' ş
-                                                               TusaBas(klavye, New Rectangle(145, 8, 22, 31))   ' ü
-                                                               TusaBas(klavye, New Rectangle(1, 129, 58, 31))   ' NumLock: digits
-                                                               TusaBas(klavye, New Rectangle(1, 8, 22, 31))     ' 1
-                                                               TusaBas(klavye, New Rectangle(101, 129, 39, 31)) ' @
-                                                               TusaBas(klavye, New Rectangle(181, 129, 58, 31)) ' Enter hides the keyboard
-                                                               yazilan = liste.txt_sAra.Text
-                                                               acikKaldi = klavye.Visible
-                                                           End Sub)
-        Finally
-            m.Close()
-        End Try
+        ' The cheque-slip list opens the keyboard while its search box has the focus.
+        AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() Tikla(m.SimpleButton10), adim:=Sub(f)
+                                                                                     Dim liste As frm_Bordro_Liste = CType(f, frm_Bordro_Liste)
+                                                                                     liste.txt_sAra.Focus()
+                                                                                     Dim klavye As InputKeyboard = InputKeyboard.InputPanelInstance
+                                                                                     Assert.IsTrue(liste.Controls.Contains(klavye) AndAlso klavye.Visible)
+                                                                                     TusaBas(klavye, New Rectangle(1, 89, 30, 31))    ' Shift: small letters
+                                                                                     TusaBas(klavye, New Rectangle(37, 48, 22, 31))   ' ş
+                                                                                     TusaBas(klavye, New Rectangle(145, 8, 22, 31))   ' ü
+                                                                                     TusaBas(klavye, New Rectangle(1, 129, 58, 31))   ' NumLock: digits
+                                                                                     TusaBas(klavye, New Rectangle(1, 8, 22, 31))     ' 1
+                                                                                     TusaBas(klavye, New Rectangle(101, 129, 39, 31)) ' @
+                                                                                     TusaBas(klavye, New Rectangle(181, 129, 58, 31)) ' Enter hides the keyboard
+                                                                                     yazilan = liste.txt_sAra.Text
+                                                                                     acikKaldi = klavye.Visible
+                                                                                 End Sub))
         Assert.AreEqual("şü1@", yazilan)
         Assert.IsFalse(acikKaldi)
     End Sub
