@@ -195,32 +195,23 @@ Class TdsWriter
                 If ticks >= 25920000 Then ticks = 0 : days += 1
                 B(8) : U32(days) : U32(ticks)
             Case ColKind.Text
-                If isNull Then
-                    If c.Size > 4000 Then U64(-1) Else U16(&HFFFF)
-                    Return
-                End If
-                Dim raw = Encoding.Unicode.GetBytes(CStr(v))
-                If c.Size > 4000 Then
-                    U64(raw.Length)
-                    If raw.Length > 0 Then U32(raw.Length) : Bytes(raw)
-                    U32(0)
-                Else
-                    U16(raw.Length) : Bytes(raw)
-                End If
+                VarBytes(If(isNull, Nothing, Encoding.Unicode.GetBytes(CStr(v))), c.Size > 4000)
             Case ColKind.Binary
-                If isNull Then
-                    If c.Size > 8000 Then U64(-1) Else U16(&HFFFF)
-                    Return
-                End If
-                Dim raw = CType(v, Byte())
-                If c.Size > 8000 Then
-                    U64(raw.Length)
-                    If raw.Length > 0 Then U32(raw.Length) : Bytes(raw)
-                    U32(0)
-                Else
-                    U16(raw.Length) : Bytes(raw)
-                End If
+                VarBytes(If(isNull, Nothing, CType(v, Byte())), c.Size > 8000)
         End Select
+    End Sub
+
+    ''' <summary>A variable-length value (Nothing is NULL): with a 2-byte length, or as PLP chunks for (max) columns.</summary>
+    Private Sub VarBytes(raw As Byte(), isMax As Boolean)
+        If raw Is Nothing Then
+            If isMax Then U64(-1) Else U16(&HFFFF)
+        ElseIf isMax Then
+            U64(raw.Length)
+            If raw.Length > 0 Then U32(raw.Length) : Bytes(raw)
+            U32(0)
+        Else
+            U16(raw.Length) : Bytes(raw)
+        End If
     End Sub
 End Class
 
