@@ -31,7 +31,7 @@ case "${1:-}" in
     set +e
     HOME=$home MONO_REGISTRY_PATH=$home/machine xvfb-run -a -s "-screen 0 1024x768x24" \
       mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" \
-      tests/bin/Debug/net48/GalroNex.Tests.dll --noresult --inprocess --labels=Before | tee /tmp/galronex-tests.log
+      tests/bin/Debug/net48/GalroNex.Tests.dll --noresult --inprocess --labels=Before "${@:2}" | tee /tmp/galronex-tests.log
     rc=${PIPESTATUS[0]}
     set -e
     awk '/Test Count:/ { gsub(",", ""); print $5 " passed, " $7 " failed" }' /tmp/galronex-tests.log

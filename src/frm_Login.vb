@@ -79,7 +79,7 @@ Public Class frm_Login
         sqlDatabase = txt_sDatabase.Text
 
         sConnection = "Data Source=" & sqlServer & ";Initial Catalog=" & sqlDatabase & ";Persist Security Info=False;User ID=" & sqlLoginName & " ;Password=" & sqlPassword & ";Current Language=Türkçe;Packet Size=4096;Application Name=BusinessMobile"
-        connection = "Provider=SQLOLEDB.1;Persist Security Info=True;User ID=" & sqlLoginName & ";Initial Catalog=" & sqlDatabase & ";Data Source=" & sqlServer & ";Password=" & sqlPassword & ";Current Language=Türkçe;Packet Size=4096;Application Name=BusinessMobile"
+        connection = sConnection
 
 
         For Each drow In ds_tbUsers.Tables(0).Rows

@@ -24,8 +24,6 @@ Public Class frm_tbStokIade
     ''' </summary>
     Public nFirmaID As Long = 0, nStokID As Long = 0, sFirmaKodu As String, sFirmaAciklama As String
 
-    Dim cmd As New OleDb.OleDbCommand
-    Dim con As New OleDb.OleDbConnection
     Dim dr As DataRow
     ''' <summary>
     ''' ds_tbStokIade stays Nothing until the first listing. The row handlers and the key handler

@@ -8,8 +8,9 @@ Imports System.Text.RegularExpressions
 ''' </summary>
 <SetUpFixture>
 Public Class TestDatabase
-    Public Const Name As String = "BUSINESS_TEST"
-    Public Shared ReadOnly Connection As String = "Data Source=(LOCAL);Initial Catalog=" & Name & ";Persist Security Info=False;User ID=sa ;Password=;Current Language=Türkçe;Packet Size=4096;Application Name=BusinessMobile"
+    ''' <summary>GALRONEX_TEST_DB and GALRONEX_TEST_SERVER let test runs side by side have a database and a stand-in of their own.</summary>
+    Public Shared ReadOnly Name As String = If(Environment.GetEnvironmentVariable("GALRONEX_TEST_DB"), "BUSINESS_TEST")
+    Public Shared ReadOnly Connection As String = "Data Source=" & If(Environment.GetEnvironmentVariable("GALRONEX_TEST_SERVER"), "(LOCAL)") & ";Initial Catalog=" & Name & ";Persist Security Info=False;User ID=sa ;Password=;Current Language=Türkçe;Packet Size=4096;Application Name=BusinessMobile"
 
     <OneTimeSetUp>
     Public Sub Create()
