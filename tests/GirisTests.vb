@@ -10,15 +10,6 @@ Public Class GirisTests
         TestDatabase.GirisKulturu()
     End Sub
 
-    Private Shared Function AdminNo() As Long
-        Return CLng(TestDatabase.Scalar("SELECT IND FROM APERSONEL WHERE PERSONELADI = 'Admin'"))
-    End Function
-
-    Private Shared Sub Tikla(ByVal dugme As Control)
-        ' As a mouse click does: PerformClick skips buttons that take no focus (AllowFocus = False).
-        Cagir(dugme, "OnClick", EventArgs.Empty)
-    End Sub
-
     ''' <summary>The login screen as its Load fills it, with the test database and Admin chosen.</summary>
     Private Shared Function GirisEkrani() As frm_Login
         Dim f As New frm_Login
@@ -82,18 +73,6 @@ Public Class GirisTests
         Dim f As frm_Login = GirisEkrani()
         BarTikla(f, "Klavye")
         Assert.IsTrue(f.Controls.Contains(InputKeyboard.InputPanelInstance) AndAlso InputKeyboard.bVisible)
-    End Sub
-
-    ''' <summary>frm_Main as login() opens it, for the given user, until the steps are done.</summary>
-    Private Shared Sub AnaMenude(ByVal kullanici As Long, ByVal adimlar As Action(Of frm_Main))
-        KeyCode.Kullanici = kullanici
-        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
-        m.Show()
-        Try
-            adimlar(m)
-        Finally
-            m.Close()
-        End Try
     End Sub
 
     <Test>

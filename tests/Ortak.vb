@@ -68,7 +68,12 @@ Public Module Ekran
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If f.Visible AndAlso f.Modal AndAlso Not onceki.Contains(f) AndAlso Not acilan.Contains(f) Then
                                        acilan.Add(f)
-                                       If adim IsNot Nothing Then adim(f)
+                                       If adim IsNot Nothing Then
+                                           ' Windows the step opens are answered by its own calls.
+                                           t.Stop()
+                                           adim(f)
+                                           t.Start()
+                                       End If
                                        f.DialogResult = sonuc
                                    End If
                                Next
@@ -103,6 +108,32 @@ Public Module Ekran
         Next
         Return bulunan
     End Function
+
+    Public Function AdminNo() As Long
+        Return CLng(TestDatabase.Scalar("SELECT IND FROM APERSONEL WHERE PERSONELADI = 'Admin'"))
+    End Function
+
+    Public Sub Tikla(ByVal dugme As Control)
+        ' As a mouse click does: PerformClick skips buttons that take no focus (AllowFocus = False).
+        Cagir(dugme, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>frm_Main as login() opens it, for the given user, until the steps are done.</summary>
+    Public Sub AnaMenude(ByVal kullanici As Long, ByVal adimlar As Action(Of frm_Main))
+        KeyCode.Kullanici = kullanici
+        Dim m As New frm_Main With {.sConnection = TestDatabase.Connection}
+        m.Show()
+        Try
+            adimlar(m)
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
+    ''' <summary>The retail menu as frm_Main's Perakende button opens it, for Admin, until the steps are done.</summary>
+    Public Sub PerakendeMenude(ByVal adimlar As Action(Of frm_Perakende))
+        AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() Tikla(m.SimpleButton9), adim:=Sub(f) adimlar(CType(f, frm_Perakende))))
+    End Sub
 
     ''' <summary>Calls a private routine of a form, where only a handler behind the licence check calls it.</summary>
     Public Sub Cagir(ByVal nesne As Object, ByVal ad As String, ByVal ParamArray args() As Object)
