@@ -46,11 +46,17 @@ Public Class GirisTests
         Assert.AreEqual("Admin", m.sKullanici)
         Assert.AreEqual(AdminNo(), CLng(KeyCode.Kullanici))
         StringAssert.Contains("Initial Catalog=" & TestDatabase.Name, KeyCode.sConnection)
+        ' The string that frm_Pos and the returns screen's firm list get opens the same database.
+        Using cn As New SqlClient.SqlConnection(KeyCode.connection)
+            cn.Open()
+            StringAssert.AreEqualIgnoringCase(TestDatabase.Name, cn.Database)
+        End Using
         Assert.AreEqual("Admin", Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\FENNOVEL\CONNECT").GetValue("sKullanici"))
 
         BarTikla(m, "Çıkış")
         Assert.IsNull(AcikAnaMenu())
         KeyCode.sConnection = TestDatabase.Connection
+        KeyCode.connection = TestDatabase.Connection
     End Sub
 
     <Test>

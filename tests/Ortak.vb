@@ -20,6 +20,7 @@ Public Class TestDatabase
         Run("master", "IF EXISTS (SELECT * FROM sysdatabases WHERE name = '" & Name & "') DROP DATABASE [" & Name & "]", "CREATE DATABASE [" & Name & "]")
         Run(Name, Regex.Split(script, "^\s*GO\s*$", RegexOptions.Multiline Or RegexOptions.IgnoreCase))
         KeyCode.sConnection = Connection
+        KeyCode.connection = Connection
     End Sub
 
     ''' <summary>The culture frm_Login's Load sets before the licence check: "." decimals, dd/MM/yyyy dates (NUnit gives each test its own).</summary>
