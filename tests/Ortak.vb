@@ -59,7 +59,7 @@ End Class
 Public Module Ekran
     ''' <summary>
     ''' Runs the action and closes every modal window it opens, once shown, with the given result
-    ''' (after the optional step on it); answers the windows in the order they opened.
+    ''' (after the optional step on it, unless the step closed it); answers the windows in the order they opened.
     ''' </summary>
     Public Function Cevapla(ByVal action As Action, Optional ByVal sonuc As DialogResult = DialogResult.Cancel, Optional ByVal adim As Action(Of Form) = Nothing) As List(Of Form)
         Dim acilan As New List(Of Form)
@@ -75,7 +75,7 @@ Public Module Ekran
                                            adim(f)
                                            t.Start()
                                        End If
-                                       f.DialogResult = sonuc
+                                       If f.DialogResult = DialogResult.None Then f.DialogResult = sonuc
                                    End If
                                Next
                            End Sub
