@@ -38,7 +38,7 @@ Public Class frm_Musteri_Liste_Bekleyen
             dinamikSorgu = dinamikSorgu & " AND ( tbMusteri.sSoyadi " & sorgu_kriter_string(ara, ara_kriter) & " )"
         ElseIf sec_konum.Text = "İstihbarat" Then
             dinamikSorgu = dinamikSorgu & " AND (( tbMusteri.sAciklama1 + ' ' + tbMusteri.sAciklama2 + ' ' + tbMusteri.sAciklama3 + ' ' + tbMusteri.sAciklama4 + '  ' + tbMusteri.sAciklama5) " & sorgu_kriter_string(ara, ara_kriter) & " )"
-        ElseIf sec_konum.Text = "EvAdresi" Then
+        ElseIf sec_konum.Text = "Adres" Then
             dinamikSorgu = dinamikSorgu & " AND (tbMusteri.sEvAdresi1 + ' ' + tbMusteri.sEvAdresi2 + ' ' + tbMusteri.sEvSemt + ' ' + tbMusteri.sEvPostaKodu + ' ' + tbMusteri.sEvIl  " & sorgu_kriter_string(ara, ara_kriter) & " )"
         ElseIf sec_konum.Text = "İşAdresi" Then
             dinamikSorgu = dinamikSorgu & " AND (tbMusteri.sIsAdresi1 + ' ' + tbMusteri.sIsAdresi2 + ' ' + tbMusteri.sIsSemt + ' ' + tbMusteri.sIsIl + ' ' + tbMusteri.sIsPostaKodu " & sorgu_kriter_string(ara, ara_kriter) & " )"
@@ -46,7 +46,7 @@ Public Class frm_Musteri_Liste_Bekleyen
             dinamikSorgu = dinamikSorgu & " AND ( tbMusteri.sEvTelefonu " & sorgu_kriter_string(ara, ara_kriter) & " )"
         ElseIf sec_konum.Text = "İşTelefonu" Then
             dinamikSorgu = dinamikSorgu & " AND ( tbMusteri.sIsTelefonu " & sorgu_kriter_string(ara, ara_kriter) & " )"
-        ElseIf sec_konum.Text = "Gsm" Then
+        ElseIf sec_konum.Text = "GSM" Then
             dinamikSorgu = dinamikSorgu & " AND ( tbMusteri.sGsm " & sorgu_kriter_string(ara, ara_kriter) & " )"
         ElseIf sec_konum.Text = "DoğumYeri" Then
             dinamikSorgu = dinamikSorgu & " AND ( tbMusteri.sDogumYeri " & sorgu_kriter_string(ara, ara_kriter) & " )"
@@ -277,6 +277,10 @@ Public Class frm_Musteri_Liste_Bekleyen
             kosul = " < '" & deger & "' "
         ElseIf (kriter = "Eşittir") Then
             kosul = " = '" & deger & "' "
+        ElseIf (kriter = "Aralık") Then
+            ' The text gives both ends of the range, "from-to"; one value alone is both ends.
+            Dim uclar() As String = Split(deger, "-", 2)
+            kosul = " BETWEEN '" & uclar(0) & "' AND '" & uclar(uclar.Length - 1) & "' "
         End If
 
         Return kosul
