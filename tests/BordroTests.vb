@@ -38,6 +38,14 @@ Public Class BordroTests
                              Cevapla(Sub() BarTikla(liste, "Yeni"), adim:=Sub(f)
                                                                             Dim bordro As frm_Bordro = CType(f, frm_Bordro)
                                                                             bordro.txt_sAciklama1.Text = "bordro testi"
+                                                                            ' "?" picks the firm in the firm list: sought by its code, then Tamam.
+                                                                            Cevapla(Sub() Tikla(bordro.btn_firma), adim:=Sub(c)
+                                                                                                                           Dim cari As frm_Cari_Liste = CType(c, frm_Cari_Liste)
+                                                                                                                           cari.txt_sAra.Text = "BRD-1"
+                                                                                                                           Tikla(cari.Button1)
+                                                                                                                           BarTikla(cari, "Tamam")
+                                                                                                                       End Sub)
+                                                                            firma = bordro.lbl_sFirmaAciklama.Text
                                                                             TutarEkle(bordro, "100", "50.25")
                                                                             Tikla(bordro.btn_kaydet)
                                                                         End Sub)
@@ -56,7 +64,9 @@ Public Class BordroTests
                              Tikla(liste.Button1)
                              suzulen = Satir(liste, "bordro testi")
                          End Sub)
+        Assert.AreEqual("Bordro Firması", firma)
         Assert.IsNotNull(yeni)
+        Assert.AreEqual("BRD-1", Trim(yeni("sFirmaKodu").ToString))
         Assert.AreEqual(150.25D, CDec(yeni("lTutar")))
         Assert.AreEqual(2, CInt(yeni("nKayit")))
         Assert.AreEqual(160D, CDec(duzeltilen("lTutar")))
