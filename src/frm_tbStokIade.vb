@@ -55,11 +55,13 @@ Public Class frm_tbStokIade
     End Sub
 
     Private Sub dataload_Depo()
-        ' Reads the depot list without locks. The same list feeds the depot editor in the grid.
+        ' Reads the depot list without locks. The same list feeds the depot editor in the grid;
+        ' the filter keeps a position of its own, so choosing a line's depot leaves it as it is.
         ds_depo = sorgu(sorgu_query("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                                     "SELECT     sDepo, sAciklama " & _
                                     "FROM         tbDepo " & _
                                     "ORDER BY sDepo"))
+        sec_depo.BindingContext = New BindingContext
         sec_depo.DataSource = ds_depo.Tables(0)
         sec_depo.DisplayMember = "sDepo"
         sec_depo.ValueMember = "sDepo"
@@ -1181,9 +1183,9 @@ Public Class frm_tbStokIade
                 bSayisal = False
             ElseIf dg.ActiveColumnIndex = 3 Then
                 lbl_info.Text = "Miktar:"
-                ' CLng rounds to a whole number with banker's rounding, so 2.5 shows as 2 and 3.5
-                ' as 4. Pressing Enter on this cell saves the shown value back to lMiktar.
-                txt_sAra.Text = CLng(dr("lMiktar"))
+                ' The whole quantity, a weighed one's fraction too. Pressing Enter on this cell
+                ' saves the shown value back to lMiktar.
+                txt_sAra.Text = dr("lMiktar")
                 txt_sAra.Enabled = True
                 btn_degistir.Enabled = True
                 sec_sKod.Visible = False

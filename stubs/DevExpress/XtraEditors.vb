@@ -171,9 +171,19 @@ Namespace DevExpress.XtraEditors
 
         Public Property EnterMoveNextControl As Boolean
 
+        ''' <summary>The edit value's place in the list, also where the value was set before the list was filled.</summary>
+        Public Shadows Property SelectedIndex As Integer
+            Get
+                Return If(MyBase.SelectedIndex >= 0, MyBase.SelectedIndex, Items.IndexOf(Text))
+            End Get
+            Set(value As Integer)
+                MyBase.SelectedIndex = value
+            End Set
+        End Property
+
         Public Property EditValue As Object
             Get
-                If SelectedIndex >= 0 Then Return SelectedItem
+                If MyBase.SelectedIndex >= 0 Then Return SelectedItem
                 Return If(Text = "", Nothing, Text)
             End Get
             Set(value As Object)
