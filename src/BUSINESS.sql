@@ -751,3 +751,14 @@ INSERT INTO [aEmirForms] ([Modul], [Form], [Aciklama], [DefaultYetki]) VALUES ('
 INSERT INTO [aPersonelYetki] ([PersonelNo], [Form], [Yetki])
 SELECT [APERSONEL].[IND], [aEmirForms].[Form], 1 FROM [APERSONEL], [aEmirForms] WHERE [APERSONEL].[PERSONELADI] = 'Admin'
 GO
+
+-- frm_Cari_Kart opens a new firm card on firm 0 (dataload(0)) and saves it under the code typed
+-- in: firm 0 holds a new card's starting values.
+SET IDENTITY_INSERT [tbFirma] ON
+INSERT INTO [tbFirma] ([nFirmaID], [sKodu], [sAciklama], [nOzelIskontosu], [nOzelIskontosu2], [nOzelIskontosu3], [nOzelIskontosu4],
+	[lKrediLimiti], [dteMutabakatTarihi], [nVadeGun], [sHitap], [sAdres1], [sAdres2], [sSemt], [sIl], [sUlke], [sPostaKodu],
+	[sVergiDairesi], [sVergiNo], [nHesapID], [sOzelNot], [sKullaniciAdi], [dteKayitTarihi], [sFiyatTipi], [sSaticiRumuzu],
+	[bAktif], [bSatisYapilamaz], [bTahsilatYapilamaz], [sDovizCinsi], [nEnlem], [nBoylam], [nZiyaret], [nPeriyod], [sDepo])
+VALUES (0, '', '', 0, 0, 0, 0, 0, '19000101', 0, '', '', '', '', '', '', '', '', '', 0, '', '', '19000101', '', '', 1, 0, 0, '', 0, 0, 0, 0, '')
+SET IDENTITY_INSERT [tbFirma] OFF
+GO

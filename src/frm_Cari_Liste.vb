@@ -16,13 +16,14 @@ Public Class frm_Cari_Liste
 #Region "Ara"
     ''' <summary>
     ''' Lists the firms whose code or name begins with the search text (all firms when it is
-    ''' empty) and focuses row nSatir.
+    ''' empty) and focuses row nSatir. Firm 0 is not listed: it holds a new card's starting
+    ''' values (frm_Cari_Kart's dataload(0)).
     ''' </summary>
     Private Sub ara(ByVal nSatir As Integer)
         dataset1 = sorgu("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                          "SELECT tbFirma.nFirmaID, tbFirma.sKodu, tbFirma.sAciklama, tbFirma.nHesapID " & _
                          "FROM tbFirma " & _
-                         "WHERE (tbFirma.sKodu LIKE @sAra + '%' OR tbFirma.sAciklama LIKE @sAra + '%') " & _
+                         "WHERE tbFirma.nFirmaID > 0 AND (tbFirma.sKodu LIKE @sAra + '%' OR tbFirma.sAciklama LIKE @sAra + '%') " & _
                          "ORDER BY tbFirma.sKodu", Trim(txt_sAra.Text))
         GridControl1.DataSource = dataset1.Tables(0)
         lbl_info.Text = "[Kayıt: " & dataset1.Tables(0).Rows.Count & "]"

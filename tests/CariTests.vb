@@ -48,4 +48,31 @@ Public Class CariTests
                             Assert.AreEqual({"CLST01"}, Kodlar(l).ToArray())
                         End Sub)
     End Sub
+
+    ''' <summary>Types into the card's editor beside the label, as a user types.</summary>
+    Private Shared Sub Yaz(ByVal kart As frm_Cari_Kart, ByVal etiket As String, ByVal metin As String)
+        Dim lbl As Control = kart.DetailView1.Controls.Cast(Of Control)().First(Function(c) TypeOf c Is Label AndAlso c.Text = etiket)
+        Dim kutu As Control = kart.DetailView1.Controls.Cast(Of Control)().First(Function(c) Not TypeOf c Is Label AndAlso c.Top >= lbl.Top AndAlso c.Top < lbl.Bottom)
+        kutu.Text = metin
+    End Sub
+
+    <Test>
+    Public Sub YeniFirmaKaydedilirVeListedeGorunur()
+        Dim liste As New List(Of String)
+        FirmaListesinde(Sub(l)
+                            Cevapla(Sub() BarTikla(l, "Y"), DialogResult.OK, Sub(f)
+                                                                                 Dim k As frm_Cari_Kart = CType(f, frm_Cari_Kart)
+                                                                                 Yaz(k, "Kodu:", " CYENI01 ")
+                                                                                 Yaz(k, "Açıklama:", "Cari Yeni Firma")
+                                                                                 Yaz(k, "Açıklama1:", "ilk not")
+                                                                                 BarTikla(k, "Tamam")
+                                                                             End Sub)
+                            liste = Kodlar(l)
+                        End Sub)
+        Assert.AreEqual({"CYENI01"}, liste.ToArray())
+        Dim id As Integer = CInt(TestDatabase.Scalar("SELECT nFirmaID FROM tbFirma WHERE sKodu = 'CYENI01' AND sAciklama = 'Cari Yeni Firma'"))
+        Assert.AreEqual("CYENI01", TestDatabase.Scalar("SELECT h.sKodu FROM tbHesapPlani h INNER JOIN tbFirma f ON f.nHesapID = h.nHesapID WHERE f.nFirmaID = " & id))
+        Assert.AreEqual(1, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirmaSinifi WHERE nFirmaID = " & id)))
+        Assert.AreEqual("ilk not", TestDatabase.Scalar("SELECT sAciklama1 FROM tbFirmaAciklamasi WHERE nFirmaID = " & id))
+    End Sub
 End Class
