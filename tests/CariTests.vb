@@ -10,14 +10,22 @@ Public Class CariTests
         TestDatabase.GirisKulturu()
     End Sub
 
-    ''' <summary>A firm with its card rows, as frm_Cari_Kart saves one; returns its nFirmaID.</summary>
+    ''' <summary>A firm as frm_Cari_Kart saves one (firm 0's starting values, its class and note rows); returns its nFirmaID.</summary>
     Private Shared Function Firma(ByVal kod As String, ByVal ad As String) As Integer
-        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbFirma (sKodu, sAciklama, nVadeGun, bAktif) VALUES ('" & kod & "', '" & ad & "', 0, 1)")
+        Const Kolonlar As String = "nOzelIskontosu, nOzelIskontosu2, nOzelIskontosu3, nOzelIskontosu4, lKrediLimiti, dteMutabakatTarihi, nVadeGun, sHitap, " &
+            "sAdres1, sAdres2, sSemt, sIl, sUlke, sPostaKodu, sVergiDairesi, sVergiNo, nHesapID, sOzelNot, sKullaniciAdi, dteKayitTarihi, sFiyatTipi, " &
+            "sSaticiRumuzu, bAktif, bSatisYapilamaz, bTahsilatYapilamaz, sDovizCinsi, nEnlem, nBoylam, nZiyaret, nPeriyod, sDepo"
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbFirma (sKodu, sAciklama, " & Kolonlar & ") SELECT '" & kod & "', '" & ad & "', " & Kolonlar & " FROM tbFirma WHERE nFirmaID = 0")
         Dim id As Integer = CInt(TestDatabase.Scalar("SELECT nFirmaID FROM tbFirma WHERE sKodu = '" & kod & "'"))
-        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbFirmaAciklamasi (nFirmaID, sAciklama1) VALUES (" & id & ", '')",
-                         "INSERT INTO tbFirmaSinifi (nFirmaID, sSinifKodu1) VALUES (" & id & ", '')")
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbFirmaAciklamasi (nFirmaID, sAciklama1, sAciklama2, sAciklama3, sAciklama4, sAciklama5) VALUES (" & id & ", '', '', '', '', '')",
+                         "INSERT INTO tbFirmaSinifi (nFirmaID, sSinifKodu1, sSinifKodu2, sSinifKodu3, sSinifKodu4, sSinifKodu5) VALUES (" & id & ", '', '', '', '', '')")
         Return id
     End Function
+
+    Private Shared Sub Hareket(ByVal id As Integer, ByVal tip As String, ByVal borc As Decimal, ByVal alacak As Decimal, ByVal valor As String)
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbFirmaHareketi (nFirmaID, sHareketTipi, lBorcTutar, lAlacakTutar, dteValorTarihi) VALUES (" & id & ", '" & tip & "', " &
+                         borc.ToString(Globalization.CultureInfo.InvariantCulture) & ", " & alacak.ToString(Globalization.CultureInfo.InvariantCulture) & ", '" & valor & "')")
+    End Sub
 
     Private Shared Function Kodlar(ByVal liste As frm_Cari_Liste) As List(Of String)
         Dim k As New List(Of String)
@@ -74,5 +82,50 @@ Public Class CariTests
         Assert.AreEqual("CYENI01", TestDatabase.Scalar("SELECT h.sKodu FROM tbHesapPlani h INNER JOIN tbFirma f ON f.nHesapID = h.nHesapID WHERE f.nFirmaID = " & id))
         Assert.AreEqual(1, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirmaSinifi WHERE nFirmaID = " & id)))
         Assert.AreEqual("ilk not", TestDatabase.Scalar("SELECT sAciklama1 FROM tbFirmaAciklamasi WHERE nFirmaID = " & id))
+    End Sub
+
+    ''' <summary>The firm list sought on the code, then its card opened with D; steps run on the card.</summary>
+    Private Shared Sub Kartinda(ByVal kod As String, ByVal adimlar As Action(Of frm_Cari_Kart), Optional ByVal sonra As Action(Of frm_Cari_Liste) = Nothing)
+        FirmaListesinde(Sub(l)
+                            l.txt_sAra.Text = kod
+                            Tikla(l.Button1)
+                            Cevapla(Sub() BarTikla(l, "D"), adim:=Sub(f) adimlar(CType(f, frm_Cari_Kart)))
+                            If sonra IsNot Nothing Then sonra(l)
+                        End Sub)
+    End Sub
+
+    <Test>
+    Public Sub FirmaKartiDuzeltilir()
+        Dim id As Integer = Firma("CDUZ01", "Cari Duzelt")
+        Dim ad As String = ""
+        Kartinda("CDUZ01", Sub(k)
+                               Assert.AreEqual(id, k.nFirmaID)
+                               Assert.IsFalse(k.colsKodu.Enabled)
+                               Yaz(k, "Açıklama:", "Cari Duzeltildi")
+                               Yaz(k, "Adres1:", "Yeni Sokak 1")
+                               Yaz(k, "Açıklama2:", "ikinci not")
+                               BarTikla(k, "Tamam")
+                           End Sub, Sub(l) ad = CStr(l.GridView1.GetDataRow(l.GridView1.FocusedRowHandle)("sAciklama")))
+        Assert.AreEqual("Cari Duzeltildi", ad)
+        Assert.AreEqual("Yeni Sokak 1", TestDatabase.Scalar("SELECT sAdres1 FROM tbFirma WHERE nFirmaID = " & id))
+        Assert.AreEqual("ikinci not", TestDatabase.Scalar("SELECT sAciklama2 FROM tbFirmaAciklamasi WHERE nFirmaID = " & id))
+    End Sub
+
+    <Test>
+    Public Sub HareketsizFirmaSilinirHareketliFirmaSilinmez()
+        Dim bos As Integer = Firma("CSIL01", "Cari Silinecek")
+        Dim dolu As Integer = Firma("CSIL02", "Cari Hareketli")
+        Hareket(dolu, "CSH", 10, 0, "20260101")
+        Dim cevaplar As New List(Of String)
+        For Each kod As String In {"CSIL01", "CSIL02"}
+            Kartinda(kod, Sub(k) cevaplar.AddRange(Cevapla(Sub() BarTikla(k, "Sil"), DialogResult.Yes).Select(Function(f) Metin(f))))
+        Next
+        ' Each asks first (Evet answers it), then tells.
+        Assert.AreEqual(4, cevaplar.Count)
+        StringAssert.Contains("Kayıt Başarıyla Silindi", cevaplar(1))
+        StringAssert.Contains("Hareket Görmüş Kaydı Silemezsiniz", cevaplar(3))
+        Assert.AreEqual(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirma WHERE nFirmaID = " & bos)))
+        Assert.AreEqual(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirmaAciklamasi WHERE nFirmaID = " & bos)))
+        Assert.AreEqual(1, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirma WHERE nFirmaID = " & dolu)))
     End Sub
 End Class
