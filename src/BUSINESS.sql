@@ -762,3 +762,8 @@ INSERT INTO [tbFirma] ([nFirmaID], [sKodu], [sAciklama], [nOzelIskontosu], [nOze
 VALUES (0, '', '', 0, 0, 0, 0, 0, '19000101', 0, '', '', '', '', '', '', '', '', '', 0, '', '', '19000101', '', '', 1, 0, 0, '', 0, 0, 0, 0, '')
 SET IDENTITY_INSERT [tbFirma] OFF
 GO
+
+-- frm_Cari_Iletisim shows a firm's people and its phone numbers and addresses.
+ALTER TABLE [tbFirmaYetkilisi] ADD [sAdi] varchar(30) NULL, [sSoyadi] varchar(30) NULL, [sGorevi] varchar(30) NULL
+ALTER TABLE [tbFirmaIletisimi] ADD [sIletisimAraci] varchar(20) NULL, [sAdresNumara] varchar(100) NULL
+GO

@@ -128,4 +128,52 @@ Public Class CariTests
         Assert.AreEqual(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirmaAciklamasi WHERE nFirmaID = " & bos)))
         Assert.AreEqual(1, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirma WHERE nFirmaID = " & dolu)))
     End Sub
+
+    ''' <summary>The values a grid shows, row by row, in the given columns.</summary>
+    Private Shared Function Satirlar(ByVal v As DevExpress.XtraGrid.Views.Grid.GridView, ByVal ParamArray kolonlar() As String) As String
+        Dim sonuc As New List(Of String)
+        For i As Integer = 0 To v.RowCount - 1
+            Dim r As DataRow = v.GetDataRow(i)
+            sonuc.Add(String.Join("/", kolonlar.Select(Function(k) If(TypeOf r(k) Is Decimal, CDec(r(k)).ToString("0.##", Globalization.CultureInfo.InvariantCulture), CStr(r(k)).Trim()))))
+        Next
+        Return String.Join(" ", sonuc)
+    End Function
+
+    <Test>
+    Public Sub BelgeListesindenBakiyeHareketlerVeIletisimGorulur()
+        Dim id As Integer = Firma("CBHI01", "CariBHI Firma")
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbHareketTipi (sHareketTipi, sAciklama) VALUES ('CBH1', 'Cari fatura'), ('CBH2', 'Cari tahsilat')",
+                         "INSERT INTO tbFirmaYetkilisi (nFirmaID, sAdi, sSoyadi, sGorevi) VALUES (" & id & ", 'Ayse', 'Cari', 'Muhasebe')",
+                         "INSERT INTO tbFirmaIletisimi (nFirmaID, sIletisimAraci, sAdresNumara) VALUES (" & id & ", 'Telefon', '0212 555 00 01')",
+                         "INSERT INTO tbStokFisiMaster (sFisTipi, nGirisCikis, nFirmaID, dteFisTarihi, lFisNo, lNetTutar, sHareketTipi) VALUES ('FA ', 1, " & id & ", '" & Date.Today.ToString("yyyyMMdd") & "', 9140001, 10, 'CBH1')",
+                         "INSERT INTO tbStokFisiAciklamasi (nStokFisiID, sAciklama1) SELECT nStokFisiID, '' FROM tbStokFisiMaster WHERE nFirmaID = " & id)
+        Hareket(id, "CBH1", 100, 0, "20260110")
+        Hareket(id, "CBH1", 300, 0, "20260120")
+        Hareket(id, "CBH2", 0, 150, "20260115")
+        KeyCode.sMagaza = ""
+        Dim bakiye, vade, hareketler, yetkililer, iletisim As String
+        ' Purchase invoices (main menu), the firm's document sought by its name, then its B, H and I items.
+        AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() Tikla(m.SimpleButton3), adim:=Sub(f)
+                Dim liste As frm_Fatura_Liste = CType(f, frm_Fatura_Liste)
+                liste.txt_sAra.Text = "CariBHI"
+                Tikla(liste.SimpleButton1)
+                Assert.AreEqual(1, liste.GridView1.RowCount)
+                Cevapla(Sub() BarTikla(liste, "B"), adim:=Sub(b)
+                    Dim fb As frm_Cari_Bakiye = CType(b, frm_Cari_Bakiye)
+                    bakiye = Satirlar(fb.GridView1, "sHareketTipi", "sAciklama", "lBorc", "lAlacak", "lBakiye")
+                    vade = String.Join(" ", {fb.lbl_bVade.Text, fb.lbl_aVade.Text, fb.lbl_OrtGun.Text, fb.lbl_Valor.Text, fb.lbl_sKodu.Text})
+                End Sub)
+                Cevapla(Sub() BarTikla(liste, "H"), adim:=Sub(h) hareketler = Satirlar(CType(h, frm_Cari_Hareketleri).GridView1, "sHareketTipi", "lBorcTutar", "lAlacakTutar"))
+                Cevapla(Sub() BarTikla(liste, "I"), adim:=Sub(i)
+                    yetkililer = Satirlar(CType(i, frm_Cari_Iletisim).GridView1, "sAdi", "sSoyadi", "sGorevi")
+                    iletisim = Satirlar(CType(i, frm_Cari_Iletisim).GridView2, "sIletisimAraci", "sAdresNumara")
+                End Sub)
+            End Sub))
+        Assert.AreEqual("CBH1/Cari fatura/400/0/400 CBH2/Cari tahsilat/0/150/-150", bakiye)
+        ' Debits due on average 8 days after the first value date (100 on day 0, 300 on day 10), credits on day 5.
+        StringAssert.IsMatch("^18/01/2026\S* .*15/01/2026\S* .*-3 0 CBHI01$", vade)
+        Assert.AreEqual("CBH1/100/0 CBH2/0/150 CBH1/300/0", hareketler)
+        Assert.AreEqual("Ayse/Cari/Muhasebe", yetkililer)
+        Assert.AreEqual("Telefon/0212 555 00 01", iletisim)
+    End Sub
 End Class
