@@ -176,4 +176,53 @@ Public Class CariTests
         Assert.AreEqual("Ayse/Cari/Muhasebe", yetkililer)
         Assert.AreEqual("Telefon/0212 555 00 01", iletisim)
     End Sub
+
+    <Test>
+    Public Sub IadeEkraniFirmayiListedenSecer()
+        Dim id As Integer = Firma("CSEC01", "Cari Secilen")
+        Firma("CSEC02", "Cari Secilmeyen")
+        KeyCode.connection = TestDatabase.Connection
+        Dim iade As frm_tbStokIade = Nothing
+        ' Retail menu -> İadeler -> "?" beside the firm box: the list as a picker.
+        PerakendeMenude(Sub(p) Cevapla(Sub() Tikla(p.btn_Iadeler), adim:=Sub(f)
+                iade = CType(f, frm_tbStokIade)
+                Cevapla(Sub() Tikla(iade.Button1), DialogResult.OK, Sub(g)
+                    Dim l As frm_Cari_Liste = CType(g, frm_Cari_Liste)
+                    Assert.IsTrue(l.islemstatus)
+                    l.txt_sAra.Text = "CSEC"
+                    Tikla(l.Button1)
+                    l.GridView1.FocusedRowHandle = 0
+                    BarTikla(l, "Tamam")
+                    Assert.AreEqual(DialogResult.OK, l.DialogResult)
+                End Sub)
+            End Sub))
+        Assert.AreEqual(id, iade.nFirmaID)
+        Assert.AreEqual("CSEC01", iade.txt_musterino.Text)
+        Assert.AreEqual("Cari Secilen", iade.sFirmaAciklama)
+    End Sub
+
+    <Test>
+    Public Sub YeniKartKullanilmisKoduKaydetmezVazgecKapatirKlavyeAcar()
+        Firma("CKUL01", "Cari Kullanilan")
+        Dim mesajlar As New List(Of String)
+        Dim acik As Boolean
+        FirmaListesinde(Sub(l) Cevapla(Sub() BarTikla(l, "Y"), adim:=Sub(f)
+                Dim k As frm_Cari_Kart = CType(f, frm_Cari_Kart)
+                BarTikla(k, "Klavye")
+                Assert.IsTrue(k.Controls.Contains(InputKeyboard.InputPanelInstance) AndAlso InputKeyboard.bVisible)
+                Yaz(k, "Kodu:", "CKUL01")
+                Yaz(k, "Açıklama:", "Cari Ikinci")
+                mesajlar.AddRange(Cevapla(Sub() BarTikla(k, "Tamam")).Select(Function(m) Metin(m)))
+                ' The card stays open with what was typed; Vazgeç closes it.
+                acik = k.Visible
+                Yaz(k, "Kodu:", "CKUL02")
+                BarTikla(k, "Vazgeç")
+                Assert.IsFalse(k.Visible)
+            End Sub))
+        Assert.AreEqual(1, mesajlar.Count)
+        StringAssert.Contains("Kaydı Daha Önce Kullanılmış", mesajlar(0))
+        Assert.IsTrue(acik)
+        Assert.AreEqual(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirma WHERE sAciklama = 'Cari Ikinci' OR sKodu = 'CKUL02'")))
+        Assert.AreEqual(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbHesapPlani WHERE sKodu IN ('CKUL01', 'CKUL02')")))
+    End Sub
 End Class
