@@ -97,10 +97,17 @@ Public Class CariTests
     <Test>
     Public Sub FirmaKartiDuzeltilir()
         Dim id As Integer = Firma("CDUZ01", "Cari Duzelt")
+        ' With its ledger account, and without the note row (Load makes a blank one for the save to fill).
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbHesapPlani (sKodu, sAciklama) VALUES ('320.CDUZ01', 'Cari Duzelt')",
+                         "UPDATE tbFirma SET nHesapID = (SELECT nHesapID FROM tbHesapPlani WHERE sKodu = '320.CDUZ01') WHERE nFirmaID = " & id,
+                         "DELETE FROM tbFirmaAciklamasi WHERE nFirmaID = " & id)
         Dim ad As String = ""
         Kartinda("CDUZ01", Sub(k)
                                Assert.AreEqual(id, k.nFirmaID)
                                Assert.IsFalse(k.colsKodu.Enabled)
+                               Dim satir As DataRow = CType(k.DetailView1.DataSource, DataTable).Rows(0)
+                               Assert.AreEqual("Cari Duzelt", satir("sAciklama"))
+                               Assert.AreEqual("320.CDUZ01", satir("sMuhasebeKodu"))
                                Yaz(k, "Açıklama:", "Cari Duzeltildi")
                                Yaz(k, "Adres1:", "Yeni Sokak 1")
                                Yaz(k, "Açıklama2:", "ikinci not")
@@ -109,6 +116,7 @@ Public Class CariTests
         Assert.AreEqual("Cari Duzeltildi", ad)
         Assert.AreEqual("Yeni Sokak 1", TestDatabase.Scalar("SELECT sAdres1 FROM tbFirma WHERE nFirmaID = " & id))
         Assert.AreEqual("ikinci not", TestDatabase.Scalar("SELECT sAciklama2 FROM tbFirmaAciklamasi WHERE nFirmaID = " & id))
+        Assert.AreEqual(1, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirmaAciklamasi WHERE nFirmaID = " & id)))
     End Sub
 
     <Test>
