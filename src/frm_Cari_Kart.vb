@@ -727,7 +727,8 @@ Public Class frm_Cari_Kart
         dataload_tbSatici()
 
         ' A new card gets an editable code and no delete button, since nothing is stored yet. An
-        ' existing card keeps its code fixed, matching the UPDATE that never writes sKodu.
+        ' existing card keeps its code fixed, matching the UPDATE that never writes sKodu. A new card
+        ' starts from firm 0's values, which the save stores under the code typed in.
         If yeni = True Then
             colsKodu.Enabled = True
             dataload(0)

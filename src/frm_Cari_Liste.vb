@@ -11,7 +11,7 @@ Public Class frm_Cari_Liste
     Public nDonemNo As Integer
     Public sKullanici As String = ""
     Public islemstatus As Boolean = False
-    Public dataset1 As DataSet
+    Dim dataset1 As DataSet
 
 #Region "Ara"
     ''' <summary>
