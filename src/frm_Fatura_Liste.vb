@@ -139,8 +139,9 @@ Public Class frm_Fatura_Liste
         sDepo = Replace(sDepo, "'", "''")
         ' The salesperson is kept on detail lines, so a document matches when any of its lines has
         ' that salesperson. The subquery repeats the type, direction and number range, and its
-        ' date range applies to the lines' dteKayitTarihi.
-        If Trim(sSaticiRumuzu) <> "" Then kriter &= " And tbStokFisiMaster.nStokFisiID IN  (SELECT DISTINCT nStokFisiID FROM         tbStokFisiDetayi WHERE     (sSaticiRumuzu IN ('" & sSaticiRumuzu & "')) and (dteKayitTarihi between '" & dteFisTarihi1 & "' and '" & dteFisTarihi2 & "') and (sFisTipi ='" & sFisTipi & "') and (nGirisCikis =" & nGirisCikis & ") and (lFisNo between '" & lFisNo1 & "' and '" & lFisNo2 & "') )"
+        ' date range applies to the lines' dteFisTarihi, as the warehouse's does (the moment of
+        ' recording, dteKayitTarihi, missed documents recorded after their own date).
+        If Trim(sSaticiRumuzu) <> "" Then kriter &= " And tbStokFisiMaster.nStokFisiID IN  (SELECT DISTINCT nStokFisiID FROM         tbStokFisiDetayi WHERE     (sSaticiRumuzu IN ('" & sSaticiRumuzu & "')) and (dteFisTarihi between '" & dteFisTarihi1 & "' and '" & dteFisTarihi2 & "') and (sFisTipi ='" & sFisTipi & "') and (nGirisCikis =" & nGirisCikis & ") and (lFisNo between '" & lFisNo1 & "' and '" & lFisNo2 & "') )"
         If Trim(sDepo) <> "" Then
             ' The warehouse is matched the same way, on detail lines and their dteFisTarihi. A
             ' document whose lines use several warehouses therefore appears under each of them.
