@@ -751,3 +751,13 @@ INSERT INTO [aEmirForms] ([Modul], [Form], [Aciklama], [DefaultYetki]) VALUES ('
 INSERT INTO [aPersonelYetki] ([PersonelNo], [Form], [Yetki])
 SELECT [APERSONEL].[IND], [aEmirForms].[Form], 1 FROM [APERSONEL], [aEmirForms] WHERE [APERSONEL].[PERSONELADI] = 'Admin'
 GO
+
+-- The movement types frm_Fatura gives the documents it saves (its type code without the blank):
+-- frm_Fatura_Liste lists only documents whose sHareketTipi is in tbHareketTipi.
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('FA', 'Alış Faturası')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('FS', 'Satış Faturası')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('IA', 'Alış İrsaliyesi')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('IS', 'Satış İrsaliyesi')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('DG', 'Dahili Giriş')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('DC', 'Dahili Çıkış')
+GO

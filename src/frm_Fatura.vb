@@ -106,16 +106,20 @@ Public Class frm_Fatura
         frm.sFiyatA = sFiyatA
         frm.sFiyatM = sFiyatM
         frm.sAltFiyatTipi = sAltFiyatTipi
+        Dim yeni As Boolean = False
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             For Each drRow As DataRow In frm.dataset1.Tables(0).Rows
                 If sorgu_sayi(drRow("lMiktar"), 0) <> 0 Then
                     satir_ekle_stok(drRow("nStokID"), drRow("sKodu").ToString, drRow("sAciklama").ToString, drRow("lMiktar"))
                 End If
             Next
+            ' The list's Yeni opens it again for the next stocks.
+            yeni = frm.yeni
         End If
         frm.Close()
         frm.Dispose()
         frm = Nothing
+        If yeni Then satir_ekle()
         GridControl1.Focus()
     End Sub
 
