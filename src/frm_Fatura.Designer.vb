@@ -75,7 +75,7 @@ Partial Class frm_Fatura
         Me.txt_lFisNo.EnterMoveNextControl = True
         Me.txt_lFisNo.Location = New System.Drawing.Point(122, 21)
         Me.txt_lFisNo.Name = "txt_lFisNo"
-        Me.txt_lFisNo.Size = New System.Drawing.Size(114, 20)
+        Me.txt_lFisNo.Size = New System.Drawing.Size(110, 20)
         Me.txt_lFisNo.TabIndex = 2
         '
         'txt_sAciklama1
@@ -84,7 +84,7 @@ Partial Class frm_Fatura
         Me.txt_sAciklama1.Location = New System.Drawing.Point(4, 43)
         Me.txt_sAciklama1.Name = "txt_sAciklama1"
         Me.txt_sAciklama1.Properties.MaxLength = 60
-        Me.txt_sAciklama1.Size = New System.Drawing.Size(232, 20)
+        Me.txt_sAciklama1.Size = New System.Drawing.Size(228, 20)
         Me.txt_sAciklama1.TabIndex = 3
         '
         'PanelControl1
