@@ -767,3 +767,13 @@ GO
 ALTER TABLE [tbFirmaYetkilisi] ADD [sAdi] varchar(30) NULL, [sSoyadi] varchar(30) NULL, [sGorevi] varchar(30) NULL
 ALTER TABLE [tbFirmaIletisimi] ADD [sIletisimAraci] varchar(20) NULL, [sAdresNumara] varchar(100) NULL
 GO
+
+-- The movement types frm_Fatura gives the documents it saves (its type code without the blank):
+-- frm_Fatura_Liste lists only documents whose sHareketTipi is in tbHareketTipi.
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('FA', 'Alış Faturası')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('FS', 'Satış Faturası')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('IA', 'Alış İrsaliyesi')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('IS', 'Satış İrsaliyesi')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('DG', 'Dahili Giriş')
+INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('DC', 'Dahili Çıkış')
+GO
