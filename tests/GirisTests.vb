@@ -57,6 +57,8 @@ Public Class GirisTests
         Assert.IsNull(AcikAnaMenu())
         KeyCode.sConnection = TestDatabase.Connection
         KeyCode.connection = TestDatabase.Connection
+        KeyCode.sMagaza = ""
+        KeyCode.sDepo = ""
     End Sub
 
     <Test>
