@@ -10,7 +10,7 @@ Public Class StokFiyatYazdirTests
         TestDatabase.GirisKulturu()
     End Sub
 
-    ''' <summary>A model FY23 with two items, a supplier, a depot and a return line for the first item.</summary>
+    ''' <summary>Models FY23 (unpriced) and FY23B (its two items priced 10 and 11), each with two items; a supplier, a depot and a return line for an item of each.</summary>
     <OneTimeSetUp>
     Public Sub Veriler()
         TestDatabase.Run(TestDatabase.Name,
@@ -20,8 +20,11 @@ Public Class StokFiyatYazdirTests
             "INSERT INTO tbFiyatTipi (sFiyatTipi, sAciklama, nAST) VALUES ('FY23S', 'Satış FY23', 1)",
             "INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden) VALUES ('FY23-36', 'FY23', 'Gömlek FY23', 'FY23R', '36')",
             "INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden) VALUES ('FY23-38', 'FY23', 'Gömlek FY23', 'FY23R', '38')",
+            "INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden) VALUES ('FY23B-1', 'FY23B', 'Etek FY23', 'FY23R', '1')",
+            "INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden) VALUES ('FY23B-2', 'FY23B', 'Etek FY23', 'FY23R', '2')",
             "INSERT INTO tbStokIade (nFirmaID, nStokID, sDepo, lMiktar, sAciklama, bIadeEdildi, dteKayitTarihi) " &
-            "SELECT f.nFirmaID, s.nStokID, 'FY23D', 1, '', 0, GETDATE() FROM tbFirma f, tbStok s WHERE f.sKodu = 'FY23F' AND s.sKodu = 'FY23-36'")
+            "SELECT f.nFirmaID, s.nStokID, 'FY23D', 1, '', 0, GETDATE() FROM tbFirma f, tbStok s WHERE f.sKodu = 'FY23F' AND s.sKodu IN ('FY23-36', 'FY23B-1')",
+            "INSERT INTO tbStokFiyati SELECT nStokID, 'FY23S', CASE sKodu WHEN 'FY23B-1' THEN 10 ELSE 11 END, GETDATE(), '', GETDATE() FROM tbStok WHERE sModel = 'FY23B'")
     End Sub
 
     ''' <summary>The retail menu for Admin, with the price types login reads from the user's APERSONEL row.</summary>
@@ -32,38 +35,109 @@ Public Class StokFiyatYazdirTests
                              End Sub)
     End Sub
 
-    ''' <summary>How many items of FY23 have a FY23S price, and the highest.</summary>
-    Private Shared Function Fiyatlar() As String
-        Dim kosul As String = " FROM tbStokFiyati f, tbStok s WHERE f.nStokID = s.nStokID AND s.sModel = 'FY23' AND f.sFiyatTipi = 'FY23S'"
+    ''' <summary>How many items of the model have a FY23S price, and the highest.</summary>
+    Private Shared Function Fiyatlar(ByVal sModel As String) As String
+        Dim kosul As String = " FROM tbStokFiyati f, tbStok s WHERE f.nStokID = s.nStokID AND s.sModel = '" & sModel & "' AND f.sFiyatTipi = 'FY23S'"
         Return TestDatabase.Scalar("SELECT COUNT(*)" & kosul).ToString & " " & CDec(TestDatabase.Scalar("SELECT ISNULL(MAX(lFiyat), 0)" & kosul)).ToString("0.##")
     End Function
 
-    ''' <summary>Iadeler, Listele, the line of FY23-36, F: the price box sets, changes and deletes the price type's price for the model.</summary>
-    <Test>
-    Public Sub FiyatKutusuFiyatiKoyarDegistirirVeSiler()
-        Dim goruldu As New List(Of String)
+    ''' <summary>Iadeler, Listele on the depot FY23D, the return line of the stock, F: the steps run on the pricing screen, on the first FY23S row.</summary>
+    Private Shared Sub Fiyatlandirda(ByVal sKodu As String, ByVal adim As Action(Of frm_Stok_Fiyatlandir))
         Perakendede(Sub(p) Cevapla(Sub() Tikla(p.btn_Iadeler), adim:=
             Sub(f)
                 Dim iade As frm_tbStokIade = CType(f, frm_tbStokIade)
                 iade.sec_depo.SelectedValue = "FY23D"
                 Tikla(iade.Button2)
                 Dim satirlar As DataTable = CType(iade.dg.DataSource, DataTable)
-                iade.dg.ActiveRowIndex = satirlar.Rows.IndexOf(satirlar.Select("sKodu = 'FY23-36'")(0))
+                iade.dg.ActiveRowIndex = satirlar.Rows.IndexOf(satirlar.Select("sKodu = '" & sKodu & "'")(0))
                 Cevapla(Sub() BarTikla(iade, "F"), adim:=
                     Sub(g)
                         Dim fiyat As frm_Stok_Fiyatlandir = CType(g, frm_Stok_Fiyatlandir)
-                        For i As Integer = 0 To fiyat.GridView2.RowCount - 1
+                        For i As Integer = fiyat.GridView2.RowCount - 1 To 0 Step -1
                             If fiyat.GridView2.GetDataRow(i)("sFiyatTipi") = "FY23S" Then fiyat.GridView2.FocusedRowHandle = i
                         Next
-                        goruldu.Add(fiyat.lbl_sFiyatTipi.Text & " " & fiyat.txt_lFiyat1.Text)
-                        For Each deger As String In {"12*5", "15", "0"}
-                            fiyat.txt_lFiyat1.Text = deger
-                            Tikla(fiyat.btn_degistir)
-                            goruldu.Add(Fiyatlar() & " / " & fiyat.txt_lFiyat1.Text)
-                        Next
+                        adim(fiyat)
                     End Sub)
             End Sub))
+    End Sub
+
+    ''' <summary>The price box sets, changes and deletes the price type's price on every item of the model.</summary>
+    <Test>
+    Public Sub FiyatKutusuFiyatiKoyarDegistirirVeSiler()
+        Dim goruldu As New List(Of String)
+        Fiyatlandirda("FY23-36", Sub(fiyat)
+                                     goruldu.Add(fiyat.lbl_sFiyatTipi.Text & " " & fiyat.txt_lFiyat1.Text)
+                                     For Each deger As String In {"12*5", "15", "0"}
+                                         fiyat.txt_lFiyat1.Text = deger
+                                         Tikla(fiyat.btn_degistir)
+                                         goruldu.Add(Fiyatlar("FY23") & " / " & fiyat.txt_lFiyat1.Text)
+                                     Next
+                                 End Sub)
         Assert.AreEqual({"Satış FY23: 0.00", "2 12.5 / 12.50", "2 15 / 15.00", "0 0 / 0.00"}, goruldu.ToArray())
+    End Sub
+
+    ''' <summary>A text that is no number is refused; items priced apart show the type twice, and a new price leaves them as they are.</summary>
+    <Test>
+    Public Sub SayiOlmayanReddedilirAyriFiyatlarDegismez()
+        Dim goruldu As New List(Of String)
+        Fiyatlandirda("FY23B-1", Sub(fiyat)
+                                      goruldu.Add(CType(fiyat.dg.DataSource, DataTable).Select("sFiyatTipi = 'FY23S'").Length.ToString)
+                                      fiyat.txt_lFiyat1.Text = "on"
+                                      Dim acilan = Cevapla(Sub() Tikla(fiyat.btn_degistir))
+                                      goruldu.Add(Metin(acilan(0)))
+                                      fiyat.txt_lFiyat1.Text = "20"
+                                      Tikla(fiyat.btn_degistir)
+                                      goruldu.Add(Fiyatlar("FY23B"))
+                                  End Sub)
+        Assert.AreEqual("2", goruldu(0))
+        StringAssert.Contains("Lütfen Sayısal Veri Giriniz", goruldu(1))
+        Assert.AreEqual("2 11", goruldu(2))
+    End Sub
+
+    ''' <summary>Clicks the button of a grid cell, at its right end, as the mouse does.</summary>
+    Private Shared Sub HucreDugmesi(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal satir As Integer, ByVal baslik As String)
+        Dim dgv As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
+        Dim kolon As DataGridViewColumn = dgv.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.HeaderText = baslik)
+        dgv.CurrentCell = dgv(kolon.Index, satir)
+        Cagir(dgv, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(kolon.Index, satir, kolon.Width - 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+    End Sub
+
+    <Test>
+    Public Sub YazdirmaAyariEklenirVeSilinir()
+        Dim goruldu As New List(Of String)
+        Perakendede(Sub(p)
+                        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbStokYazdir (nStokID, sPrinter, sFile, dteKayitTarihi, sKullaniciAdi, dteSonUpdateTarihi, sSonKullaniciAdi) SELECT nStokID, '', '', GETDATE(), '', GETDATE(), '' FROM tbStok WHERE sKodu = 'FY23-38'")
+                        Dim liste As New frm_PerakendeSatis_Liste With {.nFirmaNo = p.nFirmano, .nDonemNo = p.nDonemno, .sConnection = p.sConnection}
+                        Cevapla(Sub() liste.ShowDialog(), adim:=
+                            Sub(l)
+                                Cevapla(Sub() BarTikla(l, "Y"), adim:=
+                                    Sub(g)
+                                        Dim y As frm_StokYazdir = CType(g, frm_StokYazdir)
+                                        Dim satir As Integer = y.GridView1.RowCount - 1
+                                        goruldu.Add(CStr(y.GridView1.GetDataRow(satir)("sKodu")))
+                                        Dim dosya As String = IO.Path.Combine(IO.Path.GetTempPath(), "Perakende_satis_FY23.fr3")
+                                        IO.File.WriteAllText(dosya, "")
+                                        Dim acilan = Cevapla(Sub() HucreDugmesi(y.GridControl1, satir, "Format"), DialogResult.OK, Sub(d)
+                                            d.Controls.OfType(Of ComboBox)().Single(Function(c) c.Text.EndsWith(".fr3")).Text = dosya
+                                            Tikla(d.Controls.OfType(Of Button)().Single(Function(c) c.Text = "Open"))
+                                        End Sub)
+                                        goruldu.Add(CStr(TestDatabase.Scalar("SELECT MAX(sFile) FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sKodu = 'FY23-38'")))
+                                        Cevapla(Sub() HucreDugmesi(y.GridControl1, satir, "Printer"), DialogResult.OK, Sub(d)
+                                            For Each c As Control In d.Controls
+                                                goruldu.Add(c.GetType().Name & ":" & c.Text)
+                                                For Each c2 As Control In c.Controls
+                                                    goruldu.Add("  " & c2.GetType().Name & ":" & c2.Text)
+                                                Next
+                                            Next
+                                        End Sub)
+                                        goruldu.Add(CStr(TestDatabase.Scalar("SELECT MAX(sPrinter) FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sKodu = 'FY23-38'")))
+                                        acilan = Cevapla(Sub() BarTikla(y, "Sil"), DialogResult.Yes)
+                                        goruldu.Add(Metin(acilan(0)))
+                                        goruldu.Add(TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sKodu = 'FY23-38'").ToString)
+                                    End Sub)
+                            End Sub)
+                    End Sub)
+        Assert.Fail(String.Join(" | ", goruldu))
     End Sub
 
 End Class
