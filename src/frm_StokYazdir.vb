@@ -185,8 +185,6 @@ Public Class frm_StokYazdir
                 If drRow("lMiktar") <> 0 And KeyCode.sorgula_nSayi("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                 "Select ISNULL(count(nStokID),0) from tbStokYazdir Where nStokID = " & drRow("nStokID") & "") = 0 Then
 
-                    drRow = frm.GridView1.GetDataRow(frm.GridView1.FocusedRowHandle)
-
                     drDr = dataset1.Tables(0).NewRow
                     drDr("nStokID") = drRow("nStokID")
                     drDr("sKodu") = drRow("sKodu")

@@ -102,42 +102,67 @@ Public Class StokFiyatYazdirTests
         Cagir(dgv, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(kolon.Index, satir, kolon.Width - 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
     End Sub
 
-    <Test>
-    Public Sub YazdirmaAyariEklenirVeSilinir()
-        Dim goruldu As New List(Of String)
+    ''' <summary>The print settings screen as the receipts list (opened as the retail menu's Satış opens it) opens it with its Y item.</summary>
+    Private Shared Sub StokYazdirda(ByVal adim As Action(Of frm_StokYazdir))
         Perakendede(Sub(p)
-                        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbStokYazdir (nStokID, sPrinter, sFile, dteKayitTarihi, sKullaniciAdi, dteSonUpdateTarihi, sSonKullaniciAdi) SELECT nStokID, '', '', GETDATE(), '', GETDATE(), '' FROM tbStok WHERE sKodu = 'FY23-38'")
                         Dim liste As New frm_PerakendeSatis_Liste With {.nFirmaNo = p.nFirmano, .nDonemNo = p.nDonemno, .sConnection = p.sConnection}
-                        Cevapla(Sub() liste.ShowDialog(), adim:=
-                            Sub(l)
-                                Cevapla(Sub() BarTikla(l, "Y"), adim:=
-                                    Sub(g)
-                                        Dim y As frm_StokYazdir = CType(g, frm_StokYazdir)
-                                        Dim satir As Integer = y.GridView1.RowCount - 1
-                                        goruldu.Add(CStr(y.GridView1.GetDataRow(satir)("sKodu")))
-                                        Dim dosya As String = IO.Path.Combine(IO.Path.GetTempPath(), "Perakende_satis_FY23.fr3")
-                                        IO.File.WriteAllText(dosya, "")
-                                        Dim acilan = Cevapla(Sub() HucreDugmesi(y.GridControl1, satir, "Format"), DialogResult.OK, Sub(d)
-                                            d.Controls.OfType(Of ComboBox)().Single(Function(c) c.Text.EndsWith(".fr3")).Text = dosya
-                                            Tikla(d.Controls.OfType(Of Button)().Single(Function(c) c.Text = "Open"))
-                                        End Sub)
-                                        goruldu.Add(CStr(TestDatabase.Scalar("SELECT MAX(sFile) FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sKodu = 'FY23-38'")))
-                                        Cevapla(Sub() HucreDugmesi(y.GridControl1, satir, "Printer"), DialogResult.OK, Sub(d)
-                                            For Each c As Control In d.Controls
-                                                goruldu.Add(c.GetType().Name & ":" & c.Text)
-                                                For Each c2 As Control In c.Controls
-                                                    goruldu.Add("  " & c2.GetType().Name & ":" & c2.Text)
-                                                Next
-                                            Next
-                                        End Sub)
-                                        goruldu.Add(CStr(TestDatabase.Scalar("SELECT MAX(sPrinter) FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sKodu = 'FY23-38'")))
-                                        acilan = Cevapla(Sub() BarTikla(y, "Sil"), DialogResult.Yes)
-                                        goruldu.Add(Metin(acilan(0)))
-                                        goruldu.Add(TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sKodu = 'FY23-38'").ToString)
-                                    End Sub)
-                            End Sub)
+                        Cevapla(Sub() liste.ShowDialog(), adim:=Sub(l) Cevapla(Sub() BarTikla(l, "Y"), adim:=Sub(y) adim(CType(y, frm_StokYazdir))))
                     End Sub)
-        Assert.Fail(String.Join(" | ", goruldu))
+    End Sub
+
+    Private Shared Function Ayarlar() As String
+        Dim kodlar As New List(Of String)
+        Using cn As New Data.SqlClient.SqlConnection(TestDatabase.Connection), cmd As New Data.SqlClient.SqlCommand("SELECT s.sKodu + ':' + y.sFile FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sModel = 'FY23Y' ORDER BY y.nKayitID", cn)
+            cn.Open()
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    kodlar.Add(r.GetString(0))
+                End While
+            End Using
+        End Using
+        Return String.Join(" ", kodlar)
+    End Function
+
+    Private Shared Function Satirlar(ByVal y As frm_StokYazdir) As String
+        Dim kodlar As New List(Of String)
+        For i As Integer = 0 To y.GridView1.RowCount - 1
+            If CStr(y.GridView1.GetDataRow(i)("sKodu")).StartsWith("FY23Y") Then kodlar.Add(CStr(y.GridView1.GetDataRow(i)("sKodu")))
+        Next
+        Return String.Join(" ", kodlar)
+    End Function
+
+    ''' <summary>Ekle adds the stocks given a quantity in the stock list (not the focused one), the format cell's button sets a row's layout file, Sil deletes the row.</summary>
+    <Test>
+    Public Sub YazdirmaAyariEklenirFormatiSecilirVeSilinir()
+        TestDatabase.Run(TestDatabase.Name,
+            "INSERT INTO tbStok (sKodu, sModel, sAciklama) VALUES ('FY23Y-1', 'FY23Y', 'Çorap 1')",
+            "INSERT INTO tbStok (sKodu, sModel, sAciklama) VALUES ('FY23Y-2', 'FY23Y', 'Çorap 2')",
+            "INSERT INTO tbStok (sKodu, sModel, sAciklama) VALUES ('FY23Y-3', 'FY23Y', 'Çorap 3')")
+        Dim dosya As String = IO.Path.Combine(IO.Path.GetTempPath(), "Perakende_satis_FY23.fr3")
+        IO.File.WriteAllText(dosya, "")
+        Dim goruldu As New List(Of String)
+        StokYazdirda(Sub(y)
+                         Cevapla(Sub() BarTikla(y, "Ekle"), DialogResult.OK, Sub(f)
+                                                                                  Dim liste As frm_Stok_Liste = CType(f, frm_Stok_Liste)
+                                                                                  liste.txt_sAra.Text = "FY23Y-"
+                                                                                  Cagir(liste.txt_sAra, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                                                                  liste.GridView1.GetDataRow(0)("lMiktar") = 1
+                                                                                  liste.GridView1.GetDataRow(2)("lMiktar") = 1
+                                                                                  liste.GridView1.FocusedRowHandle = 1
+                                                                                  BarTikla(liste, "Tamam")
+                                                                              End Sub)
+                         goruldu.Add(Satirlar(y) & " / " & Ayarlar())
+                         Dim satir As Integer = y.GridView1.RowCount - 1
+                         Cevapla(Sub() HucreDugmesi(y.GridControl1, satir, "Format"), DialogResult.OK, Sub(d)
+                                                                                                          d.Controls.OfType(Of ComboBox)().Single(Function(c) c.Text.EndsWith(".fr3")).Text = dosya
+                                                                                                          Tikla(d.Controls.OfType(Of Button)().Single(Function(c) c.Text = "Open"))
+                                                                                                      End Sub)
+                         goruldu.Add(Ayarlar())
+                         Dim acilan = Cevapla(Sub() BarTikla(y, "Sil"), DialogResult.Yes)
+                         goruldu.Add(Metin(acilan(0)))
+                         goruldu.Add(Satirlar(y) & " / " & Ayarlar())
+                     End Sub)
+        Assert.AreEqual({"FY23Y-1 FY23Y-3 / FY23Y-1: FY23Y-3:", "FY23Y-1: FY23Y-3:" & dosya, "Satırı Silmek İstediğinize Eminsiniz...?", "FY23Y-1 / FY23Y-1:"}, goruldu.ToArray())
     End Sub
 
 End Class
