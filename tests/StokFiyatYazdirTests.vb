@@ -27,12 +27,24 @@ Public Class StokFiyatYazdirTests
             "INSERT INTO tbStokFiyati SELECT nStokID, 'FY23S', CASE sKodu WHEN 'FY23B-1' THEN 10 ELSE 11 END, GETDATE(), '', GETDATE() FROM tbStok WHERE sModel = 'FY23B'")
     End Sub
 
-    ''' <summary>The retail menu for Admin, with the price types login reads from the user's APERSONEL row.</summary>
+    ''' <summary>The return lines go again: the returns screen of other tests lists every line of the day.</summary>
+    <OneTimeTearDown>
+    Public Sub IadelerSilinir()
+        TestDatabase.Run(TestDatabase.Name, "DELETE FROM tbStokIade WHERE nFirmaID IN (SELECT nFirmaID FROM tbFirma WHERE sKodu = 'FY23F')")
+    End Sub
+
+    ''' <summary>The retail menu for Admin, with the store (depot FY23D) chosen at login and the price types login reads from the user's APERSONEL row.</summary>
     Private Shared Sub Perakendede(ByVal adimlar As Action(Of frm_Perakende))
-        AnaMenude(AdminNo(), Sub(m)
-                                 m.sFiyatA = "" : m.sFiyatM = "FY23M"
-                                 Cevapla(Sub() Tikla(m.SimpleButton9), adim:=Sub(f) adimlar(CType(f, frm_Perakende)))
-                             End Sub)
+        Dim magaza As String = KeyCode.sMagaza
+        KeyCode.sMagaza = "FY23D"
+        Try
+            AnaMenude(AdminNo(), Sub(m)
+                                     m.sFiyatA = "" : m.sFiyatM = "FY23M"
+                                     Cevapla(Sub() Tikla(m.SimpleButton9), adim:=Sub(f) adimlar(CType(f, frm_Perakende)))
+                                 End Sub)
+        Finally
+            KeyCode.sMagaza = magaza
+        End Try
     End Sub
 
     ''' <summary>How many items of the model have a FY23S price, and the highest.</summary>
@@ -41,12 +53,11 @@ Public Class StokFiyatYazdirTests
         Return TestDatabase.Scalar("SELECT COUNT(*)" & kosul).ToString & " " & CDec(TestDatabase.Scalar("SELECT ISNULL(MAX(lFiyat), 0)" & kosul)).ToString("0.##")
     End Function
 
-    ''' <summary>Iadeler, Listele on the depot FY23D, the return line of the stock, F: the steps run on the pricing screen, on the first FY23S row.</summary>
+    ''' <summary>Iadeler, Listele (on the store's depot FY23D), the return line of the stock, F: the steps run on the pricing screen, on the first FY23S row.</summary>
     Private Shared Sub Fiyatlandirda(ByVal sKodu As String, ByVal adim As Action(Of frm_Stok_Fiyatlandir))
         Perakendede(Sub(p) Cevapla(Sub() Tikla(p.btn_Iadeler), adim:=
             Sub(f)
                 Dim iade As frm_tbStokIade = CType(f, frm_tbStokIade)
-                iade.sec_depo.SelectedValue = "FY23D"
                 Tikla(iade.Button2)
                 Dim satirlar As DataTable = CType(iade.dg.DataSource, DataTable)
                 iade.dg.ActiveRowIndex = satirlar.Rows.IndexOf(satirlar.Select("sKodu = '" & sKodu & "'")(0))
@@ -103,16 +114,19 @@ Public Class StokFiyatYazdirTests
     End Sub
 
     ''' <summary>The print settings screen as the receipts list (opened as the retail menu's Satış opens it) opens it with its Y item.</summary>
-    Private Shared Sub StokYazdirda(ByVal adim As Action(Of frm_StokYazdir))
+    Private Shared Sub StokYazdirda(ByVal adim As Action(Of frm_StokYazdir), Optional ByVal sql As String = "")
         Perakendede(Sub(p)
+                        ' frm_Main has made tbStokYazdir by now.
+                        TestDatabase.Run(TestDatabase.Name, sql)
                         Dim liste As New frm_PerakendeSatis_Liste With {.nFirmaNo = p.nFirmano, .nDonemNo = p.nDonemno, .sConnection = p.sConnection}
                         Cevapla(Sub() liste.ShowDialog(), adim:=Sub(l) Cevapla(Sub() BarTikla(l, "Y"), adim:=Sub(y) adim(CType(y, frm_StokYazdir))))
                     End Sub)
     End Sub
 
-    Private Shared Function Ayarlar() As String
+    ''' <summary>Code:file of each print setting of the model's stocks, in the order stored.</summary>
+    Private Shared Function Ayarlar(Optional ByVal sModel As String = "FY23Y") As String
         Dim kodlar As New List(Of String)
-        Using cn As New Data.SqlClient.SqlConnection(TestDatabase.Connection), cmd As New Data.SqlClient.SqlCommand("SELECT s.sKodu + ':' + y.sFile FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sModel = 'FY23Y' ORDER BY y.nKayitID", cn)
+        Using cn As New Data.SqlClient.SqlConnection(TestDatabase.Connection), cmd As New Data.SqlClient.SqlCommand("SELECT s.sKodu + ':' + y.sFile FROM tbStokYazdir y, tbStok s WHERE y.nStokID = s.nStokID AND s.sModel = '" & sModel & "' ORDER BY y.nKayitID", cn)
             cn.Open()
             Using r = cmd.ExecuteReader()
                 While r.Read()
@@ -123,10 +137,11 @@ Public Class StokFiyatYazdirTests
         Return String.Join(" ", kodlar)
     End Function
 
-    Private Shared Function Satirlar(ByVal y As frm_StokYazdir) As String
+    ''' <summary>The codes of the model's stocks in the print settings list.</summary>
+    Private Shared Function Satirlar(ByVal y As frm_StokYazdir, Optional ByVal sModel As String = "FY23Y") As String
         Dim kodlar As New List(Of String)
         For i As Integer = 0 To y.GridView1.RowCount - 1
-            If CStr(y.GridView1.GetDataRow(i)("sKodu")).StartsWith("FY23Y") Then kodlar.Add(CStr(y.GridView1.GetDataRow(i)("sKodu")))
+            If CStr(y.GridView1.GetDataRow(i)("sKodu")).StartsWith(sModel) Then kodlar.Add(CStr(y.GridView1.GetDataRow(i)("sKodu")))
         Next
         Return String.Join(" ", kodlar)
     End Function
@@ -165,4 +180,26 @@ Public Class StokFiyatYazdirTests
         Assert.AreEqual({"FY23Y-1 FY23Y-3 / FY23Y-1: FY23Y-3:", "FY23Y-1: FY23Y-3:" & dosya, "Satırı Silmek İstediğinize Eminsiniz...?", "FY23Y-1 / FY23Y-1:"}, goruldu.ToArray())
     End Sub
 
+    ''' <summary>The list shows the stored settings; Ekle leaves out a picked stock that already has one.</summary>
+    <Test>
+    Public Sub KayitliAyarListelenirVeTekrarEklenmez()
+        TestDatabase.Run(TestDatabase.Name,
+            "INSERT INTO tbStok (sKodu, sModel, sAciklama) VALUES ('FY23Z-1', 'FY23Z', 'Kemer 1')",
+            "INSERT INTO tbStok (sKodu, sModel, sAciklama) VALUES ('FY23Z-2', 'FY23Z', 'Kemer 2')")
+        Dim goruldu As New List(Of String)
+        StokYazdirda(Sub(y)
+                         goruldu.Add(Satirlar(y, "FY23Z"))
+                         Cevapla(Sub() BarTikla(y, "Ekle"), DialogResult.OK, Sub(f)
+                                                                                  Dim liste As frm_Stok_Liste = CType(f, frm_Stok_Liste)
+                                                                                  liste.txt_sAra.Text = "FY23Z-"
+                                                                                  Cagir(liste.txt_sAra, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                                                                  liste.GridView1.GetDataRow(0)("lMiktar") = 1
+                                                                                  liste.GridView1.GetDataRow(1)("lMiktar") = 1
+                                                                                  BarTikla(liste, "Tamam")
+                                                                              End Sub)
+                         goruldu.Add(Satirlar(y, "FY23Z") & " / " & Ayarlar("FY23Z"))
+                     End Sub, "INSERT INTO tbStokYazdir (nStokID, sPrinter, sFile, dteKayitTarihi, sKullaniciAdi, dteSonUpdateTarihi, sSonKullaniciAdi) " &
+                              "SELECT nStokID, 'Yazici', 'a.fr3', GETDATE(), '', GETDATE(), '' FROM tbStok WHERE sKodu = 'FY23Z-1'")
+        Assert.AreEqual({"FY23Z-1", "FY23Z-1 FY23Z-2 / FY23Z-1:a.fr3 FY23Z-2:"}, goruldu.ToArray())
+    End Sub
 End Class
