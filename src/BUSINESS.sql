@@ -751,3 +751,8 @@ INSERT INTO [aEmirForms] ([Modul], [Form], [Aciklama], [DefaultYetki]) VALUES ('
 INSERT INTO [aPersonelYetki] ([PersonelNo], [Form], [Yetki])
 SELECT [APERSONEL].[IND], [aEmirForms].[Form], 1 FROM [APERSONEL], [aEmirForms] WHERE [APERSONEL].[PERSONELADI] = 'Admin'
 GO
+
+-- frm_Stok_Kart deletes a model in one transaction and, when a delete fails, rolls back with
+-- "Hareket Görmüş Kaydı Silemezsiniz": a stock that has slip lines (movements) cannot go.
+ALTER TABLE [tbStokFisiDetayi] ADD CONSTRAINT [FK_tbStokFisiDetayi_tbStok] FOREIGN KEY ([nStokID]) REFERENCES [tbStok] ([nStokID])
+GO

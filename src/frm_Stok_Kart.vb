@@ -491,8 +491,10 @@ Public Class frm_Stok_Kart
             ' kaydet_tumu writes them back the same way.
             txt_PerakendeIskonto.Value = sorgu_sayi(myDataRow.Item("nIskontoYuzdesiAV"))
             txt_ToptanIskonto.Value = sorgu_sayi(myDataRow.Item("nIskontoYuzdesi"))
-            sec_nFiyatlandirma.SelectedValue = Trim(myDataRow.Item("nFiyatlandirma"))
-            sec_nStokTipi.SelectedValue = Trim(myDataRow.Item("nStokTipi"))
+            ' The number itself, not its text: Mono's ComboBox finds the item only by a value of the
+            ' column's type, and a save with nothing selected would fail.
+            sec_nFiyatlandirma.SelectedValue = myDataRow.Item("nFiyatlandirma")
+            sec_nStokTipi.SelectedValue = myDataRow.Item("nStokTipi")
 
         End If
     End Sub
