@@ -777,3 +777,8 @@ INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('IS', 'Satış
 INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('DG', 'Dahili Giriş')
 INSERT INTO [tbHareketTipi] ([sHareketTipi], [sAciklama]) VALUES ('DC', 'Dahili Çıkış')
 GO
+
+-- frm_Stok_Kart deletes a model in one transaction and, when a delete fails, rolls back with
+-- "Hareket Görmüş Kaydı Silemezsiniz": a stock that has slip lines (movements) cannot go.
+ALTER TABLE [tbStokFisiDetayi] ADD CONSTRAINT [FK_tbStokFisiDetayi_tbStok] FOREIGN KEY ([nStokID]) REFERENCES [tbStok] ([nStokID])
+GO
