@@ -98,35 +98,6 @@ Public Class frm_Stok_Liste
         End If
     End Sub
 
-    ''' <summary>
-    ''' The focused row's model on the stock card; the list then reads again what the card saved
-    ''' or deleted.
-    ''' </summary>
-    Private Sub stok_kart()
-        If GridView1.RowCount > 0 Then
-            Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-            Dim frm As New frm_Stok_Kart
-            frm.nFirmaNo = nFirmaNo
-            frm.nDonemNo = nDonemNo
-            frm.sConnection = sConnection
-            frm.nStokID = dr("nStokID")
-            frm.sKodu = dr("sKodu")
-            frm.sModel = dr("sModel")
-            frm.sFiyatTipi1 = sFiyatTipi1
-            frm.sFiyatTipi2 = sFiyatTipi2
-            frm.sFiyatTipi3 = sFiyatTipi3
-            frm.sFiyatA = sFiyatA
-            frm.sFiyatM = sFiyatM
-            frm.sKullanici = sKullanici
-            frm.kullanici = sKullanici
-            If KeyCode.yetki_kontrol(KeyCode.Kullanici, frm.Name, True, 0) Then frm.ShowDialog()
-            frm.Close()
-            frm.Dispose()
-            frm = Nothing
-            ara()
-        End If
-    End Sub
-
     Private Sub txt_sAra_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_sAra.KeyDown
         If e.KeyCode = Keys.Enter Then ara()
     End Sub
@@ -139,10 +110,6 @@ Public Class frm_Stok_Liste
     Private Sub BarButtonItem2_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
         yeni = True
         tamam()
-    End Sub
-
-    Private Sub BarButtonItem3_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
-        stok_kart()
     End Sub
 
     Private Sub BarButtonItem4_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
