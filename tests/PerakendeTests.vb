@@ -1,0 +1,190 @@
+Imports System.Globalization
+Imports System.Reflection
+
+''' <summary>
+''' The retail sale, behind the licence check: the retail menu, the cashier's dialog, the cashier's
+''' receipts list and the receipt entry, each driven from the retail menu as a user drives it.
+''' </summary>
+<TestFixture>
+Public Class PerakendeTests
+    ' Customers 917001 (with address and notes) and 917002, stock PRK-A at 12.50 and PRK-B at
+    ' 3.25 (barcode 8690917000029), stores PRKM and PRKN; the cashier is PRK.
+    Private Shared nMusteri1, nMusteri2 As Long
+
+    <OneTimeSetUp>
+    Public Sub Veriler()
+        TestDatabase.Run(TestDatabase.Name,
+            "INSERT INTO tbDepo (sDepo, sAciklama) VALUES ('PRKM', 'Perakende M') INSERT INTO tbDepo (sDepo, sAciklama) VALUES ('PRKN', 'Perakende N')",
+            "INSERT INTO tbMusteri (lKodu, sAdi, sSoyadi, sEvAdresi1, sEvAdresi2, sAciklama1, sAciklama2, sAciklama3, sAciklama4, sAciklama5) VALUES (917001, 'Ayşe', 'Perakendeci', 'Çarşı Sk. 1', 'Merkez', 'İyi', 'müşteri', '', '', '')",
+            "INSERT INTO tbMusteri (lKodu, sAdi, sSoyadi, sAciklama1, sAciklama2, sAciklama3, sAciklama4, sAciklama5) VALUES (917002, 'Veli', 'Perakendeci', '', '', '', '', '')",
+            "INSERT INTO tbStok (sKodu, sAciklama) VALUES ('PRK-A', 'Perakende A') INSERT INTO tbStok (sKodu, sAciklama) VALUES ('PRK-B', 'Perakende B')",
+            "INSERT INTO tbStokFiyati (nStokID, sFiyatTipi, lFiyat) SELECT nStokID, '1', 12.50 FROM tbStok WHERE sKodu = 'PRK-A'",
+            "INSERT INTO tbStokFiyati (nStokID, sFiyatTipi, lFiyat) SELECT nStokID, '1', 3.25 FROM tbStok WHERE sKodu = 'PRK-B'",
+            "INSERT INTO tbStokBarkodu (nStokID, sBarkod) SELECT nStokID, '8690917000029' FROM tbStok WHERE sKodu = 'PRK-B'")
+        nMusteri1 = CLng(TestDatabase.Scalar("SELECT nMusteriID FROM tbMusteri WHERE lKodu = 917001"))
+        nMusteri2 = CLng(TestDatabase.Scalar("SELECT nMusteriID FROM tbMusteri WHERE lKodu = 917002"))
+    End Sub
+
+    <SetUp>
+    Public Sub Kultur()
+        TestDatabase.GirisKulturu()
+        ' What frm_Login sets at login: the connection, the store and the salesperson.
+        KeyCode.connection = TestDatabase.Connection
+        KeyCode.sMagaza = "PRKM"
+        KeyCode.sSaticiRumuzu = "PRK"
+        KeyCode.sFiyat1 = "1"
+    End Sub
+
+    Private Shared Function Alan(ByVal f As Object, ByVal ParamArray adlar() As String) As Object
+        For Each ad As String In adlar
+            Dim fi As FieldInfo = f.GetType().GetField(ad, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.IgnoreCase)
+            If fi IsNot Nothing Then Return fi.GetValue(f)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The form's name with the slip type, direction and operation lock it was given.</summary>
+    Private Shared Function Tanim(ByVal f As Object) As String
+        Dim s As String = f.GetType().Name
+        If Alan(f, "sFisTipi") IsNot Nothing Then s &= " " & CStr(Alan(f, "sFisTipi")) & " " & CStr(Alan(f, "nGirisCikis"))
+        If TypeOf f Is frm_tbTalep_Liste Then s &= " " & CType(f, frm_tbTalep_Liste).sec_sIslem.Enabled
+        If TypeOf f Is frm_tbReyon_Liste Then s &= " " & CType(f, frm_tbReyon_Liste).sec_sIslem.Enabled
+        Return s
+    End Function
+
+    <Test>
+    Public Sub PerakendeMenusuDugmeleriEkranlariniDegerleriyleAcar()
+        AnaMenude(AdminNo(), Sub(m)
+                                 m.nFirmano = 7 : m.nDonemno = 3
+                                 m.sFiyatTipi1 = "P1" : m.sFiyatTipi4 = "P4" : m.sFiyatA = "PA" : m.sFiyatM = "PM"
+                                 Cevapla(Sub() Tikla(m.SimpleButton9), adim:=
+                                     Sub(f)
+                                         Dim p As frm_Perakende = CType(f, frm_Perakende)
+                                         Dim beklenen As New Dictionary(Of Control, String) From {
+                                             {p.btn_Musteri, "frm_Musteri_Liste"}, {p.btn_Stok, "frm_Stok_Liste"}, {p.btn_FiyatGor, "frm_Stok_Izle"},
+                                             {p.btn_Etiket, "frm_tbTalep_Liste 0 0 True"}, {p.btn_Lojistik, "frm_tbTalep_Liste 1 0 True"},
+                                             {p.btn_Transfer, "frm_tbTalep_Liste 2 0 True"}, {p.btn_ReyonFisi, "frm_tbReyon_Liste 1 0 True"},
+                                             {p.btn_Sayim, "frm_Kasiyer"}, {p.btn_Paket, "frm_Paket_liste"},
+                                             {p.btn_GelenStoklar, "frm_Stok_Liste_Gelen 1 0"}, {p.btn_SatisKalan, "frm_Stok_Liste_Kalan 1 0"},
+                                             {p.btn_BekleyenMusteri, "frm_Musteri_Liste_Bekleyen"}, {p.btn_Teslimatlar, "frm_Fatura_Liste PF  3"},
+                                             {p.btn_YazdirEtiket, "frm_Stok_Etiket_Yazdir"}, {p.btn_Iadeler, "frm_tbStokIade"}}
+                                         For Each b In beklenen
+                                             Dim acilan As Form = Nothing
+                                             ' Vazgeç on the cashier's dialog: no receipts list follows it.
+                                             Dim hepsi = Cevapla(Sub() Tikla(b.Key), adim:=Sub(c)
+                                                                                             acilan = c
+                                                                                             If TypeOf c Is frm_Kasiyer Then Tikla(CType(c, frm_Kasiyer).btn_Vazgec)
+                                                                                         End Sub)
+                                             Assert.AreEqual(1, hepsi.Count, b.Key.Text)
+                                             Assert.AreEqual(b.Value, Tanim(acilan), b.Key.Text)
+                                             Assert.AreEqual(7, CInt(Alan(acilan, "nFirmaNo", "firmano")), b.Key.Text)
+                                             Assert.AreEqual(3, CInt(Alan(acilan, "nDonemNo", "donemno")), b.Key.Text)
+                                             If Not TypeOf acilan Is frm_Kasiyer Then Assert.AreEqual(TestDatabase.Connection, CStr(Alan(acilan, "sConnection")), b.Key.Text)
+                                             If Alan(acilan, "sFiyatM") IsNot Nothing Then
+                                                 Assert.AreEqual("P1 P4 PA PM", Alan(acilan, "sFiyatTipi1", "sFiyat1") & " " & Alan(acilan, "sFiyatTipi4", "sFiyat4") & " " & Alan(acilan, "sFiyatA") & " " & Alan(acilan, "sFiyatM"), b.Key.Text)
+                                             End If
+                                             ' The stock list and the pending customers are not handed the user.
+                                             If Not TypeOf acilan Is frm_Stok_Liste AndAlso Not TypeOf acilan Is frm_Musteri_Liste_Bekleyen AndAlso Alan(acilan, "sKullanici") IsNot Nothing Then
+                                                 Assert.AreEqual("Admin", CStr(Alan(acilan, "sKullanici")), b.Key.Text)
+                                             End If
+                                             If TypeOf acilan Is frm_Fatura_Liste Then
+                                                 Dim fl As frm_Fatura_Liste = CType(acilan, frm_Fatura_Liste)
+                                                 CollectionAssert.AreEqual({"Teslimatlar"}, fl.sec_FisTipi.Properties.Items)
+                                                 Assert.IsFalse(fl.sec_FisTipi.Enabled)
+                                             End If
+                                             If TypeOf acilan Is frm_tbStokIade Then Assert.IsFalse(CType(acilan, frm_tbStokIade).bFirma)
+                                         Next
+                                         Dim hesap = Cevapla(Sub() BarTikla(p, "Hesap Makinası"))
+                                         Assert.IsInstanceOf(Of frm_Calculator)(hesap.Single())
+                                         BarTikla(p, "Çıkış")
+                                         Assert.IsFalse(p.Visible)
+                                     End Sub)
+                             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' From the retail menu's Satış: the cashier's dialog gets the steps, its OK opens the receipts
+    ''' list, which gets the steps in turn.
+    ''' </summary>
+    Private Shared Sub Satista(ByVal kasiyer As Action(Of frm_Kasiyer), ByVal liste As Action(Of frm_PerakendeSatis_Liste))
+        PerakendeMenude(Sub(p) Cevapla(Sub() Tikla(p.btn_Sayim), DialogResult.OK, Sub(f)
+                                                                                      If TypeOf f Is frm_Kasiyer Then
+                                                                                          kasiyer(CType(f, frm_Kasiyer))
+                                                                                      Else
+                                                                                          liste(CType(f, frm_PerakendeSatis_Liste))
+                                                                                      End If
+                                                                                  End Sub))
+    End Sub
+
+    Private Shared Sub MusteriSec(ByVal k As frm_Kasiyer, ByVal kod As String)
+        k.txt_lKodu.Text = kod
+        Tikla(k.btn_Tamam)
+    End Sub
+
+    <Test>
+    Public Sub KasiyerKasaMagazaTarihVeMusteriSecer()
+        Dim l As frm_PerakendeSatis_Liste = Nothing
+        Satista(Sub(k)
+                    Assert.AreEqual("PRKM", k.sec_magaza.Text)
+                    k.sec_kasa.SelectedIndex = k.sec_kasa.Items.IndexOf("3")
+                    k.sec_magaza.SelectedIndex = k.sec_magaza.Items.IndexOf("PRKN")
+                    k.DateEdit1.EditValue = Today.AddDays(-1)
+                    ' An unknown customer code is said, and the dialog stays.
+                    Dim uyari = Cevapla(Sub() MusteriSec(k, "917999"))
+                    StringAssert.Contains("Müşteri Bulunamadı!", Metin(uyari.Single()))
+                    Assert.AreEqual(DialogResult.None, k.DialogResult)
+                    MusteriSec(k, "917001")
+                End Sub, Sub(f) l = f)
+        Assert.AreEqual("3 PRKN PRK", l.nKasaNo & " " & l.sMagaza & " " & l.sKasiyerRumuzu)
+        Assert.AreEqual(Today.AddDays(-1), l.dteFisTarihi)
+        Assert.AreEqual(nMusteri1, l.nMusteriID)
+        Assert.AreEqual("917001|Ayşe|Perakendeci|Çarşı Sk. 1|Merkez|İyi müşteri", String.Join("|", l.lKodu, l.sAdi, l.sSoyadi, l.sAdres1, l.sAdres2, l.sIstihbarat))
+        Assert.IsFalse(l.bIptalYapabilirmi)
+    End Sub
+
+    ''' <summary>Types a code or barcode and a quantity into the receipt entry and presses Enter.</summary>
+    Private Shared Sub SatirGir(ByVal pos As frm_Pos, ByVal kod As String, ByVal miktar As String)
+        pos.txt_lMiktar.Text = miktar
+        pos.txt_sKodu.Text = kod
+        Cagir(pos.txt_sKodu, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>The listed receipt of the given receipt id, after choosing the status and pressing Listele.</summary>
+    Private Shared Function Listede(ByVal l As frm_PerakendeSatis_Liste, ByVal durum As String, ByVal nAlisVerisID As Long) As DataRow
+        l.sec_FisTipi.SelectedIndex = l.sec_FisTipi.Properties.Items.IndexOf(durum)
+        Tikla(l.SimpleButton1)
+        For i As Integer = 0 To l.GridView1.RowCount - 1
+            If CLng(l.GridView1.GetDataRow(i)("ALISVERISNO")) = nAlisVerisID Then
+                l.GridView1.FocusedRowHandle = i
+                Return l.GridView1.GetDataRow(i)
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    <Test>
+    Public Sub FisIkiSatirlaGirilirOdenirVeListedeToplamiylaGorunur()
+        Dim pos As frm_Pos = Nothing
+        Dim satir As DataRow = Nothing
+        Satista(Sub(k) MusteriSec(k, "917002"),
+                Sub(l)
+                    Cevapla(Sub() BarTikla(l, "Yeni"), adim:=Sub(f)
+                                                                pos = CType(f, frm_Pos)
+                                                                SatirGir(pos, "PRK-A", "2")
+                                                                SatirGir(pos, "8690917000029", "")
+                                                                Assert.AreEqual("28.25", pos.lbl_lToplam.Text)
+                                                                Tikla(pos.btn_Kaydet)
+                                                            End Sub)
+                    satir = Listede(l, "Kapalı", CLng(pos.nAlisVerisID))
+                End Sub)
+        Assert.IsNotNull(satir, "the paid receipt is listed as closed")
+        Assert.AreEqual(28.25D, CDec(satir("TUTAR")))
+        Assert.AreEqual(28.25D, CDec(satir("lKapanan")))
+        Assert.AreEqual(917002D, CDec(satir("FIRMAKODU")))
+        Assert.AreEqual("PRK PRKM P", Trim(CStr(satir("KASIYER"))) & " " & Trim(CStr(satir("MAGAZA"))) & " " & Trim(CStr(satir("IZAHAT"))))
+        Dim id As String = pos.nAlisVerisID
+        Assert.AreEqual("2 28.25 28.25", TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokFisiDetayi WHERE nAlisverisID = " & id) & " " &
+                        Format(CDec(TestDatabase.Scalar("SELECT SUM(lCikisMiktar1 * lBrutFiyat) FROM tbStokFisiDetayi WHERE nAlisverisID = " & id)), "0.00") & " " &
+                        Format(CDec(TestDatabase.Scalar("SELECT SUM(lOdemeTutar) FROM tbOdeme WHERE nOdemeKodu = 1 AND nAlisverisID = " & id)), "0.00"))
+    End Sub
+End Class
