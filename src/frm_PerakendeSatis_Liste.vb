@@ -303,10 +303,11 @@ Public Class frm_PerakendeSatis_Liste
 #Region "Fiş işlemleri"
     ''' <summary>
     ''' Opens the focused receipt in the POS form, then reloads and tries to refocus the same row
-    ''' position. Nothing happens when the grid has no rows.
+    ''' position. Nothing happens when the grid has no rows or the filter row has the focus (it has no
+    ''' data row).
     ''' </summary>
     Private Sub fis_duzelt()
-        If GridView1.RowCount > 0 Then
+        If GridView1.RowCount > 0 AndAlso Not GridView1.IsFilterRow(GridView1.FocusedRowHandle) Then
             Dim dr As DataRow
             dr = GridView1.GetDataRow(GridView1.FocusedRowHandle)
             Dim frm As New frm_Pos

@@ -187,4 +187,95 @@ Public Class PerakendeTests
                         Format(CDec(TestDatabase.Scalar("SELECT SUM(lCikisMiktar1 * lBrutFiyat) FROM tbStokFisiDetayi WHERE nAlisverisID = " & id)), "0.00") & " " &
                         Format(CDec(TestDatabase.Scalar("SELECT SUM(lOdemeTutar) FROM tbOdeme WHERE nOdemeKodu = 1 AND nAlisverisID = " & id)), "0.00"))
     End Sub
+
+    ''' <summary>A receipt of store PRKM and till 1 dated days from today, with the rows given (@id is its id).</summary>
+    Private Shared Function Fis(ByVal lFaturaNo As Integer, ByVal kasiyer As String, ByVal gun As Integer, ByVal nMusteriID As Long, ByVal tutar As String, ByVal ParamArray ekler() As String) As Long
+        TestDatabase.Run(TestDatabase.Name, String.Format("INSERT INTO tbAlisVeris (nMusteriID, lFaturaNo, dteFaturaTarihi, dteKayitTarihi, sFisTipi, sMagaza, sKasiyerRumuzu, nKasaNo, nGirisCikis, lToplamMiktar, lNetTutar, lVadeFarki, sYaziIle) VALUES ({0}, {1}, '{2}', GETDATE(), 'P', 'PRKM', '{3}', 1, 3, 1, {4}, 0, '')",
+                                                          nMusteriID, lFaturaNo, Today.AddDays(gun).ToString("yyyyMMdd", CultureInfo.InvariantCulture), kasiyer, tutar))
+        Dim id As Long = CLng(TestDatabase.Scalar("SELECT nAlisVerisID FROM tbAlisVeris WHERE lFaturaNo = " & lFaturaNo))
+        TestDatabase.Run(TestDatabase.Name, ekler.Select(Function(e) e.Replace("@id", CStr(id))).ToArray())
+        Return id
+    End Function
+
+    <Test>
+    Public Sub DuzeltFisiYukleyipDegisiklikleKaydeder()
+        Dim id As Long = Fis(917201, "PRK", 0, nMusteri1, "12.50",
+                             "INSERT INTO tbStokFisiDetayi (nAlisverisID, nStokID, lCikisMiktar1, lBrutFiyat) SELECT @id, nStokID, 1, 12.50 FROM tbStok WHERE sKodu = 'PRK-A'",
+                             "INSERT INTO tbOdeme (nAlisverisID, nOdemeKodu, lOdemeTutar) VALUES (@id, 1, 12.50)")
+        Dim once As DataRow = Nothing, sonra As DataRow = Nothing
+        Satista(Sub(k) MusteriSec(k, ""),
+                Sub(l)
+                    once = Listede(l, "Kapalı", id)
+                    Cevapla(Sub() BarTikla(l, "Düzelt"), adim:=Sub(f)
+                                                                  Dim pos As frm_Pos = CType(f, frm_Pos)
+                                                                  Assert.AreEqual("1 12.50 12.50", pos.GridView1.RowCount & " " & pos.lbl_lToplam.Text & " " & pos.txt_lOdeme.Text)
+                                                                  StringAssert.Contains("Ayşe", pos.lbl_Musteri.Text)
+                                                                  SatirGir(pos, "PRK-B", "2")
+                                                                  pos.txt_lOdeme.Text = "19"
+                                                                  Tikla(pos.btn_Kaydet)
+                                                              End Sub)
+                    sonra = Listede(l, "Kapalı", id)
+                End Sub)
+        Assert.IsNotNull(once)
+        Assert.IsNotNull(sonra, "the changed receipt is listed, closed")
+        Assert.AreEqual(19D, CDec(sonra("TUTAR")))
+        Assert.AreEqual(3D, CDec(sonra("MIKTAR")))
+        Assert.AreEqual(917201D, CDec(sonra("BELGENO")))
+        Assert.AreEqual("2 1", TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokFisiDetayi WHERE nAlisverisID = " & id) & " " & TestDatabase.Scalar("SELECT COUNT(*) FROM tbOdeme WHERE nAlisverisID = " & id))
+    End Sub
+
+    ''' <summary>The receipts of this fixture numbered 9173xx that the list shows after choosing the status and pressing Listele.</summary>
+    Private Shared Function Gorunen(ByVal l As frm_PerakendeSatis_Liste, ByVal durum As String) As String
+        Listede(l, durum, 0)
+        Dim belgeler As New List(Of String)
+        For i As Integer = 0 To l.GridView1.RowCount - 1
+            Dim no As String = CStr(l.GridView1.GetDataRow(i)("BELGENO"))
+            If no.StartsWith("9173") Then belgeler.Add(no)
+        Next
+        belgeler.Sort()
+        Return String.Join(" ", belgeler)
+    End Function
+
+    <Test>
+    Public Sub ListeKasiyerinFisleriniTarihMusteriVeDurumaGoreSuzer()
+        ' Closed by a payment and an instalment, with points won; open after a refund (code 3);
+        ' another cashier's; two days old.
+        Dim r1 As Long = Fis(917301, "PRK", 0, nMusteri1, "15", "INSERT INTO tbOdeme (nAlisverisID, nOdemeKodu, lOdemeTutar) VALUES (@id, 1, 10)",
+                             "INSERT INTO tbTaksit (nAlisVerisID, lTutari) VALUES (@id, 5)", "INSERT INTO tbAVHediyeCeki (nAlisVerisID, sHediyeCekiTipi, lTutar) VALUES (@id, 'ParaPU_KAZ', 2)")
+        Dim r2 As Long = Fis(917302, "PRK", 0, nMusteri2, "20", "INSERT INTO tbOdeme (nAlisverisID, nOdemeKodu, lOdemeTutar) VALUES (@id, 1, 20)",
+                             "INSERT INTO tbOdeme (nAlisverisID, nOdemeKodu, lOdemeTutar) VALUES (@id, 3, 5)")
+        Fis(917303, "PRX", 0, nMusteri1, "7")
+        Fis(917304, "PRK", -2, nMusteri1, "9")
+        Satista(Sub(k) MusteriSec(k, ""),
+                Sub(l)
+                    Assert.AreEqual("917301 917302", Gorunen(l, "[Tümü]"))
+                    Assert.AreEqual("917302", Gorunen(l, "Açık"))
+                    Assert.AreEqual("917301", Gorunen(l, "Kapalı"))
+                    Assert.AreEqual("917301 917302", Gorunen(l, "Müşteri"))
+                    Dim d1 As DataRow = Listede(l, "[Tümü]", r1)
+                    Assert.AreEqual({15D, 2D}, {CDec(d1("lKapanan")), CDec(d1("lKazanilanPuan"))})
+                    Assert.AreEqual(5D, CDec(Listede(l, "[Tümü]", r2)("lKalan")))
+                    l.txt_sAra.Text = "917002"
+                    Assert.AreEqual("917302", Gorunen(l, "[Tümü]"))
+                    l.txt_sAra.Text = ""
+                    l.DateEdit1.EditValue = Today.AddDays(-2)
+                    Assert.AreEqual("917301 917302 917304", Gorunen(l, "[Tümü]"))
+                End Sub)
+    End Sub
+
+    <Test>
+    Public Sub ListeYStokYazdiriAcarAramaKlavyeGosterirFiltreSatirindaDuzeltBirSeyAcmaz()
+        Fis(917501, "PRK", 0, nMusteri1, "4")
+        Satista(Sub(k) MusteriSec(k, ""),
+                Sub(l)
+                    Assert.IsInstanceOf(Of frm_StokYazdir)(Cevapla(Sub() BarTikla(l, "Y")).Single())
+                    l.txt_sAra.Focus()
+                    Assert.IsTrue(l.Controls.Contains(InputKeyboard.InputPanelInstance) AndAlso InputKeyboard.bVisible)
+                    Assert.Greater(l.GridView1.RowCount, 0)
+                    Dim filtre As TextBox = l.gridcontrol1.Controls.OfType(Of Panel)().SelectMany(Function(pn) pn.Controls.OfType(Of TextBox)()).First(Function(t) t.Visible)
+                    filtre.Focus()
+                    Assert.IsTrue(l.GridView1.IsFilterRow(l.GridView1.FocusedRowHandle))
+                    Assert.IsEmpty(Cevapla(Sub() BarTikla(l, "Düzelt")))
+                End Sub)
+    End Sub
 End Class
