@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The receipt entry of the retail sale, opened by frm_PerakendeSatis_Liste new or, with
-''' nAlisVerisID, to edit. Stocks are sought by code or barcode with a quantity and sold at the
-''' first price type; "Öde" saves the receipt (tbAlisVeris), its lines (tbStokFisiDetayi) and the
+''' nAlisVerisID, to edit. Stocks are sought by code or barcode (or picked in the stock list) with a
+''' quantity and sold at the first price type; "Öde" saves the receipt (tbAlisVeris), its lines (tbStokFisiDetayi) and the
 ''' payment (tbOdeme, code 1) and answers OK.
 ''' </summary>
 Public Class frm_Pos
@@ -112,6 +112,37 @@ Public Class frm_Pos
         txt_lMiktar.Text = "1"
         toplam()
         txt_sKodu.Select()
+    End Sub
+
+    ''' <summary>
+    ''' Picks a stock in the stock list, searched by the text typed, and adds the focused one as a
+    ''' line as if its code had been typed.
+    ''' </summary>
+    Private Sub stok_sec()
+        Dim frm As New frm_Stok_Liste
+        frm.islemstatus = True
+        frm.sConnection = Connection
+        frm.nFirmaNo = KeyCode.nFirmaNo
+        frm.nDonemNo = KeyCode.nDonemNo
+        frm.sFiyatTipi1 = KeyCode.sFiyat1
+        frm.sFiyatTipi2 = KeyCode.sFiyat2
+        frm.sFiyatTipi3 = KeyCode.sFiyat3
+        frm.sFiyatTipi4 = KeyCode.sFiyat4
+        frm.sFiyatA = KeyCode.sFiyatA
+        frm.sFiyatM = KeyCode.sFiyatM
+        frm.txt_sAra.Text = Trim(txt_sKodu.Text)
+        If frm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            Dim dr As DataRow = frm.GridView1.GetDataRow(frm.GridView1.FocusedRowHandle)
+            If dr IsNot Nothing Then
+                txt_sKodu.Text = Trim(dr("sKodu").ToString)
+                satir_ekle()
+            End If
+        End If
+        frm.Dispose()
+    End Sub
+
+    Private Sub btn_Stok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Stok.Click
+        stok_sec()
     End Sub
 
     Private Function toplam() As Decimal

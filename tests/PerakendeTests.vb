@@ -210,7 +210,10 @@ Public Class PerakendeTests
                                                                   Dim pos As frm_Pos = CType(f, frm_Pos)
                                                                   Assert.AreEqual("1 12.50 12.50", pos.GridView1.RowCount & " " & pos.lbl_lToplam.Text & " " & pos.txt_lOdeme.Text)
                                                                   StringAssert.Contains("Ayşe", pos.lbl_Musteri.Text)
-                                                                  SatirGir(pos, "PRK-B", "2")
+                                                                  ' Two of PRK-B, picked in the stock list searched by the text typed.
+                                                                  pos.txt_lMiktar.Text = "2"
+                                                                  pos.txt_sKodu.Text = "PRK-B"
+                                                                  Cevapla(Sub() Tikla(pos.btn_Stok), DialogResult.OK, Sub(liste) BarTikla(liste, "Tamam"))
                                                                   pos.txt_lOdeme.Text = "19"
                                                                   Tikla(pos.btn_Kaydet)
                                                               End Sub)
