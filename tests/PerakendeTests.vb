@@ -153,6 +153,11 @@ Public Class PerakendeTests
     Private Shared Function Listede(ByVal l As frm_PerakendeSatis_Liste, ByVal durum As String, ByVal nAlisVerisID As Long) As DataRow
         l.sec_FisTipi.SelectedIndex = l.sec_FisTipi.Properties.Items.IndexOf(durum)
         Tikla(l.SimpleButton1)
+        Return Satiri(l, nAlisVerisID)
+    End Function
+
+    ''' <summary>The receipt's row among those the list shows, focused.</summary>
+    Private Shared Function Satiri(ByVal l As frm_PerakendeSatis_Liste, ByVal nAlisVerisID As Long) As DataRow
         For i As Integer = 0 To l.GridView1.RowCount - 1
             If CLng(l.GridView1.GetDataRow(i)("ALISVERISNO")) = nAlisVerisID Then
                 l.GridView1.FocusedRowHandle = i
@@ -168,6 +173,7 @@ Public Class PerakendeTests
         Dim satir As DataRow = Nothing
         Satista(Sub(k) MusteriSec(k, "917002"),
                 Sub(l)
+                    Listede(l, "Kapalı", 0)
                     Cevapla(Sub() BarTikla(l, "Yeni"), adim:=Sub(f)
                                                                 pos = CType(f, frm_Pos)
                                                                 SatirGir(pos, "PRK-A", "2")
@@ -175,7 +181,8 @@ Public Class PerakendeTests
                                                                 Assert.AreEqual("28.25", pos.lbl_lToplam.Text)
                                                                 Tikla(pos.btn_Kaydet)
                                                             End Sub)
-                    satir = Listede(l, "Kapalı", CLng(pos.nAlisVerisID))
+                    ' The list has reloaded.
+                    satir = Satiri(l, CLng(pos.nAlisVerisID))
                 End Sub)
         Assert.IsNotNull(satir, "the paid receipt is listed as closed")
         Assert.AreEqual(28.25D, CDec(satir("TUTAR")))
@@ -217,10 +224,10 @@ Public Class PerakendeTests
                                                                   pos.txt_lOdeme.Text = "19"
                                                                   Tikla(pos.btn_Kaydet)
                                                               End Sub)
-                    sonra = Listede(l, "Kapalı", id)
+                    sonra = Satiri(l, id)
                 End Sub)
         Assert.IsNotNull(once)
-        Assert.IsNotNull(sonra, "the changed receipt is listed, closed")
+        Assert.IsNotNull(sonra, "the list has reloaded the changed receipt, closed")
         Assert.AreEqual(19D, CDec(sonra("TUTAR")))
         Assert.AreEqual(3D, CDec(sonra("MIKTAR")))
         Assert.AreEqual(917201D, CDec(sonra("BELGENO")))
@@ -280,5 +287,31 @@ Public Class PerakendeTests
                     Assert.IsTrue(l.GridView1.IsFilterRow(l.GridView1.FocusedRowHandle))
                     Assert.IsEmpty(Cevapla(Sub() BarTikla(l, "Düzelt")))
                 End Sub)
+    End Sub
+
+    <Test>
+    Public Sub FisGirisiBosFisiVeBilinmeyenKoduSoylerSatirSilmekIptalYetkisiIster()
+        For Each yetki As Boolean In {False, True}
+            If yetki Then TestDatabase.Run(TestDatabase.Name, "INSERT INTO aPersonelYetki (PersonelNo, Form, Yetki) VALUES (" & AdminNo() & ", 'frm_Pos_Iptal', 1)")
+            Dim pos As frm_Pos = Nothing
+            Dim mesajlar As New List(Of String)
+            Try
+                Satista(Sub(k) MusteriSec(k, ""),
+                        Sub(l) Cevapla(Sub() BarTikla(l, "Yeni"), adim:=Sub(f)
+                                                                            pos = CType(f, frm_Pos)
+                                                                            For Each adim As Action In {Sub() Tikla(pos.btn_Kaydet), Sub() SatirGir(pos, "PRK-YOK", "1"),
+                                                                                                       Sub() SatirGir(pos, "PRK-A", "1"), Sub() Tikla(pos.btn_Sil)}
+                                                                                mesajlar.AddRange(Cevapla(adim).Select(Function(m) Metin(m).Split(ChrW(10))(0).Trim()))
+                                                                            Next
+                                                                        End Sub))
+            Finally
+                TestDatabase.Run(TestDatabase.Name, "DELETE FROM aPersonelYetki WHERE Form = 'frm_Pos_Iptal'")
+            End Try
+            Assert.AreEqual(yetki, pos.bIptalYapabilirmi)
+            Assert.AreEqual("Fişte satır yok!|Stok Bulunamadı!" & If(yetki, "", "|Üzgünüm Yetkiniz Yok!"), String.Join("|", mesajlar))
+            Assert.AreEqual(If(yetki, 0, 1), pos.GridView1.RowCount)
+            ' Closed with Vazgeç: nothing was saved.
+            Assert.AreEqual("", pos.nAlisVerisID)
+        Next
     End Sub
 End Class
