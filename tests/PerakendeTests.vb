@@ -25,14 +25,22 @@ Public Class PerakendeTests
         nMusteri2 = CLng(TestDatabase.Scalar("SELECT nMusteriID FROM tbMusteri WHERE lKodu = 917002"))
     End Sub
 
+    Private onceki() As String
+
     <SetUp>
     Public Sub Kultur()
         TestDatabase.GirisKulturu()
-        ' What frm_Login sets at login: the connection, the store and the salesperson.
+        ' What frm_Login sets at login: the connection, the store, the salesperson, the first price type.
+        onceki = {KeyCode.connection, KeyCode.sMagaza, KeyCode.sSaticiRumuzu, KeyCode.sFiyat1}
         KeyCode.connection = TestDatabase.Connection
         KeyCode.sMagaza = "PRKM"
         KeyCode.sSaticiRumuzu = "PRK"
         KeyCode.sFiyat1 = "1"
+    End Sub
+
+    <TearDown>
+    Public Sub Geri()
+        KeyCode.connection = onceki(0) : KeyCode.sMagaza = onceki(1) : KeyCode.sSaticiRumuzu = onceki(2) : KeyCode.sFiyat1 = onceki(3)
     End Sub
 
     Private Shared Function Alan(ByVal f As Object, ByVal ParamArray adlar() As String) As Object
