@@ -751,3 +751,40 @@ INSERT INTO [aEmirForms] ([Modul], [Form], [Aciklama], [DefaultYetki]) VALUES ('
 INSERT INTO [aPersonelYetki] ([PersonelNo], [Form], [Yetki])
 SELECT [APERSONEL].[IND], [aEmirForms].[Form], 1 FROM [APERSONEL], [aEmirForms] WHERE [APERSONEL].[PERSONELADI] = 'Admin'
 GO
+
+-- Requests (frm_tbTalep_Liste), shelf slips (frm_tbReyon, frm_tbReyon_Liste) and the cash box
+-- (frm_tbNakitKasa). A slip is the lines that share sFisTipi and lFisNo. Request types: 0 Etiket,
+-- 1 Lojistik, 2 Transfer.
+
+CREATE TABLE [tbTalep] (
+	[nTalepID] int IDENTITY (1, 1) NOT NULL PRIMARY KEY,
+	[sFisTipi] varchar(3) NULL,
+	[nGirisCikis] int NULL,
+	[lFisNo] decimal(18, 0) NULL,
+	[dteFisTarihi] datetime NULL,
+	[sDepo] varchar(10) NULL,
+	[nStokID] int NULL,
+	[lMiktar] decimal(18, 4) NULL
+)
+
+CREATE TABLE [tbReyon] (
+	[nReyonID] int IDENTITY (1, 1) NOT NULL PRIMARY KEY,
+	[sFisTipi] varchar(3) NULL,
+	[lFisNo] decimal(18, 0) NULL,
+	[dteFisTarihi] datetime NULL,
+	[sDepo] varchar(10) NULL,
+	[nStokID] int NULL,
+	[lMiktar] decimal(18, 4) NULL,
+	[lFiyat] money NULL,
+	[sKullaniciAdi] varchar(30) NULL,
+	[dteKayitTarihi] datetime NULL
+)
+
+CREATE TABLE [tbNakitKasa] (
+	[nIslemID] int IDENTITY (1, 1) NOT NULL PRIMARY KEY,
+	[dteIslemTarihi] datetime NULL,
+	[sAciklama] varchar(60) NULL,
+	[lGiris] money NULL,
+	[lCikis] money NULL
+)
+GO
