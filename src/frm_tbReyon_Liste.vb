@@ -1,3 +1,9 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' The shelf slips of one type (sec_sIslem holds the types found in tbReyon and the caller's),
+''' a row for each slip of the chosen dates. The caller locks the type for nGirisCikis 1.
+''' </summary>
 Public Class frm_tbReyon_Liste
     Public sConnection As String = ""
     Public nFirmaNo As Integer
@@ -11,4 +17,66 @@ Public Class frm_tbReyon_Liste
     Public sFiyatTipi4 As String
     Public sFiyatA As String
     Public sFiyatM As String
+
+    Private dataset1 As DataSet
+    Private loaded As Boolean = False
+
+    Private Sub ara()
+        Dim command As New SqlCommand("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
+                                      "SELECT lFisNo, dteFisTarihi, sDepo, COUNT(DISTINCT nStokID) AS nKalem, SUM(lMiktar) AS lMiktar, SUM(lMiktar * lFiyat) AS lTutar FROM tbReyon " & _
+                                      "WHERE sFisTipi = @sFisTipi AND dteFisTarihi >= @dteFisTarihi1 AND dteFisTarihi < @dteFisTarihi2 " & _
+                                      "GROUP BY lFisNo, dteFisTarihi, sDepo ORDER BY lFisNo")
+        command.Parameters.AddWithValue("@sFisTipi", sFisTipi)
+        command.Parameters.AddWithValue("@dteFisTarihi1", txt_dteFisTarihi1.Value.Date)
+        command.Parameters.AddWithValue("@dteFisTarihi2", txt_dteFisTarihi2.Value.Date.AddDays(1))
+
+        dataset1 = sorgu(command)
+        dg.DataSource = dataset1.Tables(0)
+        lbl_sAciklama.Text = "[Kayıt: " & dataset1.Tables(0).Rows.Count & "]"
+    End Sub
+    Private Function sorgu(ByVal command As SqlCommand) As DataSet
+        Dim adapter As SqlDataAdapter = New SqlDataAdapter(command)
+        Dim conn As SqlConnection = New SqlConnection(sConnection)
+        command.CommandTimeout = 0
+        command.Connection = conn
+        conn.Open()
+        Dim ds As DataSet = New DataSet
+        adapter.Fill(ds, "TABLE1")
+        conn.Close()
+        Return ds
+    End Function
+    Private Sub frm_tbReyon_Liste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        txt_dteFisTarihi1.Value = Today
+        txt_dteFisTarihi2.Value = Today
+
+        For Each row As DataRow In sorgu(New SqlCommand("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT DISTINCT sFisTipi FROM tbReyon ORDER BY sFisTipi")).Tables(0).Rows
+            sec_sIslem.Properties.Items.Add(Trim(row("sFisTipi")))
+        Next
+        If Not sec_sIslem.Properties.Items.Contains(sFisTipi) Then sec_sIslem.Properties.Items.Add(sFisTipi)
+        sec_sIslem.SelectedItem = sFisTipi
+        ara()
+        loaded = True
+    End Sub
+    Private Sub sec_sIslem_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles sec_sIslem.SelectedIndexChanged
+        If loaded Then
+            sFisTipi = sec_sIslem.Text
+            ara()
+        End If
+    End Sub
+    Private Sub btn_ara_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ara.Click
+        ara()
+    End Sub
+    Private Sub frm_tbReyon_Liste_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Timer1.Enabled = False
+        Timer1.Dispose()
+    End Sub
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        BarButtonItem6.Caption = Now.ToLongTimeString
+    End Sub
+    Private Sub BarButtonItem3_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
+        Me.Close()
+    End Sub
+    Private Sub BarButtonItem4_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
+        Me.Close()
+    End Sub
 End Class

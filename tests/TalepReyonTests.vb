@@ -75,4 +75,72 @@ Public Class TalepReyonTests
                             Next
                         End Sub)
     End Sub
+
+    ''' <summary>
+    ''' The retail menu, with price type 1 as login sets it, opens frm_Stok_Liste_Gelen by "Gelen
+    ''' Stoklar"; its new-slip routine (fis_yeni, which no item of its own calls) opens frm_tbReyon.
+    ''' </summary>
+    Private Shared Sub ReyonFisiGirisinde(ByVal adimlar As Action(Of frm_tbReyon), ByVal sonra As Action(Of frm_Perakende))
+        TestDatabase.Run(TestDatabase.Name, "IF NOT EXISTS (SELECT * FROM tbStok WHERE sKodu = 'H20RYN1') " &
+            "INSERT INTO tbStok (sKodu, sAciklama) VALUES ('H20RYN1', 'Reyon Stok')",
+            "DELETE FROM tbStokFiyati WHERE nStokID = (SELECT nStokID FROM tbStok WHERE sKodu = 'H20RYN1')",
+            "INSERT INTO tbStokFiyati (nStokID, sFiyatTipi, lFiyat) SELECT nStokID, '1', 12.5 FROM tbStok WHERE sKodu = 'H20RYN1'",
+            "INSERT INTO tbStokFiyati (nStokID, sFiyatTipi, lFiyat) SELECT nStokID, '2', 99 FROM tbStok WHERE sKodu = 'H20RYN1'",
+            "DELETE FROM tbStokBarkodu WHERE sBarkod = 'H20RYNB1'",
+            "INSERT INTO tbStokBarkodu (nStokID, sBarkod, nKisim) SELECT nStokID, 'H20RYNB1', 0 FROM tbStok WHERE sKodu = 'H20RYN1'")
+        AnaMenude(AdminNo(), Sub(m)
+                                 m.sFiyatTipi1 = "1"
+                                 Cevapla(Sub() Tikla(m.SimpleButton9), adim:=Sub(p)
+                                                                                 Cevapla(Sub() Tikla(CType(p, frm_Perakende).btn_GelenStoklar), adim:=Sub(g) Cevapla(Sub() Cagir(g, "fis_yeni"), adim:=Sub(r) adimlar(CType(r, frm_tbReyon))))
+                                                                                 sonra(CType(p, frm_Perakende))
+                                                                             End Sub)
+                             End Sub)
+    End Sub
+
+    <Test>
+    Public Sub GelenStoklardanGirilenReyonFisiReyonFisleriListesindeGorunur()
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbReyon (sFisTipi, lFisNo, dteFisTarihi, sDepo, nStokID, lMiktar, lFiyat) VALUES ('0', 920501, " & Gun(0) & ", 'D1', 1, 1, 1)")
+        Dim onceki As Integer = CInt(TestDatabase.Scalar("SELECT ISNULL(MAX(lFisNo), 0) FROM tbReyon WHERE sFisTipi = '1'"))
+        Dim tip As String = Nothing, fisler As List(Of String) = Nothing, kalem As List(Of String) = Nothing, miktar As List(Of String) = Nothing, tutar As List(Of String) = Nothing
+        ReyonFisiGirisinde(Sub(r)
+                               tip = r.sFisTipi
+                               r.txt_sAra.Text = "2*H20RYN1"
+                               Tikla(r.btn_ekle)
+                               r.txt_sAra.Text = "H20RYNB1"
+                               Tikla(r.btn_ekle)
+                               BarTikla(r, "Tamam")
+                           End Sub,
+                           Sub(p) Cevapla(Sub() Tikla(p.btn_ReyonFisi), adim:=Sub(l)
+                                                                                fisler = Sutun(l, "lFisNo")
+                                                                                kalem = Sutun(l, "nKalem")
+                                                                                miktar = Sutun(l, "lMiktar")
+                                                                                tutar = Sutun(l, "lTutar")
+                                                                            End Sub))
+        Assert.AreEqual("1", tip)
+        ' One slip of type 1, numbered after the last: one stock, 3 pieces at price type 1's 12.5.
+        CollectionAssert.AreEqual({CStr(onceki + 1)}, fisler)
+        Assert.AreEqual("1", kalem(0))
+        Assert.AreEqual(3D, CDec(miktar(0)))
+        Assert.AreEqual(37.5D, CDec(tutar(0)))
+        Assert.AreEqual("Admin", TestDatabase.Scalar("SELECT MAX(sKullaniciAdi) FROM tbReyon WHERE sFisTipi = '1' AND lFisNo = " & (onceki + 1)))
+    End Sub
+
+    <Test>
+    Public Sub ReyonFisiBilinmeyenStokuEklemezVeVazgecKaydetmez()
+        Dim onceki As Integer = CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbReyon"))
+        Dim mesajlar As List(Of Form) = Nothing, satir As Integer
+        ReyonFisiGirisinde(Sub(r)
+                               r.txt_sAra.Text = "H20YOK"
+                               mesajlar = Cevapla(Sub() Tikla(r.btn_ekle))
+                               r.txt_sAra.Text = "H20RYN1"
+                               Tikla(r.btn_ekle)
+                               satir = CType(r.dg.DataSource, DataTable).Rows.Count
+                               BarTikla(r, "Vazgeç")
+                           End Sub, Sub(p)
+                                    End Sub)
+        Assert.AreEqual(1, mesajlar.Count)
+        StringAssert.Contains("Stok Bulunamadı: H20YOK", Metin(mesajlar(0)))
+        Assert.AreEqual(1, satir)
+        Assert.AreEqual(onceki, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbReyon")))
+    End Sub
 End Class
