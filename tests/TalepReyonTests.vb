@@ -143,4 +143,60 @@ Public Class TalepReyonTests
         Assert.AreEqual(1, satir)
         Assert.AreEqual(onceki, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbReyon")))
     End Sub
+
+    <Test>
+    Public Sub SiparislerDugmesiTipiBirinSiparisleriniListeler()
+        TestDatabase.Run(TestDatabase.Name, "DELETE FROM tbSiparis WHERE lSiparisNo BETWEEN 920600 AND 920699",
+            "IF NOT EXISTS (SELECT * FROM tbFirma WHERE sKodu = 'H20FRM') INSERT INTO tbFirma (sKodu, sAciklama) VALUES ('H20FRM', 'Sipariş Firma')",
+            "INSERT INTO tbSiparis (nFirmaID, nStokID, sDepo, nSiparisTipi, lMiktari, bKapandimi, lSiparisNo, dteSiparisTarihi) " &
+            "SELECT nFirmaID, 1, 'D1', 1, 4, 1, 920601, CAST(" & Gun(0) & " AS datetime) FROM tbFirma WHERE sKodu = 'H20FRM' UNION ALL " &
+            "SELECT nFirmaID, 2, 'D1', 1, 6, 0, 920601, CAST(" & Gun(0) & " AS datetime) FROM tbFirma WHERE sKodu = 'H20FRM' UNION ALL " &
+            "SELECT nFirmaID, 1, 'D1', 1, 1, 1, 920602, CAST(" & Gun(0) & " AS datetime) FROM tbFirma WHERE sKodu = 'H20FRM' UNION ALL " &
+            "SELECT nFirmaID, 1, 'D1', 2, 1, 0, 920603, CAST(" & Gun(0) & " AS datetime) FROM tbFirma WHERE sKodu = 'H20FRM' UNION ALL " &
+            "SELECT nFirmaID, 1, 'D1', 1, 1, 0, 920604, CAST(" & Gun(-1) & " AS datetime) FROM tbFirma WHERE sKodu = 'H20FRM'")
+        Dim satirlar As List(Of String) = Nothing, baslik As String = Nothing
+        AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() Tikla(m.SimpleButton5), adim:=Sub(f)
+                                                                                   Dim tablo As DataTable = CType(CType(f, frm_tbSiparis_Liste).dg.DataSource, DataTable)
+                                                                                   satirlar = tablo.Select("lSiparisNo >= 920600 AND lSiparisNo < 920700").Select(Function(r) r("lSiparisNo").ToString() & " " & r("sFirmaKodu").ToString() & " " & r("nKalem").ToString() & " " & CDec(r("lMiktari")).ToString("0.##") & " " & r("sDurum").ToString()).ToList()
+                                                                                   baslik = CType(f, frm_tbSiparis_Liste).BarButtonItem5.Caption
+                                                                               End Sub))
+        ' Today's orders of type 1: the one with an open line is open, the one all closed is closed.
+        CollectionAssert.AreEqual({"920601 H20FRM 2 10 Açık", "920602 H20FRM 1 1 Kapalı"}, satirlar)
+        Assert.AreEqual("Alınan Siparişler", baslik)
+    End Sub
+
+    <Test>
+    Public Sub PaketDugmesiAranenPaketleriListeler()
+        TestDatabase.Run(TestDatabase.Name, "DELETE FROM tbKoliDagilimi WHERE sKoliKodu LIKE 'H20PKT%'",
+            "INSERT INTO tbKoliDagilimi (sKoliKodu, nStokID, sBirimCinsi, lBirimMiktar, lMiktar) VALUES " &
+            "('H20PKT1', 1, 'AD', 1, 2), ('H20PKT1', 2, 'KL', 2, 3), ('H20PKT2', 1, 'AD', 1, 1), ('H20XPKT', 1, 'AD', 1, 1)")
+        Dim ilk As List(Of String) = Nothing, paketler As List(Of String) = Nothing, adet As List(Of String) = Nothing
+        PerakendeMenude(Sub(p) Cevapla(Sub() Tikla(p.btn_Paket), adim:=Sub(f)
+                                                                          Dim liste As frm_Paket_liste = CType(f, frm_Paket_liste)
+                                                                          ilk = Sutun(liste, "sKoliKodu")
+                                                                          liste.txt_sAra.Text = "H20PKT"
+                                                                          Tikla(liste.btn_ara)
+                                                                          paketler = Sutun(liste, "sKoliKodu")
+                                                                          adet = Sutun(liste, "lMiktar")
+                                                                      End Sub))
+        CollectionAssert.IsSupersetOf(ilk, {"H20PKT1", "H20PKT2", "H20XPKT"})
+        CollectionAssert.AreEqual({"H20PKT1", "H20PKT2"}, paketler)
+        ' 2 pieces, and 3 boxes of 2.
+        Assert.AreEqual(8D, CDec(adet(0)))
+    End Sub
+
+    <Test>
+    Public Sub NakitKasaGununHareketleriniVeBakiyesiniGosterir()
+        TestDatabase.Run(TestDatabase.Name, "DELETE FROM tbNakitKasa WHERE sAciklama LIKE 'H20%'",
+            "INSERT INTO tbNakitKasa (dteIslemTarihi, sAciklama, lGiris, lCikis) VALUES " &
+            "(" & Gun(0) & ", 'H20 Satış', 100, 0), (" & Gun(0) & ", 'H20 Masraf', 0, 30), (" & Gun(-1) & ", 'H20 Dün', 50, 0)")
+        Dim hareketler As List(Of String) = Nothing, toplam As String = Nothing
+        ' No button calls frm_Main's cash routine; it opens the cash box behind the permission check.
+        AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() Cagir(m, "NakitKasa"), adim:=Sub(f)
+                                                                                 hareketler = Sutun(f, "sAciklama")
+                                                                                 toplam = CType(f, frm_tbNakitKasa).lbl_sAciklama.Text
+                                                                             End Sub))
+        CollectionAssert.AreEqual({"H20 Satış", "H20 Masraf"}, hareketler)
+        Assert.AreEqual("G: 100.00  Ç: 30.00  B: 70.00", toplam)
+    End Sub
 End Class
