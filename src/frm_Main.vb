@@ -232,7 +232,7 @@ Public Class frm_Main
     Private Sub mdl4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         tbFis_liste("FS ", 3, True)
     End Sub
-    Private Sub mdl7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mdl7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BarButtonItem7.ItemClick
         NakitKasa()
     End Sub
     Private Sub mdl5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -45,6 +45,7 @@ Partial Class frm_Perakende
         Me.Bar3 = New DevExpress.XtraBars.Bar
         Me.BarButtonItem1 = New DevExpress.XtraBars.BarButtonItem
         Me.BarButtonItem2 = New DevExpress.XtraBars.BarButtonItem
+        Me.BarButtonItem7 = New DevExpress.XtraBars.BarButtonItem
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
@@ -270,9 +271,9 @@ Partial Class frm_Perakende
         Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.BarManager1.DockControls.Add(Me.barDockControlRight)
         Me.BarManager1.Form = Me
-        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItem1, Me.BarButtonItem2, Me.BarButtonItem5, Me.BarButtonItem6})
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItem1, Me.BarButtonItem2, Me.BarButtonItem7, Me.BarButtonItem5, Me.BarButtonItem6})
         Me.BarManager1.MainMenu = Me.Bar2
-        Me.BarManager1.MaxItemId = 8
+        Me.BarManager1.MaxItemId = 9
         Me.BarManager1.StatusBar = Me.Bar3
         '
         'Bar2
@@ -312,7 +313,7 @@ Partial Class frm_Perakende
         Me.Bar3.DockCol = 0
         Me.Bar3.DockRow = 0
         Me.Bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
-        Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem2, True)})
+        Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem7, True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem2, True)})
         Me.Bar3.OptionsBar.AllowQuickCustomization = False
         Me.Bar3.OptionsBar.DrawDragBorder = False
         Me.Bar3.OptionsBar.UseWholeRow = True
@@ -324,6 +325,12 @@ Partial Class frm_Perakende
         Me.BarButtonItem1.Glyph = My.Resources.Resources.calculator
         Me.BarButtonItem1.Id = 0
         Me.BarButtonItem1.Name = "BarButtonItem1"
+        '
+        'BarButtonItem7
+        '
+        Me.BarButtonItem7.Caption = "Kasa"
+        Me.BarButtonItem7.Id = 8
+        Me.BarButtonItem7.Name = "BarButtonItem7"
         '
         'BarButtonItem2
         '
@@ -424,6 +431,7 @@ Partial Class frm_Perakende
     Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
     Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl

@@ -424,7 +424,7 @@ Public Class frm_Perakende
         Call tbFis_liste("FS ", 3, True)
     End Sub
 
-    Private Sub mdl7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mdl7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BarButtonItem7.ItemClick
         Call NakitKasa()
     End Sub
 

@@ -104,6 +104,7 @@ Public Class PerakendeTests
                                          Next
                                          Dim hesap = Cevapla(Sub() BarTikla(p, "Hesap Makinası"))
                                          Assert.IsInstanceOf(Of frm_Calculator)(hesap.Single())
+                                         Assert.IsInstanceOf(Of frm_tbNakitKasa)(Cevapla(Sub() BarTikla(p, "Kasa")).Single())
                                          BarTikla(p, "Çıkış")
                                          Assert.IsFalse(p.Visible)
                                      End Sub)

@@ -191,8 +191,8 @@ Public Class TalepReyonTests
             "INSERT INTO tbNakitKasa (dteIslemTarihi, sAciklama, lGiris, lCikis) VALUES " &
             "(" & Gun(0) & ", 'H20 Satış', 100, 0), (" & Gun(0) & ", 'H20 Masraf', 0, 30), (" & Gun(-1) & ", 'H20 Dün', 50, 0)")
         Dim hareketler As List(Of String) = Nothing, toplam As String = Nothing
-        ' No button calls frm_Main's cash routine; it opens the cash box behind the permission check.
-        AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() Cagir(m, "NakitKasa"), adim:=Sub(f)
+        ' The main menu's Kasa item opens the cash box behind the permission check.
+        AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() BarTikla(m, "Kasa"), adim:=Sub(f)
                                                                                  hareketler = Sutun(f, "sAciklama")
                                                                                  toplam = CType(f, frm_tbNakitKasa).lbl_sAciklama.Text
                                                                              End Sub))
