@@ -158,9 +158,9 @@ Public Class frm_Stok_Liste_Gelen
             row("GERCEKTOPLAM") = row("GERCEKFIYAT") * Math.Abs(row("lGirisMiktar1"))
 
             eknet = 0
-            'For Önceki Alış
+            'For Önceki Alış: the purchases before this line's own date
             Dim son_alis As DataSet
-            son_alis = sorgu_alislar(dteFisTarihi2, row("lFisNo"), row("sKodu"))
+            son_alis = sorgu_alislar(row("dteFisTarihi"), row("lFisNo"), row("sKodu"))
 
             Dim sayac As Integer = 0
             Dim alissrow As DataRow
