@@ -159,23 +159,27 @@ Public Class StokAkisTests
     <Test>
     Public Sub IadelerinEMaddesiDepoDagiliminiHMaddesiHareketleriAcar()
         Dim depolar As String = Nothing, hepsi As String = Nothing, cikislar As String = Nothing, firmasiz As String = Nothing, baslik As String = Nothing
-        Ekraninda(Of frm_tbStokIade)(Function(p) p.btn_Iadeler,
-                                     Sub(i)
-                                         i.sec_depo.SelectedValue = "AKS2"
-                                         Tikla(i.Button2)
-                                         Cevapla(Sub() BarTikla(i, "E"), adim:=Sub(f) depolar = Satirlar(CType(CType(f, frm_Stok_Envanter).GridControl1.DataSource, DataTable), "sDepo", "GIREN", "CIKAN", "KALAN"))
-                                         Cevapla(Sub() BarTikla(i, "H"), adim:=Sub(f)
-                                                                                  Dim h As frm_Stok_Hareketleri = CType(f, frm_Stok_Hareketleri)
-                                                                                  Dim alanlar() As String = {"sFisTipi", "sDepo", "lGirisMiktar1", "lCikisMiktar1", "sFirma"}
-                                                                                  baslik = h.lbl_sKodu.Text & " " & h.lbl_sAciklama.Text & " " & h.sec_giris.Text
-                                                                                  hepsi = Satirlar(CType(h.GridControl1.DataSource, DataTable), alanlar)
-                                                                                  h.sec_giris.Text = "Çıkış"
-                                                                                  cikislar = Satirlar(CType(h.GridControl1.DataSource, DataTable), alanlar)
-                                                                                  h.sec_giris.Text = "[Tümü]"
-                                                                                  h.sec_Firma.Checked = True
-                                                                                  firmasiz = Satirlar(CType(h.GridControl1.DataSource, DataTable), alanlar)
-                                                                              End Sub)
-                                     End Sub)
+        Dim magaza As String = KeyCode.sMagaza
+        Try
+            Ekraninda(Of frm_tbStokIade)(Function(p) p.btn_Iadeler,
+                                         Sub(i)
+                                             Tikla(i.Button2)
+                                             Cevapla(Sub() BarTikla(i, "E"), adim:=Sub(f) depolar = Satirlar(CType(CType(f, frm_Stok_Envanter).GridControl1.DataSource, DataTable), "sDepo", "GIREN", "CIKAN", "KALAN"))
+                                             Cevapla(Sub() BarTikla(i, "H"), adim:=Sub(f)
+                                                                                      Dim h As frm_Stok_Hareketleri = CType(f, frm_Stok_Hareketleri)
+                                                                                      Dim alanlar() As String = {"sFisTipi", "sDepo", "lGirisMiktar1", "lCikisMiktar1", "sFirma"}
+                                                                                      baslik = h.lbl_sKodu.Text & " " & h.lbl_sAciklama.Text & " " & h.sec_giris.Text
+                                                                                      hepsi = Satirlar(CType(h.GridControl1.DataSource, DataTable), alanlar)
+                                                                                      h.sec_giris.Text = "Çıkış"
+                                                                                      cikislar = Satirlar(CType(h.GridControl1.DataSource, DataTable), alanlar)
+                                                                                      h.sec_giris.Text = "[Tümü]"
+                                                                                      h.sec_Firma.Checked = True
+                                                                                      firmasiz = Satirlar(CType(h.GridControl1.DataSource, DataTable), alanlar)
+                                                                                  End Sub)
+                                         End Sub, Sub(p) KeyCode.sMagaza = "AKS2") ' the store login chose
+        Finally
+            KeyCode.sMagaza = magaza
+        End Try
         Assert.AreEqual("AKS2 9 1 8", depolar)
         Assert.AreEqual("AKS-002 Akış Pantolon [Tümü]", baslik)
         Assert.AreEqual("FA  AKS2 5 0 Akış Tedarik | FA  AKS2 4 0 Akış Tedarik | P   AKS2 0 1 ", hepsi)
