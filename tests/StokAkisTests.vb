@@ -111,7 +111,7 @@ Public Class StokAkisTests
 
     <Test>
     Public Sub GelenStoklarinMaddeleriDepoDagiliminiBekleyenleriVeReyonFisiniAcar()
-        Dim depolar As String = Nothing, toplam As String = Nothing, bekleyen As frm_satis_bekleyen_onaysiz = Nothing, reyon As frm_tbReyon = Nothing
+        Dim depolar As String = Nothing, toplam As String = Nothing, satislar As String = Nothing, bekleyen As frm_satis_bekleyen_onaysiz = Nothing, reyon As frm_tbReyon = Nothing
         Ekraninda(Of frm_Stok_Liste_Gelen)(Function(p) p.btn_GelenStoklar,
                                             Sub(g)
                                                 Gelenler(g, "AKS1")
@@ -119,16 +119,21 @@ Public Class StokAkisTests
                                                                                          Dim e As frm_Stok_Envanter = CType(f, frm_Stok_Envanter)
                                                                                          depolar = e.lbl_sKodu.Text & " " & e.lbl_sAciklama.Text & ": " & Satirlar(CType(e.GridControl1.DataSource, DataTable), "sDepo", "GIREN", "CIKAN", "KALAN", "BEKLEYEN")
                                                                                          toplam = e.lbl_Mevcut.Text & "|" & e.lbl_Bekleyen.Text & "|" & e.lbl_Net.Text
+                                                                                         ' "Analiz" adds the sales figures.
+                                                                                         Tikla(e.sec_bSatisli)
+                                                                                         satislar = Satirlar(CType(e.GridControl1.DataSource, DataTable), "sDepo", "KALAN", "BEKLEYEN", "H", "HH", "SST")
                                                                                      End Sub)
                                                 Cevapla(Sub() BarTikla(g, "B"), adim:=Sub(f) bekleyen = CType(f, frm_satis_bekleyen_onaysiz))
                                                 ' The new shelf slip (fis_yeni: no item of the screen calls it).
                                                 Cevapla(Sub() Cagir(g, "fis_yeni"), adim:=Sub(f) reyon = CType(f, frm_tbReyon))
                                             End Sub, Sub(p)
                                                          p.sKullanici = "AKSKULLANICI"
+                                                         KeyCode.dteSistemTarihi = Today ' the business date login sets
                                                          p.sFiyatTipi1 = "AK1" : p.sFiyatTipi2 = "AK2" : p.sFiyatTipi3 = "AK3" : p.sFiyatA = "AKA" : p.sFiyatM = "AKM"
                                                      End Sub)
         Assert.AreEqual("AKS-001 Akış Gömlek: AKS1 18 3 15 2 | AKS2 0 2 -2 0", depolar)
         Assert.AreEqual("M: 13|B:2|N: 11", toplam)
+        Assert.AreEqual("AKS1 15 2 3 0 " & Today.AddDays(-1).ToString() & " | AKS2 -2 0 2 0 " & Today.ToString(), satislar)
         Assert.AreEqual(New Object() {"AKS-001", "", #1/1/1900#, #12/31/2048#, "AKSKULLANICI", "AKS-001", "Akış Gömlek", TestDatabase.Connection},
                         New Object() {bekleyen.StokKodu, bekleyen.lKodu, bekleyen.tarih1, bekleyen.tarih2, bekleyen.sKullanici, bekleyen.lbl_sKodu.Text, bekleyen.lbl_sAciklama.Text, bekleyen.sConnection})
         Assert.AreEqual({TestDatabase.Connection, "AKSKULLANICI", "1", "AK1", "AK2", "AK3", "AKA", "AKM"},
