@@ -526,6 +526,10 @@ Public Class frm_Stok_Liste_Gelen
         analiz_bekleyen()
     End Sub
 
+    Private Sub BarButtonItem7_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem7.ItemClick
+        fis_yeni()
+    End Sub
+
     Private Sub BarButtonItem3_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         Me.Close()
     End Sub

@@ -124,8 +124,8 @@ Public Class StokAkisTests
                                                                                          satislar = Satirlar(CType(e.GridControl1.DataSource, DataTable), "sDepo", "KALAN", "BEKLEYEN", "H", "HH", "SST")
                                                                                      End Sub)
                                                 Cevapla(Sub() BarTikla(g, "B"), adim:=Sub(f) bekleyen = CType(f, frm_satis_bekleyen_onaysiz))
-                                                ' The new shelf slip (fis_yeni: no item of the screen calls it).
-                                                Cevapla(Sub() Cagir(g, "fis_yeni"), adim:=Sub(f) reyon = CType(f, frm_tbReyon))
+                                                ' Y: a new shelf slip.
+                                                Cevapla(Sub() BarTikla(g, "Y"), adim:=Sub(f) reyon = CType(f, frm_tbReyon))
                                             End Sub, Sub(p)
                                                          p.sKullanici = "AKSKULLANICI"
                                                          KeyCode.dteSistemTarihi = Today ' the business date login sets

@@ -78,7 +78,7 @@ Public Class TalepReyonTests
 
     ''' <summary>
     ''' The retail menu, with price type 1 as login sets it, opens frm_Stok_Liste_Gelen by "Gelen
-    ''' Stoklar"; its new-slip routine (fis_yeni, which no item of its own calls) opens frm_tbReyon.
+    ''' Stoklar"; its Y item opens a new shelf slip (frm_tbReyon).
     ''' </summary>
     Private Shared Sub ReyonFisiGirisinde(ByVal adimlar As Action(Of frm_tbReyon), ByVal sonra As Action(Of frm_Perakende))
         TestDatabase.Run(TestDatabase.Name, "IF NOT EXISTS (SELECT * FROM tbStok WHERE sKodu = 'H20RYN1') " &
@@ -91,7 +91,7 @@ Public Class TalepReyonTests
         AnaMenude(AdminNo(), Sub(m)
                                  m.sFiyatTipi1 = "1"
                                  Cevapla(Sub() Tikla(m.SimpleButton9), adim:=Sub(p)
-                                                                                 Cevapla(Sub() Tikla(CType(p, frm_Perakende).btn_GelenStoklar), adim:=Sub(g) Cevapla(Sub() Cagir(g, "fis_yeni"), adim:=Sub(r) adimlar(CType(r, frm_tbReyon))))
+                                                                                 Cevapla(Sub() Tikla(CType(p, frm_Perakende).btn_GelenStoklar), adim:=Sub(g) Cevapla(Sub() BarTikla(g, "Y"), adim:=Sub(r) adimlar(CType(r, frm_tbReyon))))
                                                                                  sonra(CType(p, frm_Perakende))
                                                                              End Sub)
                              End Sub)
