@@ -62,6 +62,22 @@ Public Module KeyCode
     End Function
 
     ''' <summary>
+    ''' Runs a prepared command on a new connection to the given database and returns its rows in
+    ''' table TABLE1.
+    ''' </summary>
+    Public Function sorgu(ByVal command As SqlCommand, ByVal baglanti As String) As DataSet
+        Dim ds As New DataSet
+        Using cn As New SqlConnection(baglanti)
+            command.Connection = cn
+            command.CommandTimeout = 0
+            cn.Open()
+            Dim da As New SqlDataAdapter(command)
+            da.Fill(ds, "TABLE1")
+        End Using
+        Return ds
+    End Function
+
+    ''' <summary>
     ''' Puts the firm and period into table names: "*!F" becomes "F0" and nFirmaNo, "!D" becomes
     ''' "D000" and nDonemNo.
     ''' </summary>

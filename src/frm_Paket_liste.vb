@@ -18,21 +18,10 @@ Public Class frm_Paket_liste
                                       "WHERE sKoliKodu LIKE @sKoliKodu + '%' GROUP BY sKoliKodu ORDER BY sKoliKodu")
         command.Parameters.AddWithValue("@sKoliKodu", Trim(txt_sAra.Text))
 
-        dataset1 = sorgu(command)
+        dataset1 = sorgu(command, sConnection)
         dg.DataSource = dataset1.Tables(0)
         lbl_sAciklama.Text = "[Kayıt: " & dataset1.Tables(0).Rows.Count & "]"
     End Sub
-    Private Function sorgu(ByVal command As SqlCommand) As DataSet
-        Dim adapter As SqlDataAdapter = New SqlDataAdapter(command)
-        Dim conn As SqlConnection = New SqlConnection(sConnection)
-        command.CommandTimeout = 0
-        command.Connection = conn
-        conn.Open()
-        Dim ds As DataSet = New DataSet
-        adapter.Fill(ds, "TABLE1")
-        conn.Close()
-        Return ds
-    End Function
     Private Sub frm_Paket_liste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ara()
     End Sub

@@ -18,7 +18,7 @@ Public Class frm_tbNakitKasa
         command.Parameters.AddWithValue("@dteFisTarihi1", txt_dteFisTarihi1.Value.Date)
         command.Parameters.AddWithValue("@dteFisTarihi2", txt_dteFisTarihi2.Value.Date.AddDays(1))
 
-        dataset1 = sorgu(command)
+        dataset1 = sorgu(command, sConnection)
         dg.DataSource = dataset1.Tables(0)
 
         Dim lGiris As Decimal = 0
@@ -29,17 +29,6 @@ Public Class frm_tbNakitKasa
         Next
         lbl_sAciklama.Text = "G: " & Format(lGiris, "#,0.00") & "  Ç: " & Format(lCikis, "#,0.00") & "  B: " & Format(lGiris - lCikis, "#,0.00")
     End Sub
-    Private Function sorgu(ByVal command As SqlCommand) As DataSet
-        Dim adapter As SqlDataAdapter = New SqlDataAdapter(command)
-        Dim conn As SqlConnection = New SqlConnection(sConnection)
-        command.CommandTimeout = 0
-        command.Connection = conn
-        conn.Open()
-        Dim ds As DataSet = New DataSet
-        adapter.Fill(ds, "TABLE1")
-        conn.Close()
-        Return ds
-    End Function
     Private Sub frm_tbNakitKasa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txt_dteFisTarihi1.Value = Today
         txt_dteFisTarihi2.Value = Today

@@ -19,19 +19,8 @@ Public Class frm_tbReyon
 
     Private dataset1 As DataSet
 
-    Private Function sorgu(ByVal command As SqlCommand) As DataSet
-        Dim adapter As SqlDataAdapter = New SqlDataAdapter(command)
-        Dim conn As SqlConnection = New SqlConnection(sConnection)
-        command.CommandTimeout = 0
-        command.Connection = conn
-        conn.Open()
-        Dim ds As DataSet = New DataSet
-        adapter.Fill(ds, "TABLE1")
-        conn.Close()
-        Return ds
-    End Function
     Private Sub dataload_Depo()
-        Dim ds_depo As DataSet = sorgu(New SqlCommand("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT     sDepo, sAciklama FROM         tbDepo ORDER BY sDepo"))
+        Dim ds_depo As DataSet = sorgu(New SqlCommand("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT     sDepo, sAciklama FROM         tbDepo ORDER BY sDepo"), sConnection)
         sec_sDepo.DataSource = ds_depo.Tables(0)
         sec_sDepo.DisplayMember = "sDepo"
         sec_sDepo.ValueMember = "sDepo"
@@ -51,7 +40,7 @@ Public Class frm_tbReyon
                                       "FROM tbStok WHERE sKodu = @sKodu OR nStokID IN (SELECT nStokID FROM tbStokBarkodu WHERE sBarkod = @sKodu)")
         command.Parameters.AddWithValue("@sKodu", sKodu)
         command.Parameters.AddWithValue("@sFiyatTipi", sFiyat1 & "")
-        Dim ds As DataSet = sorgu(command)
+        Dim ds As DataSet = sorgu(command, sConnection)
         If ds.Tables(0).Rows.Count = 0 Then
             MsgBox("Stok Bulunamadı: " & sKodu, MsgBoxStyle.Information, "Uyarı")
             Exit Sub

@@ -30,26 +30,15 @@ Public Class frm_tbReyon_Liste
         command.Parameters.AddWithValue("@dteFisTarihi1", txt_dteFisTarihi1.Value.Date)
         command.Parameters.AddWithValue("@dteFisTarihi2", txt_dteFisTarihi2.Value.Date.AddDays(1))
 
-        dataset1 = sorgu(command)
+        dataset1 = sorgu(command, sConnection)
         dg.DataSource = dataset1.Tables(0)
         lbl_sAciklama.Text = "[Kayıt: " & dataset1.Tables(0).Rows.Count & "]"
     End Sub
-    Private Function sorgu(ByVal command As SqlCommand) As DataSet
-        Dim adapter As SqlDataAdapter = New SqlDataAdapter(command)
-        Dim conn As SqlConnection = New SqlConnection(sConnection)
-        command.CommandTimeout = 0
-        command.Connection = conn
-        conn.Open()
-        Dim ds As DataSet = New DataSet
-        adapter.Fill(ds, "TABLE1")
-        conn.Close()
-        Return ds
-    End Function
     Private Sub frm_tbReyon_Liste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txt_dteFisTarihi1.Value = Today
         txt_dteFisTarihi2.Value = Today
 
-        For Each row As DataRow In sorgu(New SqlCommand("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT DISTINCT sFisTipi FROM tbReyon ORDER BY sFisTipi")).Tables(0).Rows
+        For Each row As DataRow In sorgu(New SqlCommand("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT DISTINCT sFisTipi FROM tbReyon ORDER BY sFisTipi"), sConnection).Tables(0).Rows
             sec_sIslem.Properties.Items.Add(Trim(row("sFisTipi")))
         Next
         If Not sec_sIslem.Properties.Items.Contains(sFisTipi) Then sec_sIslem.Properties.Items.Add(sFisTipi)
