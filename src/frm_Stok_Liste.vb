@@ -55,16 +55,9 @@ Public Class frm_Stok_Liste
     End Sub
 
     Private Function sorgu(ByVal query As String, ByVal ParamArray parametreler() As SqlParameter) As DataSet
-        Dim connection As New SqlConnection(sConnection)
-        Dim command As New SqlCommand(query, connection)
-        Dim adapter As New SqlDataAdapter(command)
-        command.CommandTimeout = 0
+        Dim command As New SqlCommand(query)
         command.Parameters.AddRange(parametreler)
-        connection.Open()
-        Dim DataSet As New DataSet
-        adapter.Fill(DataSet, "TABLE1")
-        connection.Close()
-        Return DataSet
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 
     Private Function sorgu_parametre(ByVal ad As String, ByVal deger As Object) As SqlParameter

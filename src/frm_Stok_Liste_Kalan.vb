@@ -89,15 +89,9 @@ Public Class frm_Stok_Liste_Kalan
     End Sub
 
     Private Function sorgu(ByVal query As String, ByVal ParamArray parametreler() As SqlParameter) As DataSet
-        Dim ds As New DataSet
-        Using conn As New SqlConnection(sConnection), command As New SqlCommand(query, conn)
-            command.CommandTimeout = 0
-            command.Parameters.AddRange(parametreler)
-            conn.Open()
-            Dim adapter As New SqlDataAdapter(command)
-            adapter.Fill(ds, "TABLE1")
-        End Using
-        Return ds
+        Dim command As New SqlCommand(query)
+        command.Parameters.AddRange(parametreler)
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 
     Private Function sorgu_query(ByVal query As String) As String
