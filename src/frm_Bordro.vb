@@ -24,12 +24,7 @@ Public Class frm_Bordro
     End Function
 
     Private Function sorgu_tablo(ByVal query As String, ByVal ParamArray degerler() As Object) As DataTable
-        Dim ds As New DataSet
-        Using cn As New SqlConnection(sconnection)
-            Dim da As New SqlDataAdapter(komut(query, cn, degerler))
-            da.Fill(ds, "TABLE1")
-        End Using
-        Return ds.Tables(0)
+        Return sorgu(komut(query, Nothing, degerler), sconnection).Tables(0)
     End Function
 
     ''' <summary>The column of the slip's amounts for its direction.</summary>

@@ -25,21 +25,9 @@ Public Class frm_Cari_Iletisim
     End Sub
 
     Private Function sorgu(ByVal query As String, ByVal nFirmaID As String) As DataSet
-        Dim komutNesnesi As New SqlCommand
-        Dim veriAdaptoru As New SqlDataAdapter
-        Dim baglanti As New SqlConnection(sConnection)
-        veriAdaptoru.SelectCommand = komutNesnesi
-        komutNesnesi.CommandText = query
-        komutNesnesi.Parameters.AddWithValue("@nFirmaID", CInt(Val(nFirmaID)))
-        komutNesnesi.Connection = baglanti
-        komutNesnesi.CommandTimeout = 0
-        If baglanti.State = ConnectionState.Closed Then
-            baglanti.Open()
-        End If
-        Dim dataSet As New DataSet
-        veriAdaptoru.Fill(dataSet, "TABLE1")
-        baglanti.Close()
-        Return dataSet
+        Dim command As New SqlCommand(query)
+        command.Parameters.AddWithValue("@nFirmaID", CInt(Val(nFirmaID)))
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 
     Private Sub frm_Cari_Iletisim_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing

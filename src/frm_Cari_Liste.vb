@@ -35,21 +35,9 @@ Public Class frm_Cari_Liste
 
 #Region "sorgu"
     Private Function sorgu(ByVal query As String, ByVal sAra As String) As DataSet
-        Dim komutNesnesi As New SqlCommand
-        Dim veriAdaptoru As New SqlDataAdapter
-        Dim baglanti As New SqlConnection(sConnection)
-        veriAdaptoru.SelectCommand = komutNesnesi
-        komutNesnesi.CommandText = query
-        komutNesnesi.Parameters.AddWithValue("@sAra", If(sAra, ""))
-        komutNesnesi.Connection = baglanti
-        komutNesnesi.CommandTimeout = 0
-        If baglanti.State = ConnectionState.Closed Then
-            baglanti.Open()
-        End If
-        Dim dataSet As New DataSet
-        veriAdaptoru.Fill(dataSet, "TABLE1")
-        baglanti.Close()
-        Return dataSet
+        Dim command As New SqlCommand(query)
+        command.Parameters.AddWithValue("@sAra", If(sAra, ""))
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 #End Region
 

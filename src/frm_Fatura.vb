@@ -277,15 +277,9 @@ Public Class frm_Fatura
     End Sub
 
     Private Function sorgu(ByVal query As String) As DataSet
-        Dim ds As New DataSet
-        Using cn As New SqlConnection(sConnection), command As New SqlCommand(query, cn)
-            parametreler(command)
-            command.CommandTimeout = 0
-            cn.Open()
-            Dim da As New SqlDataAdapter(command)
-            da.Fill(ds, "TABLE1")
-        End Using
-        Return ds
+        Dim command As New SqlCommand(query)
+        parametreler(command)
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 
     Private Sub BarButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn_Ekle.ItemClick

@@ -21,15 +21,9 @@ Public Class frm_Kasiyer
     Dim ds_kasa, ds_magaza As DataSet
 
     Private Function sorgu(ByVal query As String, Optional ByVal parametreler As SqlParameter() = Nothing) As DataSet
-        Dim ds As New DataSet
-        Using cn As New SqlConnection(KeyCode.sConnection), cm As New SqlCommand(query, cn)
-            cm.CommandTimeout = 0
-            If parametreler IsNot Nothing Then cm.Parameters.AddRange(parametreler)
-            Dim da As New SqlDataAdapter(cm)
-            cn.Open()
-            da.Fill(ds, "TABLE1")
-        End Using
-        Return ds
+        Dim command As New SqlCommand(query)
+        If parametreler IsNot Nothing Then command.Parameters.AddRange(parametreler)
+        Return KeyCode.sorgu(command, KeyCode.sConnection)
     End Function
 
     ''' <summary>

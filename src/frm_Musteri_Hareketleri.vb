@@ -24,14 +24,9 @@ Public Class frm_Musteri_Hareketleri
     End Sub
 
     Private Function sorgu(ByVal query As String) As DataSet
-        Dim ds As New DataSet
-        Using baglanti As New SqlConnection(sConnection), komut As New SqlCommand(query, baglanti)
-            komut.Parameters.AddWithValue("@nMusteriID", nMusteriID)
-            baglanti.Open()
-            Dim adapter As New SqlDataAdapter(komut)
-            adapter.Fill(ds, "TABLE1")
-        End Using
-        Return ds
+        Dim command As New SqlCommand(query)
+        command.Parameters.AddWithValue("@nMusteriID", nMusteriID)
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 
     Private Sub frm_Musteri_Hareketleri_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

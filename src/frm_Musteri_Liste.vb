@@ -32,14 +32,9 @@ Public Class frm_Musteri_Liste
     End Sub
 
     Private Function sorgu(ByVal query As String, ByVal ara As String) As DataSet
-        Dim ds As New DataSet
-        Using baglanti As New SqlConnection(sConnection), komut As New SqlCommand(query, baglanti)
-            komut.Parameters.AddWithValue("@ara", ara)
-            baglanti.Open()
-            Dim adapter As New SqlDataAdapter(komut)
-            adapter.Fill(ds, "TABLE1")
-        End Using
-        Return ds
+        Dim command As New SqlCommand(query)
+        command.Parameters.AddWithValue("@ara", ara)
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 
     Private Sub frm_Musteri_Liste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

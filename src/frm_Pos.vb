@@ -27,15 +27,9 @@ Public Class frm_Pos
     Dim ds_satir As DataSet
 
     Private Function sorgu(ByVal query As String, Optional ByVal parametreler As SqlParameter() = Nothing) As DataSet
-        Dim ds As New DataSet
-        Using cn As New SqlConnection(Connection), cm As New SqlCommand(query, cn)
-            cm.CommandTimeout = 0
-            If parametreler IsNot Nothing Then cm.Parameters.AddRange(parametreler)
-            Dim da As New SqlDataAdapter(cm)
-            cn.Open()
-            da.Fill(ds, "TABLE1")
-        End Using
-        Return ds
+        Dim command As New SqlCommand(query)
+        If parametreler IsNot Nothing Then command.Parameters.AddRange(parametreler)
+        Return KeyCode.sorgu(command, Connection)
     End Function
 
     Private Function calistir(ByVal cn As SqlConnection, ByVal query As String, ByVal ParamArray parametreler As SqlParameter()) As Object

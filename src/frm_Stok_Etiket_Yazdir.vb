@@ -30,8 +30,7 @@ Public Class frm_Stok_Etiket_Yazdir
 
     ''' <summary>One stock's label row: code, name, main barcode and the four prices.</summary>
     Private Function sorgu_etiket(ByVal nStokID As Long) As DataSet
-        Dim ds As New DataSet
-        Using conn As New SqlConnection(sConnection), command As New SqlCommand(sorgu_query("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
+        Dim command As New SqlCommand(sorgu_query("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                 "SELECT tbStok.nStokID, tbStok.sKodu, tbStok.sAciklama, " & _
                 "ISNULL((SELECT MIN(sBarkod) FROM tbStokBarkodu WHERE nStokID = tbStok.nStokID AND nKisim = 0), '') AS sBarkod, " & _
                 "CAST(0 AS MONEY) AS lMiktar, " & _
@@ -39,24 +38,13 @@ Public Class frm_Stok_Etiket_Yazdir
                 "ISNULL((SELECT isnull(lFiyat, 0) FROM tbStokFiyati WHERE nStokID = tbStok.nStokID AND sFiyatTipi = @sFiyat2), 0) AS lFiyat2, " & _
                 "ISNULL((SELECT isnull(lFiyat, 0) FROM tbStokFiyati WHERE nStokID = tbStok.nStokID AND sFiyatTipi = @sFiyat3), 0) AS lFiyat3, " & _
                 "ISNULL((SELECT isnull(lFiyat, 0) FROM tbStokFiyati WHERE nStokID = tbStok.nStokID AND sFiyatTipi = @sFiyat4), 0) AS lFiyat4 " & _
-                "FROM tbStok WHERE tbStok.nStokID = @nStokID"), conn)
-            command.CommandTimeout = 0
-            command.Parameters.AddWithValue("@nStokID", nStokID)
-            command.Parameters.AddWithValue("@sFiyat1", Convert.ToString(sFiyat1))
-            command.Parameters.AddWithValue("@sFiyat2", Convert.ToString(sFiyat2))
-            command.Parameters.AddWithValue("@sFiyat3", Convert.ToString(sFiyat3))
-            command.Parameters.AddWithValue("@sFiyat4", Convert.ToString(sFiyat4))
-            conn.Open()
-            Dim adapter As New SqlDataAdapter(command)
-            adapter.Fill(ds, "TABLE1")
-        End Using
-        Return ds
-    End Function
-
-    Private Function sorgu_query(ByVal query As String) As String
-        query = Replace(query, "*!F", "F0" & nFirmaNo.ToString)
-        query = Replace(query, "!D", "D000" & nDonemNo.ToString)
-        Return query
+                "FROM tbStok WHERE tbStok.nStokID = @nStokID"))
+        command.Parameters.AddWithValue("@nStokID", nStokID)
+        command.Parameters.AddWithValue("@sFiyat1", Convert.ToString(sFiyat1))
+        command.Parameters.AddWithValue("@sFiyat2", Convert.ToString(sFiyat2))
+        command.Parameters.AddWithValue("@sFiyat3", Convert.ToString(sFiyat3))
+        command.Parameters.AddWithValue("@sFiyat4", Convert.ToString(sFiyat4))
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 
     ''' <summary>The stocks picked in the stock list with a quantity join the list.</summary>

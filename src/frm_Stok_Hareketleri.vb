@@ -40,12 +40,6 @@ Public Class frm_Stok_Hareketleri
         Return KeyCode.sorgu(command, sConnection)
     End Function
 
-    Private Function sorgu_query(ByVal query As String) As String
-        query = Replace(query, "*!F", "F0" & nFirmaNo.ToString)
-        query = Replace(query, "!D", "D000" & nDonemNo.ToString)
-        Return query
-    End Function
-
     Private Sub frm_Stok_Hareketleri_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ara()
         loaded = True

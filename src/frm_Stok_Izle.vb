@@ -68,12 +68,6 @@ Public Class frm_Stok_Izle
         Return parametre
     End Function
 
-    Private Function sorgu_query(ByVal query As String) As String
-        query = Replace(query, "*!F", "F0" & nFirmaNo.ToString)
-        query = Replace(query, "!D", "D000" & nDonemNo.ToString)
-        Return query
-    End Function
-
     Private Sub txt_sAra_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_sAra.KeyDown
         If e.KeyCode = Keys.Enter AndAlso Trim(txt_sAra.Text) <> "" Then ara()
     End Sub

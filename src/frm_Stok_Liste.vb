@@ -66,12 +66,6 @@ Public Class frm_Stok_Liste
         Return parametre
     End Function
 
-    Private Function sorgu_query(ByVal query As String) As String
-        query = Replace(query, "*!F", "F0" & nFirmaNo.ToString)
-        query = Replace(query, "!D", "D000" & nDonemNo.ToString)
-        Return query
-    End Function
-
     ''' <summary>
     ''' As a picker: OK when a row is there. When no row was given a quantity, the focused row is
     ''' the pick, with a quantity of 1, for the callers that take the rows with one.

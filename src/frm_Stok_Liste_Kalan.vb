@@ -94,12 +94,6 @@ Public Class frm_Stok_Liste_Kalan
         Return KeyCode.sorgu(command, sConnection)
     End Function
 
-    Private Function sorgu_query(ByVal query As String) As String
-        query = Replace(query, "*!F", "F0" & nFirmaNo.ToString)
-        query = Replace(query, "!D", "D000" & nDonemNo.ToString)
-        Return query
-    End Function
-
     Private Sub Stok_Envanter()
         If dataset1 IsNot Nothing AndAlso dataset1.Tables(0).Rows.Count > 0 Then
             Dim row As DataRow = dataset1.Tables(0).Rows(dg.CurrentRowIndex)

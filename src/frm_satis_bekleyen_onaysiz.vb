@@ -43,17 +43,12 @@ Public Class frm_satis_bekleyen_onaysiz
     End Sub
 
     Private Function sorgu(ByVal query As String) As DataSet
-        Dim ds As New DataSet
-        Using baglanti As New SqlConnection(sConnection), komut As New SqlCommand(query, baglanti)
-            komut.Parameters.AddWithValue("@lKodu", Trim(lKodu))
-            komut.Parameters.AddWithValue("@StokKodu", Trim(StokKodu))
-            komut.Parameters.AddWithValue("@tarih1", tarih1)
-            komut.Parameters.AddWithValue("@tarih2", tarih2)
-            baglanti.Open()
-            Dim adapter As New SqlDataAdapter(komut)
-            adapter.Fill(ds, "TABLE1")
-        End Using
-        Return ds
+        Dim command As New SqlCommand(query)
+        command.Parameters.AddWithValue("@lKodu", Trim(lKodu))
+        command.Parameters.AddWithValue("@StokKodu", Trim(StokKodu))
+        command.Parameters.AddWithValue("@tarih1", tarih1)
+        command.Parameters.AddWithValue("@tarih2", tarih2)
+        Return KeyCode.sorgu(command, sConnection)
     End Function
 
     Private Sub frm_satis_bekleyen_onaysiz_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
