@@ -19,6 +19,7 @@ Partial Class frm_Musteri_Liste
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Me.txt_sAra = New DevExpress.XtraEditors.TextEdit
         Me.sec_konum = New DevExpress.XtraEditors.ComboBoxEdit
         Me.Button1 = New DevExpress.XtraEditors.SimpleButton
@@ -29,9 +30,17 @@ Partial Class frm_Musteri_Liste
         Me.colsGSM = New System.Windows.Forms.DataGridTextBoxColumn
         Me.colsEvTelefonu = New System.Windows.Forms.DataGridTextBoxColumn
         Me.lbl_info = New DevExpress.XtraEditors.LabelControl
+        Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar3 = New DevExpress.XtraBars.Bar
+        Me.BarButtonItem7 = New DevExpress.XtraBars.BarButtonItem
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl
         CType(Me.txt_sAra.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.sec_konum.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dg, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'txt_sAra
@@ -82,7 +91,7 @@ Partial Class frm_Musteri_Liste
         Me.dg.ReadOnly = True
         Me.dg.SelectionBackColor = System.Drawing.Color.Firebrick
         Me.dg.SelectionForeColor = System.Drawing.Color.White
-        Me.dg.Size = New System.Drawing.Size(225, 230)
+        Me.dg.Size = New System.Drawing.Size(225, 208)
         Me.dg.TabIndex = 3
         Me.dg.TableStyles.AddRange(New System.Windows.Forms.DataGridTableStyle() {Me.DataGridTableStyle1})
         '
@@ -130,11 +139,73 @@ Partial Class frm_Musteri_Liste
         'lbl_info
         '
         Me.lbl_info.Appearance.Font = New System.Drawing.Font("Tahoma", 7.0!)
-        Me.lbl_info.Location = New System.Drawing.Point(8, 268)
+        Me.lbl_info.Location = New System.Drawing.Point(8, 246)
         Me.lbl_info.Name = "lbl_info"
         Me.lbl_info.Size = New System.Drawing.Size(6, 11)
         Me.lbl_info.TabIndex = 4
         Me.lbl_info.Text = "*"
+        '
+        'BarManager1
+        '
+        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar3})
+        Me.BarManager1.DockControls.Add(Me.barDockControlTop)
+        Me.BarManager1.DockControls.Add(Me.barDockControlBottom)
+        Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
+        Me.BarManager1.DockControls.Add(Me.barDockControlRight)
+        Me.BarManager1.Form = Me
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItem7})
+        Me.BarManager1.MaxItemId = 1
+        Me.BarManager1.StatusBar = Me.Bar3
+        '
+        'Bar3
+        '
+        Me.Bar3.BarName = "Status bar"
+        Me.Bar3.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Bottom
+        Me.Bar3.DockCol = 0
+        Me.Bar3.DockRow = 0
+        Me.Bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
+        Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem7)})
+        Me.Bar3.OptionsBar.AllowQuickCustomization = False
+        Me.Bar3.OptionsBar.DrawDragBorder = False
+        Me.Bar3.OptionsBar.UseWholeRow = True
+        Me.Bar3.Text = "Status bar"
+        '
+        'BarButtonItem7
+        '
+        Me.BarButtonItem7.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.BarButtonItem7.Caption = "Vazgeç"
+        Me.BarButtonItem7.Id = 0
+        Me.BarButtonItem7.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.BarButtonItem7.ItemAppearance.Normal.Options.UseFont = True
+        Me.BarButtonItem7.Name = "BarButtonItem7"
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Size = New System.Drawing.Size(240, 0)
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 268)
+        Me.barDockControlBottom.Size = New System.Drawing.Size(240, 22)
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 268)
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(240, 0)
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 268)
         '
         'frm_Musteri_Liste
         '
@@ -146,6 +217,10 @@ Partial Class frm_Musteri_Liste
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.sec_konum)
         Me.Controls.Add(Me.txt_sAra)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
         Me.Name = "frm_Musteri_Liste"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -153,6 +228,7 @@ Partial Class frm_Musteri_Liste
         CType(Me.txt_sAra.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sec_konum.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dg, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -167,4 +243,11 @@ Partial Class frm_Musteri_Liste
     Friend WithEvents colsGSM As System.Windows.Forms.DataGridTextBoxColumn
     Friend WithEvents colsEvTelefonu As System.Windows.Forms.DataGridTextBoxColumn
     Friend WithEvents lbl_info As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
 End Class

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The customer list (tbMusteri): the text in txt_sAra is sought at the start of the field chosen
-''' in sec_konum. Callers may preset both; a preset text is sought on Load.
+''' in sec_konum. Callers may preset both; a preset text is sought on Load. Vazgeç closes it.
 ''' </summary>
 Public Class frm_Musteri_Liste
     Public sConnection As String = ""
@@ -62,5 +62,9 @@ Public Class frm_Musteri_Liste
 
     Private Sub txt_sAra_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_sAra.Validated
         InputKeyboard.HideKeyboard()
+    End Sub
+
+    Private Sub BarButtonItem7_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem7.ItemClick
+        Me.Close()
     End Sub
 End Class

@@ -74,7 +74,7 @@ Public Class MusteriTests
         Musteri(918001, "M18Ayşe", "Kaya")
         Musteri(918002, "M18Ayten", "Yıldız")
         Musteri(918003, "M18Burak", "Ay")
-        Dim tumu As DataTable = Nothing, adla As DataTable = Nothing, kodla As DataTable = Nothing
+        Dim tumu As DataTable = Nothing, adla As DataTable = Nothing, kodla As DataTable = Nothing, kapandi As Boolean
         PerakendeMenude(Sub(p) Cevapla(Sub() Tikla(p.btn_Musteri), adim:=Sub(f)
                                                                           Dim l As frm_Musteri_Liste = CType(f, frm_Musteri_Liste)
                                                                           Assert.AreEqual("Adı+Soyadı", l.sec_konum.Text)
@@ -87,7 +87,10 @@ Public Class MusteriTests
                                                                           l.txt_sAra.Text = "918003"
                                                                           Tikla(l.Button1)
                                                                           kodla = CType(l.dg.DataSource, DataTable)
+                                                                          BarTikla(l, "Vazgeç")
+                                                                          kapandi = Not l.Visible
                                                                       End Sub))
+        Assert.IsTrue(kapandi, "Vazgeç closes the list")
         Assert.AreEqual(3, tumu.Select("lKodu >= 918001 AND lKodu <= 918003").Length)
         CollectionAssert.AreEquivalent({"M18Ayşe Kaya", "M18Ayten Yıldız"}, adla.Rows.Cast(Of DataRow)().Select(Function(r) r("Musteri")))
         Assert.AreEqual(1, kodla.Rows.Count)
