@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The customer card (tbMusteri). With yeni = True Kaydet enters a new customer and answers OK;
-''' an empty code takes the next free one. Otherwise the caller fills the boxes to show a customer.
+''' an empty code takes the next free one, a non-numeric one is refused. Otherwise the caller
+''' fills the boxes to show a customer.
 ''' </summary>
 Public Class frm_Musteri_Kart
     Public sConnection As String = ""
@@ -44,6 +45,10 @@ Public Class frm_Musteri_Kart
 
     Private Sub btn_kaydet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_kaydet.Click
         If yeni Then
+            If Trim(txt_lKodu.Text) <> "" AndAlso Not IsNumeric(txt_lKodu.Text) Then
+                MsgBox("Lütfen Sayısal Veri Giriniz...!", MsgBoxStyle.Critical, "Uyarı")
+                Exit Sub
+            End If
             tbMusteri_kaydet_yeni()
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If

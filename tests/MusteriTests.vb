@@ -140,6 +140,12 @@ Public Class MusteriTests
                                                                                                                                                     Assert.IsFalse(kart.btn_sil.Enabled)
                                                                                                                                                     kart.txt_sAdi.Text = "M18Yeni"
                                                                                                                                                     kart.txt_sSoyadi.Text = "Müşteri"
+                                                                                                                                                    ' A code that is no number is refused, and the card stays.
+                                                                                                                                                    kart.txt_lKodu.Text = "abc"
+                                                                                                                                                    Dim uyari = Cevapla(Sub() Tikla(kart.btn_kaydet))
+                                                                                                                                                    StringAssert.Contains("Lütfen Sayısal Veri Giriniz...!", Metin(uyari.Single()))
+                                                                                                                                                    Assert.IsTrue(kart.Visible AndAlso kart.DialogResult = DialogResult.None)
+                                                                                                                                                    kart.txt_lKodu.Text = ""
                                                                                                                                                     Tikla(kart.btn_kaydet)
                                                                                                                                                     Assert.AreEqual(DialogResult.OK, kart.DialogResult)
                                                                                                                                                 End Sub)
