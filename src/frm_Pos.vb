@@ -62,15 +62,19 @@ Public Class frm_Pos
     End Sub
 
     ''' <summary>
-    ''' Loads the receipt being edited: its customer and date, its lines and what was paid on it.
+    ''' Loads the receipt being edited: its customer, date, store, cashier and till (its lines are
+    ''' saved with them), its lines and what was paid on it.
     ''' </summary>
     Private Sub fis_yukle()
         Dim pID As New SqlParameter("@nAlisVerisID", CInt(nAlisVerisID))
-        Dim ds As DataSet = sorgu("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT     tbAlisVeris.nMusteriID, tbAlisVeris.dteFaturaTarihi, tbMusteri.lKodu, tbMusteri.sAdi, tbMusteri.sSoyadi FROM         tbAlisVeris LEFT OUTER JOIN tbMusteri ON tbAlisVeris.nMusteriID = tbMusteri.nMusteriID WHERE     tbAlisVeris.nAlisVerisID = @nAlisVerisID", New SqlParameter() {pID})
+        Dim ds As DataSet = sorgu("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT     tbAlisVeris.nMusteriID, tbAlisVeris.dteFaturaTarihi, tbAlisVeris.sMagaza, tbAlisVeris.sKasiyerRumuzu, tbAlisVeris.nKasaNo, tbMusteri.lKodu, tbMusteri.sAdi, tbMusteri.sSoyadi FROM         tbAlisVeris LEFT OUTER JOIN tbMusteri ON tbAlisVeris.nMusteriID = tbMusteri.nMusteriID WHERE     tbAlisVeris.nAlisVerisID = @nAlisVerisID", New SqlParameter() {pID})
         If ds.Tables(0).Rows.Count > 0 Then
             Dim dr As DataRow = ds.Tables(0).Rows(0)
             nMusteriID = CLng(KeyCode.sorgu_sayi(dr("nMusteriID")))
             dteFisTarihi = CDate(dr("dteFaturaTarihi"))
+            sMagaza = Trim(dr("sMagaza").ToString)
+            sKasiyerRumuzu = Trim(dr("sKasiyerRumuzu").ToString)
+            nKasaNo = CLng(KeyCode.sorgu_sayi(dr("nKasaNo")))
             lKodu = dr("lKodu").ToString
             sAdi = Trim(dr("sAdi").ToString)
             sSoyadi = Trim(dr("sSoyadi").ToString)

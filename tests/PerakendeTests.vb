@@ -219,7 +219,13 @@ Public Class PerakendeTests
                              "INSERT INTO tbStokFisiDetayi (nAlisverisID, nStokID, lCikisMiktar1, lBrutFiyat) SELECT @id, nStokID, 1, 12.50 FROM tbStok WHERE sKodu = 'PRK-A'",
                              "INSERT INTO tbOdeme (nAlisverisID, nOdemeKodu, lOdemeTutar) VALUES (@id, 1, 12.50)")
         Dim once As DataRow = Nothing, sonra As DataRow = Nothing
-        Satista(Sub(k) MusteriSec(k, ""),
+        ' Reopened in a session of another store, till and cashier (VC sees every cashier's receipts).
+        KeyCode.sSaticiRumuzu = "VC"
+        Satista(Sub(k)
+                    k.sec_magaza.SelectedIndex = k.sec_magaza.Items.IndexOf("PRKN")
+                    k.sec_kasa.SelectedIndex = k.sec_kasa.Items.IndexOf("3")
+                    MusteriSec(k, "")
+                End Sub,
                 Sub(l)
                     once = Listede(l, "Kapalı", id)
                     Cevapla(Sub() BarTikla(l, "Düzelt"), adim:=Sub(f)
@@ -241,6 +247,9 @@ Public Class PerakendeTests
         Assert.AreEqual(3D, CDec(sonra("MIKTAR")))
         Assert.AreEqual(917201D, CDec(sonra("BELGENO")))
         Assert.AreEqual("2 1", TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokFisiDetayi WHERE nAlisverisID = " & id) & " " & TestDatabase.Scalar("SELECT COUNT(*) FROM tbOdeme WHERE nAlisverisID = " & id))
+        ' The receipt and all its lines keep its own store, cashier and till.
+        Assert.AreEqual("PRKM PRK 1", TestDatabase.Scalar("SELECT RTRIM(sMagaza) + ' ' + RTRIM(sKasiyerRumuzu) + ' ' + CAST(nKasaNo AS varchar(10)) FROM tbAlisVeris WHERE nAlisVerisID = " & id))
+        Assert.AreEqual(2, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbStokFisiDetayi WHERE sDepo = 'PRKM' AND sSaticiRumuzu = 'PRK' AND nAlisverisID = " & id)))
     End Sub
 
     ''' <summary>The receipts of this fixture numbered 9173xx that the list shows after choosing the status and pressing Listele.</summary>
