@@ -22,6 +22,7 @@ Public Class frm_Fatura
     Public sFiyat1 As String
     Public sFiyat2 As String
     Public sFiyat3 As String
+    Public sFiyat4 As String
     Public sFiyatA As String
     Public sFiyatM As String
     Public sAltFiyatTipi As String = ""
@@ -103,6 +104,7 @@ Public Class frm_Fatura
         frm.sFiyatTipi1 = sFiyat1
         frm.sFiyatTipi2 = sFiyat2
         frm.sFiyatTipi3 = sFiyat3
+        frm.sFiyatTipi4 = sFiyat4
         frm.sFiyatA = sFiyatA
         frm.sFiyatM = sFiyatM
         frm.sAltFiyatTipi = sAltFiyatTipi
@@ -163,11 +165,16 @@ Public Class frm_Fatura
     ''' the column of the direction, as the stock screens sum them: 1 purchase into lGirisMiktar1,
     ''' 2 its return as a negative lGirisMiktar1, 3 sale into lCikisMiktar1, 4 its return as a
     ''' negative lCikisMiktar1. Prices are before VAT; the VAT of each line's rate goes into the
-    ''' master's lKdv1..5 and lKdvMatrahi1..5, one pair per rate in ascending order.
+    ''' master's lKdv1..5 and lKdvMatrahi1..5, one pair per rate in ascending order. A document
+    ''' without lines is refused.
     ''' </summary>
     Private Function kaydet() As Boolean
         GridView1.PostEditor()
         Dim satirlar As DataRow() = dataset1.Tables(0).Select()
+        If satirlar.Length = 0 Then
+            MsgBox("Fişte satır yok!", MsgBoxStyle.Information, "Uyarı")
+            Return False
+        End If
         Dim oranlar As New List(Of Integer)
         For Each dr As DataRow In satirlar
             If Not oranlar.Contains(sorgu_sayi(dr("nKdvOrani"), 0)) Then oranlar.Add(sorgu_sayi(dr("nKdvOrani"), 0))

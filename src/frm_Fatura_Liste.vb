@@ -233,6 +233,7 @@ Public Class frm_Fatura_Liste
                 FisEkleForm.sFiyat1 = sFiyatTipi1
                 FisEkleForm.sFiyat2 = sFiyatTipi2
                 FisEkleForm.sFiyat3 = sFiyatTipi3
+                FisEkleForm.sFiyat4 = sFiyatTipi4
                 FisEkleForm.sFiyatA = sFiyatA
                 FisEkleForm.sFiyatM = sFiyatM
                 FisEkleForm.sAltFiyatTipi = sAltFiyatTipi
@@ -275,6 +276,7 @@ Public Class frm_Fatura_Liste
             EditForm.sFiyat1 = sFiyatTipi1
             EditForm.sFiyat2 = sFiyatTipi2
             EditForm.sFiyat3 = sFiyatTipi3
+            EditForm.sFiyat4 = sFiyatTipi4
             EditForm.sFiyatA = sFiyatA
             EditForm.sFiyatM = sFiyatM
             EditForm.sAltFiyatTipi = sAltFiyatTipi
