@@ -210,6 +210,7 @@ Partial Class frm_Cari_Kart
         '
         'colsPostaKodu
         '
+        Me.colsPostaKodu.DataMember = "sPostaKodu"
         Me.colsPostaKodu.Label = "PostaKodu:"
         Me.colsPostaKodu.LabelFont = New System.Drawing.Font("Tahoma", 8.25!)
         Me.colsPostaKodu.Name = "colsPostaKodu"

@@ -57,11 +57,15 @@ Public Class CariTests
                         End Sub)
     End Sub
 
+    ''' <summary>The card's editor beside the label.</summary>
+    Private Shared Function Kutu(ByVal kart As frm_Cari_Kart, ByVal etiket As String) As Control
+        Dim lbl As Control = kart.DetailView1.Controls.Cast(Of Control)().First(Function(c) TypeOf c Is Label AndAlso c.Text = etiket)
+        Return kart.DetailView1.Controls.Cast(Of Control)().First(Function(c) Not TypeOf c Is Label AndAlso c.Top >= lbl.Top AndAlso c.Top < lbl.Bottom)
+    End Function
+
     ''' <summary>Types into the card's editor beside the label, as a user types.</summary>
     Private Shared Sub Yaz(ByVal kart As frm_Cari_Kart, ByVal etiket As String, ByVal metin As String)
-        Dim lbl As Control = kart.DetailView1.Controls.Cast(Of Control)().First(Function(c) TypeOf c Is Label AndAlso c.Text = etiket)
-        Dim kutu As Control = kart.DetailView1.Controls.Cast(Of Control)().First(Function(c) Not TypeOf c Is Label AndAlso c.Top >= lbl.Top AndAlso c.Top < lbl.Bottom)
-        kutu.Text = metin
+        Kutu(kart, etiket).Text = metin
     End Sub
 
     <Test>
@@ -110,11 +114,17 @@ Public Class CariTests
                                Assert.AreEqual("320.CDUZ01", satir("sMuhasebeKodu"))
                                Yaz(k, "Açıklama:", "Cari Duzeltildi")
                                Yaz(k, "Adres1:", "Yeni Sokak 1")
+                               Yaz(k, "PostaKodu:", "34710")
                                Yaz(k, "Açıklama2:", "ikinci not")
                                BarTikla(k, "Tamam")
                            End Sub, Sub(l) ad = CStr(l.GridView1.GetDataRow(l.GridView1.FocusedRowHandle)("sAciklama")))
+        ' Reopened, the card shows the postcode saved.
+        Dim posta As String = Nothing
+        Kartinda("CDUZ01", Sub(k) posta = Kutu(k, "PostaKodu:").Text)
         Assert.AreEqual("Cari Duzeltildi", ad)
         Assert.AreEqual("Yeni Sokak 1", TestDatabase.Scalar("SELECT sAdres1 FROM tbFirma WHERE nFirmaID = " & id))
+        Assert.AreEqual("34710", TestDatabase.Scalar("SELECT sPostaKodu FROM tbFirma WHERE nFirmaID = " & id))
+        Assert.AreEqual("34710", Trim(posta))
         Assert.AreEqual("ikinci not", TestDatabase.Scalar("SELECT sAciklama2 FROM tbFirmaAciklamasi WHERE nFirmaID = " & id))
         Assert.AreEqual(1, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbFirmaAciklamasi WHERE nFirmaID = " & id)))
     End Sub
