@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The customer list (tbMusteri): the text in txt_sAra is sought at the start of the field chosen
-''' in sec_konum. Callers may preset both; a preset text is sought on Load.
+''' in sec_konum. Callers may preset both; Load seeks the preset text, or lists all.
 ''' </summary>
 Public Class frm_Musteri_Liste
     Public sConnection As String = ""
@@ -27,6 +27,7 @@ Public Class frm_Musteri_Liste
                          "SELECT tbMusteri.nMusteriID, tbMusteri.lKodu, tbMusteri.sAdi, tbMusteri.sSoyadi, " & _
                          "tbMusteri.sAdi + ' ' + tbMusteri.sSoyadi AS Musteri, tbMusteri.sGSM, tbMusteri.sEvTelefonu " & _
                          "FROM tbMusteri" & kriter & " ORDER BY tbMusteri.lKodu", Trim(txt_sAra.Text))
+        dataset1.Tables(0).DefaultView.AllowNew = False ' a read-only grid has no new row to edit when the list is empty
         dg.DataSource = dataset1.Tables(0)
         lbl_info.Text = "[Kayıt: " & dataset1.Tables(0).Rows.Count & "]"
     End Sub
@@ -41,9 +42,7 @@ Public Class frm_Musteri_Liste
         If sec_konum.Text = "" Then
             sec_konum.Text = "Adı+Soyadı"
         End If
-        If txt_sAra.Text <> "" Then
-            ara()
-        End If
+        ara()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

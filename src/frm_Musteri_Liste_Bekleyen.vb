@@ -200,6 +200,7 @@ Public Class frm_Musteri_Liste_Bekleyen
                                                 "INNER JOIN tbMSinif3 ON tbMusteriSinifi.sSinifKodu3 = tbMSinif3.sSinifKodu INNER JOIN tbMSinif4 ON tbMusteriSinifi.sSinifKodu4 = tbMSinif4.sSinifKodu " & _
                                                 "INNER JOIN tbMSinif5 ON tbMusteriSinifi.sSinifKodu5 = tbMSinif5.sSinifKodu " & _
                                                 dinamikSorgu & " ")
+        dataset1.Tables(0).DefaultView.AllowNew = False ' a read-only grid has no new row to edit when the list is empty
         dg.DataSource = dataset1.Tables(0)
         ilRow = 0
         For Each krow In dataset1.Tables(0).Rows
@@ -491,8 +492,8 @@ Public Class frm_Musteri_Liste_Bekleyen
             sec_kriter.Text = "Başlar"
         Else
             sec_kriter.Text = "Başlar"
-            ara(0)
         End If
+        ara(0)
     End Sub
 #End Region
 

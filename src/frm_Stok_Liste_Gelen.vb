@@ -130,6 +130,7 @@ Public Class frm_Stok_Liste_Gelen
 
 
         dataset1 = sorgu(s_query, sMusteri)
+        dataset1.Tables(0).DefaultView.AllowNew = False ' a read-only grid has no new row to edit when the list is empty
         dg.DataSource = dataset1.Tables(0)
 
         Dim _sonuc As Integer = 0
@@ -377,6 +378,7 @@ Public Class frm_Stok_Liste_Gelen
         sec_sKriter.Text = "Kodu"
 
         dataload_Depo()
+        ara()
     End Sub
     Private Sub btn_yeni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 

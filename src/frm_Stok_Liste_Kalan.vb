@@ -27,6 +27,7 @@ Public Class frm_Stok_Liste_Kalan
         txt_dteFisTarihi2.Value = Today
         sec_sKriter.Text = "Kodu"
         dataload_Depo()
+        ara()
     End Sub
 
     Private Sub dataload_Depo()
@@ -72,6 +73,7 @@ Public Class frm_Stok_Liste_Kalan
             If row("lKalan") <= 0 Then row.Delete()
         Next
         dataset1.AcceptChanges()
+        dataset1.Tables(0).DefaultView.AllowNew = False ' a read-only grid has no new row to edit when the list is empty
         dg.DataSource = dataset1.Tables(0)
         lbl_sAciklama.Text = "[Kayıt: " & dataset1.Tables(0).Rows.Count & "]"
         satir_goster()

@@ -78,6 +78,7 @@ Public Class MusteriTests
         PerakendeMenude(Sub(p) Cevapla(Sub() Tikla(p.btn_Musteri), adim:=Sub(f)
                                                                           Dim l As frm_Musteri_Liste = CType(f, frm_Musteri_Liste)
                                                                           Assert.AreEqual("Adı+Soyadı", l.sec_konum.Text)
+                                                                          Tikla(l.dg) ' into the grid before the first search
                                                                           Tikla(l.Button1)
                                                                           tumu = CType(l.dg.DataSource, DataTable)
                                                                           l.txt_sAra.Text = "m18ay"
@@ -87,6 +88,11 @@ Public Class MusteriTests
                                                                           l.txt_sAra.Text = "918003"
                                                                           Tikla(l.Button1)
                                                                           kodla = CType(l.dg.DataSource, DataTable)
+                                                                          ' No such code: a click into the empty grid, then Ara again.
+                                                                          l.txt_sAra.Text = "918009"
+                                                                          Tikla(l.Button1)
+                                                                          Tikla(l.dg)
+                                                                          Tikla(l.Button1)
                                                                       End Sub))
         Assert.AreEqual(3, tumu.Select("lKodu >= 918001 AND lKodu <= 918003").Length)
         CollectionAssert.AreEquivalent({"M18Ayşe Kaya", "M18Ayten Yıldız"}, adla.Rows.Cast(Of DataRow)().Select(Function(r) r("Musteri")))
@@ -102,6 +108,7 @@ Public Class MusteriTests
         Satis(veli, "M18-STK1", "SK", 50D, "20200315")
         Dim bulunan As DataTable = Nothing, bilgi As String = Nothing
         Bekleyenlerde(Sub(b)
+                          Tikla(b.dg) ' into the grid before the first search
                           bulunan = BekleyenAra(b, "Adı+Soyadı", "Başlar", "M18Ali")
                           bilgi = b.lbl_info.Text
                       End Sub)

@@ -125,7 +125,8 @@ Public Module Ekran
     End Function
 
     Public Sub Tikla(ByVal dugme As Control)
-        ' As a mouse click does: PerformClick skips buttons that take no focus (AllowFocus = False).
+        ' As a mouse click does: the focus moves to a button that takes it, and PerformClick would skip buttons that take none (AllowFocus = False).
+        If dugme.CanSelect Then dugme.Select()
         Cagir(dugme, "OnClick", EventArgs.Empty)
     End Sub
 

@@ -88,16 +88,21 @@ Public Class StokAkisTests
 
     <Test>
     Public Sub GelenStoklarDepodakiAlislariOncekiAlisFiyatiylaKarsilastirir()
-        Dim bir As String = Nothing, iki As String = Nothing, etiket As String = Nothing
+        Dim bir As String = Nothing, iki As String = Nothing, etiket As String = Nothing, bos As String = Nothing
         Ekraninda(Of frm_Stok_Liste_Gelen)(Function(p) p.btn_GelenStoklar,
                                             Sub(g)
                                                 bir = Gelenler(g, "AKS1")
                                                 etiket = g.lbl_sKodu.Text & "|" & g.lbl_sAciklama.Text & "|" & g.lbl_Mevcut.Text & "|" & g.lbl_Bekleyen.Text & "|" & g.lbl_Net.Text
                                                 iki = Gelenler(g, "AKS2")
+                                                ' Nothing from tomorrow on: a click into the empty grid, then Ara again.
+                                                bos = Gelenler(g, "AKS2", 1)
+                                                Tikla(g.dg)
+                                                Tikla(g.btn_ara)
                                             End Sub)
         Assert.AreEqual("AKS-001 8 13 2 11 12 10 Pahalı", bir)
         Assert.AreEqual("AKS-001         |Akış Gömlek|M: 13|B: 2|N: 11", etiket)
         Assert.AreEqual("AKS-002 4 8 0 8 18 20 Ucuz", iki)
+        Assert.AreEqual("", bos)
     End Sub
 
     <Test>
@@ -111,9 +116,12 @@ Public Class StokAkisTests
 
     <Test>
     Public Sub GelenStoklarinMaddeleriDepoDagiliminiBekleyenleriVeReyonFisiniAcar()
-        Dim depolar As String = Nothing, toplam As String = Nothing, satislar As String = Nothing, bekleyen As frm_satis_bekleyen_onaysiz = Nothing, reyon As frm_tbReyon = Nothing
+        Dim acilista As String = Nothing, depolar As String = Nothing, toplam As String = Nothing, satislar As String = Nothing, bekleyen As frm_satis_bekleyen_onaysiz = Nothing, reyon As frm_tbReyon = Nothing
         Ekraninda(Of frm_Stok_Liste_Gelen)(Function(p) p.btn_GelenStoklar,
                                             Sub(g)
+                                                ' E and B before any search: the screen opens on today's purchases in the first depot, AKS1.
+                                                Cevapla(Sub() BarTikla(g, "E"), adim:=Sub(f) acilista = CType(f, frm_Stok_Envanter).sKodu)
+                                                Cevapla(Sub() BarTikla(g, "B"), adim:=Sub(f) acilista &= " " & CType(f, frm_satis_bekleyen_onaysiz).StokKodu)
                                                 Gelenler(g, "AKS1")
                                                 Cevapla(Sub() BarTikla(g, "E"), adim:=Sub(f)
                                                                                          Dim e As frm_Stok_Envanter = CType(f, frm_Stok_Envanter)
@@ -131,6 +139,7 @@ Public Class StokAkisTests
                                                          KeyCode.dteSistemTarihi = Today ' the business date login sets
                                                          p.sFiyatTipi1 = "AK1" : p.sFiyatTipi2 = "AK2" : p.sFiyatTipi3 = "AK3" : p.sFiyatA = "AKA" : p.sFiyatM = "AKM"
                                                      End Sub)
+        Assert.AreEqual("AKS-001 AKS-001", acilista)
         Assert.AreEqual("AKS-001 Akış Gömlek: AKS1 18 3 15 2 | AKS2 0 2 -2 0", depolar)
         Assert.AreEqual("M: 13|B:2|N: 11", toplam)
         Assert.AreEqual("AKS1 15 2 3 0 " & Today.AddDays(-1).ToString() & " | AKS2 -2 0 2 0 " & Today.ToString(), satislar)
@@ -142,7 +151,7 @@ Public Class StokAkisTests
 
     <Test>
     Public Sub SatisKalanGelenlerdenSatilmayaniListelerVeDepoDagiliminiAcar()
-        Dim bir As String = Nothing, iki As String = Nothing, depolar As String = Nothing
+        Dim bir As String = Nothing, iki As String = Nothing, depolar As String = Nothing, bos As String = Nothing
         Ekraninda(Of frm_Stok_Liste_Kalan)(Function(p) p.btn_SatisKalan,
                                             Sub(k)
                                                 k.txt_dteFisTarihi1.Value = Today.AddDays(-5)
@@ -154,11 +163,18 @@ Public Class StokAkisTests
                                                 Tikla(k.btn_ara)
                                                 iki = Satirlar(CType(k.dg.DataSource, DataTable), "sKodu", "lGirisMiktar1", "lCikisMiktar1", "lKalan")
                                                 Cevapla(Sub() BarTikla(k, "E"), adim:=Sub(f) depolar = Satirlar(CType(CType(f, frm_Stok_Envanter).GridControl1.DataSource, DataTable), "sDepo", "KALAN"))
+                                                ' Nothing from tomorrow on: a click into the empty grid, then Ara again.
+                                                k.txt_dteFisTarihi1.Value = Today.AddDays(1)
+                                                Tikla(k.btn_ara)
+                                                Tikla(k.dg)
+                                                Tikla(k.btn_ara)
+                                                bos = k.lbl_sAciklama.Text
                                             End Sub)
         ' AKS-003 was sold out, so it is not listed.
         Assert.AreEqual("AKS-001 18 3 15 13 2 11 N: 11", bir)
         Assert.AreEqual("AKS-002 9 1 8", iki)
         Assert.AreEqual("AKS2 8", depolar)
+        Assert.AreEqual("[Kayıt: 0]", bos)
     End Sub
 
     <Test>
