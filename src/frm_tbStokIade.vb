@@ -19,15 +19,15 @@ Public Class frm_tbStokIade
     ''' </summary>
     Public nfirmano, ndonemno, skullanici, sconnection As Object
     ''' <summary>
-    ''' A nonzero nFirmaID or nStokID makes Load list at once, restricted to that supplier or stock.
-    ''' The supplier values also fill new rows.
+    ''' Load lists at once, restricted to a nonzero nFirmaID or nStokID. The supplier values also
+    ''' fill new rows.
     ''' </summary>
     Public nFirmaID As Long = 0, nStokID As Long = 0, sFirmaKodu As String, sFirmaAciklama As String
 
     Dim dr As DataRow
     ''' <summary>
-    ''' ds_tbStokIade stays Nothing until the first listing. The row handlers and the key handler
-    ''' read it directly.
+    ''' ds_tbStokIade holds the listing Load makes first. The row handlers and the key handler read
+    ''' it directly.
     ''' </summary>
     Dim ds_tbStokIade, ds_depo, ds_stok As DataSet
 
@@ -307,9 +307,7 @@ Public Class frm_tbStokIade
         ' order does not matter.
         txt_dteFisTarihi1.Value = "01/01/1900"
         txt_dteFisTarihi2.Value = Today
-        If nFirmaID <> 0 Or nStokID <> 0 Then
-            ara()
-        End If
+        ara()
     End Sub
 
     ''' <summary>
@@ -495,7 +493,7 @@ Public Class frm_tbStokIade
                     ' 7 come sBarcodeStd_Kg whole digits, then sBarcodeStd_Gr fraction digits.
                     ' With Kg 2 and Gr 3, characters 7–11 "01250" give "01.250", which is 1.25
                     ' only when '.' is the current culture's decimal separator.
-                    If Trim(Trim(txt_sAra.Text).Substring(0, 2)) = KeyCode.sBarcodeStd Then
+                    If Trim(Strings.Left(Trim(txt_sAra.Text), 2)) = KeyCode.sBarcodeStd Then
                         Dim USBarcode As String = Trim(Trim(txt_sAra.Text))
                         If IsNumeric(USBarcode) = True Then
                             mevcut = String.Format("{0}.{1}", USBarcode.Substring(7, KeyCode.sBarcodeStd_Kg), USBarcode.Substring(7 + KeyCode.sBarcodeStd_Kg, KeyCode.sBarcodeStd_Gr))
@@ -818,7 +816,7 @@ Public Class frm_tbStokIade
                         dr = ds_tbStokIade.Tables(0).NewRow
                         ' Without a chosen supplier, the row takes the supplier of the stock's
                         ' latest incoming 'FA' slip. TOP 1 means the loop runs at most once. With
-                        ' no such slip, the supplier fields stay DBNull.
+                        ' no such slip, the row gets supplier 0, as an unknown supplier does.
                         If nFirmaID = 0 Then
                             Dim dscari As DataSet = sorgu(sorgu_query("SET DATEFORMAT DMY SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                                                                         "SELECT     TOP 1 ISNULL(tbStokFisiDetayi.nFirmaID, 0) AS nFirmaID, tbFirma.sKodu, tbFirma.sAciklama " & _
@@ -826,6 +824,7 @@ Public Class frm_tbStokIade
                                                                         "                      tbFirma ON tbStokFisiDetayi.nFirmaID = tbFirma.nFirmaID " & _
                                                                         "WHERE     (tbStokFisiDetayi.nStokID = " & dr2("nStokID") & ") AND (tbStokFisiDetayi.nGirisCikis = 1) AND (tbStokFisiDetayi.sFisTipi = 'FA') " & _
                                                                         "ORDER BY tbStokFisiDetayi.dteFisTarihi DESC"))
+                            dr("nFirmaID") = 0
                             For Each dr3 As DataRow In (dscari.Tables(0).Rows)
                                 dr("nFirmaID") = KeyCode.sorgu_sayi(dr3("nFirmaID"), 0)
                                 dr("sFirmaKodu") = dr3("sKodu").ToString
@@ -922,6 +921,7 @@ Public Class frm_tbStokIade
                                                             "                      tbFirma ON tbStokFisiDetayi.nFirmaID = tbFirma.nFirmaID " & _
                                                             "WHERE     (tbStokFisiDetayi.nStokID = " & dr2("nStokID") & ") AND (tbStokFisiDetayi.nGirisCikis = 1) AND (tbStokFisiDetayi.sFisTipi = 'FA') " & _
                                                             "ORDER BY tbStokFisiDetayi.dteFisTarihi DESC"))
+                dr("nFirmaID") = 0
                 For Each dr3 As DataRow In (dscari.Tables(0).Rows)
                     dr("nFirmaID") = KeyCode.sorgu_sayi(dr3("nFirmaID"), 0)
                     dr("sFirmaKodu") = dr3("sKodu").ToString
@@ -1021,6 +1021,7 @@ Public Class frm_tbStokIade
                                                                 "                      tbFirma ON tbStokFisiDetayi.nFirmaID = tbFirma.nFirmaID " & _
                                                                 "WHERE     (tbStokFisiDetayi.nStokID = " & dr2("nStokID") & ") AND (tbStokFisiDetayi.nGirisCikis = 1) AND (tbStokFisiDetayi.sFisTipi = 'FA') " & _
                                                                 "ORDER BY tbStokFisiDetayi.dteFisTarihi DESC"))
+                    dr("nFirmaID") = 0
                     For Each dr3 As DataRow In (dscari.Tables(0).Rows)
                         dr("nFirmaID") = KeyCode.sorgu_sayi(dr3("nFirmaID"), 0)
                         dr("sFirmaKodu") = dr3("sKodu").ToString
