@@ -19,6 +19,7 @@ Public Class frm_Paket_liste
         command.Parameters.AddWithValue("@sKoliKodu", Trim(txt_sAra.Text))
 
         dataset1 = sorgu(command, sConnection)
+        dataset1.Tables(0).DefaultView.AllowNew = False ' a read-only grid has no new row to edit when the list is empty
         dg.DataSource = dataset1.Tables(0)
         lbl_sAciklama.Text = "[Kayıt: " & dataset1.Tables(0).Rows.Count & "]"
     End Sub

@@ -85,6 +85,7 @@ Public Class frm_tbReyon
             .Add("lMiktar", GetType(Decimal))
             .Add("lFiyat", GetType(Decimal))
         End With
+        dataset1.Tables(0).DefaultView.AllowNew = False ' a read-only grid has no new row to edit when the list is empty
         dg.DataSource = dataset1.Tables(0)
     End Sub
     Private Sub btn_ekle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ekle.Click

@@ -32,6 +32,7 @@ Public Class frm_tbSiparis_Liste
         command.Parameters.AddWithValue("@dteFisTarihi2", txt_dteFisTarihi2.Value.Date.AddDays(1))
 
         dataset1 = sorgu(command, sConnection)
+        dataset1.Tables(0).DefaultView.AllowNew = False ' a read-only grid has no new row to edit when the list is empty
         dg.DataSource = dataset1.Tables(0)
         lbl_sAciklama.Text = "[Kayıt: " & dataset1.Tables(0).Rows.Count & "]"
     End Sub

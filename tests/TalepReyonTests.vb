@@ -54,6 +54,12 @@ Public Class TalepReyonTests
                                                                                   liste.txt_dteFisTarihi1.Value = Today.AddDays(-1)
                                                                                   Tikla(liste.btn_ara)
                                                                                   CollectionAssert.AreEqual({"920001", "920003"}, Sutun(liste, "lFisNo"))
+                                                                                  ' Nothing from tomorrow on: a click into the empty grid, then Ara again.
+                                                                                  liste.txt_dteFisTarihi1.Value = Today.AddDays(1)
+                                                                                  Tikla(liste.btn_ara)
+                                                                                  Tikla(liste.dg)
+                                                                                  Tikla(liste.btn_ara)
+                                                                                  CollectionAssert.IsEmpty(Sutun(liste, "lFisNo"))
                                                                               End Sub)
                              End Sub)
     End Sub
@@ -115,6 +121,12 @@ Public Class TalepReyonTests
                                                                                 kalem = Sutun(l, "nKalem")
                                                                                 miktar = Sutun(l, "lMiktar")
                                                                                 tutar = Sutun(l, "lTutar")
+                                                                                ' Nothing from tomorrow on: a click into the empty grid, then Ara again.
+                                                                                Dim liste As frm_tbReyon_Liste = CType(l, frm_tbReyon_Liste)
+                                                                                liste.txt_dteFisTarihi1.Value = Today.AddDays(1)
+                                                                                Tikla(liste.btn_ara)
+                                                                                Tikla(liste.dg)
+                                                                                Tikla(liste.btn_ara)
                                                                             End Sub))
         Assert.AreEqual("1", tip)
         ' One slip of type 1, numbered after the last: one stock, 3 pieces at price type 1's 12.5.
@@ -132,6 +144,7 @@ Public Class TalepReyonTests
         ReyonFisiGirisinde(Sub(r)
                                r.txt_sAra.Text = "H20YOK"
                                mesajlar = Cevapla(Sub() Tikla(r.btn_ekle))
+                               Tikla(r.dg) ' into the still empty grid
                                r.txt_sAra.Text = "H20RYN1"
                                Tikla(r.btn_ekle)
                                satir = CType(r.dg.DataSource, DataTable).Rows.Count
@@ -159,6 +172,12 @@ Public Class TalepReyonTests
                                                                                    Dim tablo As DataTable = CType(CType(f, frm_tbSiparis_Liste).dg.DataSource, DataTable)
                                                                                    satirlar = tablo.Select("lSiparisNo >= 920600 AND lSiparisNo < 920700").Select(Function(r) r("lSiparisNo").ToString() & " " & r("sFirmaKodu").ToString() & " " & r("nKalem").ToString() & " " & CDec(r("lMiktari")).ToString("0.##") & " " & r("sDurum").ToString()).ToList()
                                                                                    baslik = CType(f, frm_tbSiparis_Liste).BarButtonItem5.Caption
+                                                                                   ' Nothing from tomorrow on: a click into the empty grid, then Ara again.
+                                                                                   Dim liste As frm_tbSiparis_Liste = CType(f, frm_tbSiparis_Liste)
+                                                                                   liste.txt_dteFisTarihi1.Value = Today.AddDays(1)
+                                                                                   Tikla(liste.btn_ara)
+                                                                                   Tikla(liste.dg)
+                                                                                   Tikla(liste.btn_ara)
                                                                                End Sub))
         ' Today's orders of type 1: the one with an open line is open, the one all closed is closed.
         CollectionAssert.AreEqual({"920601 H20FRM 2 10 Açık", "920602 H20FRM 1 1 Kapalı"}, satirlar)
@@ -178,6 +197,11 @@ Public Class TalepReyonTests
                                                                           Tikla(liste.btn_ara)
                                                                           paketler = Sutun(liste, "sKoliKodu")
                                                                           adet = Sutun(liste, "lMiktar")
+                                                                          ' No such box: a click into the empty grid, then Ara again.
+                                                                          liste.txt_sAra.Text = "H20YOK"
+                                                                          Tikla(liste.btn_ara)
+                                                                          Tikla(liste.dg)
+                                                                          Tikla(liste.btn_ara)
                                                                       End Sub))
         CollectionAssert.IsSupersetOf(ilk, {"H20PKT1", "H20PKT2", "H20XPKT"})
         CollectionAssert.AreEqual({"H20PKT1", "H20PKT2"}, paketler)
@@ -195,6 +219,12 @@ Public Class TalepReyonTests
         AnaMenude(AdminNo(), Sub(m) Cevapla(Sub() BarTikla(m, "Kasa"), adim:=Sub(f)
                                                                                  hareketler = Sutun(f, "sAciklama")
                                                                                  toplam = CType(f, frm_tbNakitKasa).lbl_sAciklama.Text
+                                                                                 ' Nothing from tomorrow on: a click into the empty grid, then Ara again.
+                                                                                 Dim kasa As frm_tbNakitKasa = CType(f, frm_tbNakitKasa)
+                                                                                 kasa.txt_dteFisTarihi1.Value = Today.AddDays(1)
+                                                                                 Tikla(kasa.btn_ara)
+                                                                                 Tikla(kasa.dg)
+                                                                                 Tikla(kasa.btn_ara)
                                                                              End Sub))
         CollectionAssert.AreEqual({"H20 Satış", "H20 Masraf"}, hareketler)
         Assert.AreEqual("G: 100.00  Ç: 30.00  B: 70.00", toplam)
