@@ -763,6 +763,25 @@ VALUES (0, '', '', 0, 0, 0, 0, 0, '19000101', 0, '', '', '', '', '', '', '', '',
 SET IDENTITY_INSERT [tbFirma] OFF
 GO
 
+-- The lookup rows of the codes the screens write for a new stock or customer: frm_Stok_Kart's
+-- Load selects the first row of its lists, frm_Stok_Karti saves '' and 0 codes, frm_Musteri_Kart
+-- '' classes and frm_Kasiyer customer 0 for a sale to no customer, which the lists inner-join.
+INSERT INTO [tbBirimCinsi] ([sBirimCinsi], [sAciklama]) VALUES ('', '')
+INSERT INTO [tbKdv] ([sKdvTipi], [nKdvOrani]) VALUES ('', 0)
+INSERT INTO [tbAsorti] ([sAsortiTipi], [sAciklama]) VALUES ('', '')
+INSERT INTO [tbStokTipi] ([nStokTipi], [sAciklama]) VALUES (0, '')
+INSERT INTO [tbFiyatlandirma] ([nFiyatlandirma], [sAciklama]) VALUES (0, '')
+INSERT INTO [tbRenk] ([sRenk], [sRenkAdi]) VALUES ('', '')
+INSERT INTO [tbMSinif1] ([sSinifKodu], [sAciklama], [bSatisYapilamaz]) VALUES ('', '', 0)
+INSERT INTO [tbMSinif2] ([sSinifKodu], [sAciklama], [bSatisYapilamaz]) VALUES ('', '', 0)
+INSERT INTO [tbMSinif3] ([sSinifKodu], [sAciklama], [bSatisYapilamaz]) VALUES ('', '', 0)
+INSERT INTO [tbMSinif4] ([sSinifKodu], [sAciklama], [bSatisYapilamaz]) VALUES ('', '', 0)
+INSERT INTO [tbMSinif5] ([sSinifKodu], [sAciklama], [bSatisYapilamaz]) VALUES ('', '', 0)
+SET IDENTITY_INSERT [tbMusteri] ON
+INSERT INTO [tbMusteri] ([nMusteriID], [lKodu], [sAdi], [sSoyadi]) VALUES (0, 0, '', '')
+SET IDENTITY_INSERT [tbMusteri] OFF
+GO
+
 -- frm_Cari_Iletisim shows a firm's people and its phone numbers and addresses.
 ALTER TABLE [tbFirmaYetkilisi] ADD [sAdi] varchar(30) NULL, [sSoyadi] varchar(30) NULL, [sGorevi] varchar(30) NULL
 ALTER TABLE [tbFirmaIletisimi] ADD [sIletisimAraci] varchar(20) NULL, [sAdresNumara] varchar(100) NULL

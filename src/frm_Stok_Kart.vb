@@ -112,7 +112,7 @@ Public Class frm_Stok_Kart
         sec_sKdvTipi.DisplayMember = "nKdvOrani"
         sec_sKdvTipi.ValueMember = "sKdvTipi"
         ' SelectedIndex = 0 throws when the lookup table returned no rows. The same applies to the
-        ' other lookups that set it.
+        ' other lookups that set it; BUSINESS.sql gives each of them a row.
         sec_sKdvTipi.SelectedIndex = 0
     End Sub
 

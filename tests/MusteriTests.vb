@@ -13,11 +13,7 @@ Public Class MusteriTests
 
     <OneTimeSetUp>
     Public Sub Siniflar()
-        For i As Integer = 1 To 5
-            TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbMSinif" & i & " (sSinifKodu, sAciklama, bSatisYapilamaz) VALUES ('M18', 'M18 Sınıf " & i & "', 0)")
-        Next
-        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbDepo (sDepo, sAciklama) VALUES ('M18', 'M18 Mağaza')",
-                         "INSERT INTO tbRenk (sRenk, sRenkAdi) VALUES ('M18', 'M18 Mavi')")
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbDepo (sDepo, sAciklama) VALUES ('M18', 'M18 Mağaza')")
     End Sub
 
     ''' <summary>A customer with its class row; returns nMusteriID.</summary>
@@ -25,13 +21,13 @@ Public Class MusteriTests
         TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbMusteri (lKodu, sAdi, sSoyadi, sGSM, sEvAdresi1, sEvAdresi2, sEvSemt, sEvPostaKodu, sEvIl, sAciklama1, sAciklama2, sAciklama3, sAciklama4, sAciklama5) " &
                          "VALUES (" & kod & ", '" & adi & "', '" & soyadi & "', '" & gsm & "', '" & adres & "', '', '', '', '', '', '', '', '', '')")
         Dim id As Long = CLng(TestDatabase.Scalar("SELECT nMusteriID FROM tbMusteri WHERE lKodu = " & kod))
-        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbMusteriSinifi (nMusteriID, sSinifKodu1, sSinifKodu2, sSinifKodu3, sSinifKodu4, sSinifKodu5) VALUES (" & id & ", 'M18', 'M18', 'M18', 'M18', 'M18')")
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbMusteriSinifi (nMusteriID, sSinifKodu1, sSinifKodu2, sSinifKodu3, sSinifKodu4, sSinifKodu5) VALUES (" & id & ", '', '', '', '', '')")
         Return id
     End Function
 
     ''' <summary>A sale of the given type (on 10/03/2020 unless told) with one order line of 2 pieces; returns nAlisVerisID.</summary>
     Private Shared Function Satis(ByVal nMusteriID As Long, ByVal stokKodu As String, ByVal fisTipi As String, ByVal tutar As Decimal, ByVal onayTarihi As String, Optional ByVal tarih As String = "20200310") As Long
-        TestDatabase.Run(TestDatabase.Name, "IF NOT EXISTS (SELECT * FROM tbStok WHERE sKodu = '" & stokKodu & "') INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden, sKavala) VALUES ('" & stokKodu & "', '" & stokKodu & "', 'M18 Ürün', 'M18', '42', '')",
+        TestDatabase.Run(TestDatabase.Name, "IF NOT EXISTS (SELECT * FROM tbStok WHERE sKodu = '" & stokKodu & "') INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden, sKavala) VALUES ('" & stokKodu & "', '" & stokKodu & "', 'M18 Ürün', '', '42', '')",
                          "INSERT INTO tbAlisVeris (nMusteriID, lFaturaNo, dteFaturaTarihi, sFisTipi, sMagaza, lNetTutar) VALUES (" & nMusteriID & ", 918, '" & tarih & "', '" & fisTipi & "', 'M18', " & tutar.ToString(Globalization.CultureInfo.InvariantCulture) & ")")
         Dim id As Long = CLng(TestDatabase.Scalar("SELECT MAX(nAlisVerisID) FROM tbAlisVeris WHERE nMusteriID = " & nMusteriID))
         TestDatabase.Run(TestDatabase.Name, "INSERT INTO tbAlisverisSiparis (nAlisverisID, nStokID, nGirisCikis, lGCMiktar, bEkAlan1, bEkAlan2, lBrutFiyat, lBrutTutar, lIskontoTutari, sMagazaKodu, dteTeslimEdilecek, dteOnayTarihi, dteTeslimEdilen) " &
@@ -156,6 +152,11 @@ Public Class MusteriTests
         ' An empty code took the next free one, and the class row the lists join is there.
         Assert.AreEqual(CDec(TestDatabase.Scalar("SELECT MAX(lKodu) FROM tbMusteri")), CDec(bulunan.Rows(0)("lKodu")))
         Assert.AreEqual(1, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM tbMusteriSinifi WHERE nMusteriID = " & CLng(bulunan.Rows(0)("nMusteriID")))))
+        ' Once it has an order, the pending list finds it.
+        Satis(CLng(bulunan.Rows(0)("nMusteriID")), "M18-STK1", "SP", 10D, "19000101")
+        Dim bekleyen As DataTable = Nothing
+        Bekleyenlerde(Sub(b) bekleyen = BekleyenAra(b, "Adı+Soyadı", "Başlar", "M18Yeni"))
+        Assert.AreEqual(1, bekleyen.Rows.Count)
     End Sub
 
     <Test>

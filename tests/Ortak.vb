@@ -34,16 +34,6 @@ Public Class TestDatabase
         Threading.Thread.CurrentThread.CurrentCulture = ci
     End Sub
 
-    ''' <summary>The unit, VAT, assortment, stock type and pricing rows the stock card's lists need.</summary>
-    Public Shared Sub StokKartiTanimlari()
-        TestDatabase.Run(TestDatabase.Name,
-            "IF NOT EXISTS (SELECT * FROM tbBirimCinsi WHERE sBirimCinsi = 'AD') INSERT INTO tbBirimCinsi (sBirimCinsi, sAciklama) VALUES ('AD', 'Adet')",
-            "IF NOT EXISTS (SELECT * FROM tbKdv WHERE sKdvTipi = '08') INSERT INTO tbKdv (sKdvTipi, nKdvOrani) VALUES ('08', 8)",
-            "IF NOT EXISTS (SELECT * FROM tbAsorti) INSERT INTO tbAsorti (sAsortiTipi, sAciklama) VALUES ('', 'Yok')",
-            "IF NOT EXISTS (SELECT * FROM tbStokTipi WHERE nStokTipi = 0) INSERT INTO tbStokTipi (nStokTipi, sAciklama) VALUES (0, 'Normal')",
-            "IF NOT EXISTS (SELECT * FROM tbFiyatlandirma WHERE nFiyatlandirma = 0) INSERT INTO tbFiyatlandirma (nFiyatlandirma, sAciklama) VALUES (0, 'Model')")
-    End Sub
-
     Public Shared Sub Run(ByVal database As String, ByVal ParamArray batches() As String)
         Using cn As New SqlConnection(Connection.Replace(Name, database))
             cn.Open()

@@ -204,6 +204,24 @@ Public Class PerakendeTests
                         Format(CDec(TestDatabase.Scalar("SELECT SUM(lOdemeTutar) FROM tbOdeme WHERE nOdemeKodu = 1 AND nAlisverisID = " & id)), "0.00"))
     End Sub
 
+    <Test>
+    Public Sub MusterisizSatisListedeBulunurVeDuzeltleAcilir()
+        Dim pos As frm_Pos = Nothing, satir As DataRow = Nothing, acilan As Integer = -1
+        Satista(Sub(k) MusteriSec(k, ""),
+                Sub(l)
+                    Listede(l, "[Tümü]", 0)
+                    Cevapla(Sub() BarTikla(l, "Yeni"), adim:=Sub(f)
+                                                                pos = CType(f, frm_Pos)
+                                                                SatirGir(pos, "PRK-A", "1")
+                                                                Tikla(pos.btn_Kaydet)
+                                                            End Sub)
+                    satir = Satiri(l, CLng(pos.nAlisVerisID))
+                    If satir IsNot Nothing Then Cevapla(Sub() BarTikla(l, "Düzelt"), adim:=Sub(f) acilan = CType(f, frm_Pos).GridView1.RowCount)
+                End Sub)
+        Assert.IsNotNull(satir, "the sale to no customer is listed")
+        Assert.AreEqual(1, acilan, "Düzelt reopens it with its line")
+    End Sub
+
     ''' <summary>A receipt of store PRKM and till 1 dated days from today, with the rows given (@id is its id).</summary>
     Private Shared Function Fis(ByVal lFaturaNo As Integer, ByVal kasiyer As String, ByVal gun As Integer, ByVal nMusteriID As Long, ByVal tutar As String, ByVal ParamArray ekler() As String) As Long
         TestDatabase.Run(TestDatabase.Name, String.Format("INSERT INTO tbAlisVeris (nMusteriID, lFaturaNo, dteFaturaTarihi, dteKayitTarihi, sFisTipi, sMagaza, sKasiyerRumuzu, nKasaNo, nGirisCikis, lToplamMiktar, lNetTutar, lVadeFarki, sYaziIle) VALUES ({0}, {1}, '{2}', GETDATE(), 'P', 'PRKM', '{3}', 1, 3, 1, {4}, 0, '')",
