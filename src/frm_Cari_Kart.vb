@@ -819,6 +819,20 @@ Public Class frm_Cari_Kart
     End Sub
 
     ''' <summary>
+    ''' Shows the highest firm code in use with a prefix, for a new code to be typed.
+    ''' </summary>
+    Private Sub BarButtonItem6_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem6.ItemClick
+        Dim frm As New frm_tbSonKod
+        frm.sConnection = sConnection
+        frm.nFirmaNo = nFirmaNo
+        frm.nDonemNo = nDonemNo
+        frm.sKullanici = sKullanici
+        frm.islem = "tbFirma"
+        frm.ShowDialog()
+        frm.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Timer1 runs with a 1000 ms interval, so the clock caption refreshes once a second.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -24,6 +24,7 @@ Partial Class frm_Pos
         Me.txt_sKodu = New DevExpress.XtraEditors.TextEdit
         Me.txt_lMiktar = New DevExpress.XtraEditors.TextEdit
         Me.btn_Stok = New DevExpress.XtraEditors.SimpleButton
+        Me.btn_Ek = New DevExpress.XtraEditors.SimpleButton
         Me.gridcontrol1 = New DevExpress.XtraGrid.GridControl
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView
         Me.colsKodu = New DevExpress.XtraGrid.Columns.GridColumn
@@ -53,6 +54,7 @@ Partial Class frm_Pos
         Me.Panel1.Controls.Add(Me.txt_sKodu)
         Me.Panel1.Controls.Add(Me.txt_lMiktar)
         Me.Panel1.Controls.Add(Me.btn_Stok)
+        Me.Panel1.Controls.Add(Me.btn_Ek)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
@@ -64,7 +66,7 @@ Partial Class frm_Pos
         Me.lbl_Musteri.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
         Me.lbl_Musteri.Location = New System.Drawing.Point(2, 2)
         Me.lbl_Musteri.Name = "lbl_Musteri"
-        Me.lbl_Musteri.Size = New System.Drawing.Size(236, 16)
+        Me.lbl_Musteri.Size = New System.Drawing.Size(176, 16)
         Me.lbl_Musteri.TabIndex = 3
         '
         'txt_sKodu
@@ -89,6 +91,14 @@ Partial Class frm_Pos
         Me.btn_Stok.Size = New System.Drawing.Size(58, 22)
         Me.btn_Stok.TabIndex = 2
         Me.btn_Stok.Text = "Stok"
+        '
+        'btn_Ek
+        '
+        Me.btn_Ek.Location = New System.Drawing.Point(180, 0)
+        Me.btn_Ek.Name = "btn_Ek"
+        Me.btn_Ek.Size = New System.Drawing.Size(58, 19)
+        Me.btn_Ek.TabIndex = 4
+        Me.btn_Ek.Text = "Ekler"
         '
         'gridcontrol1
         '
@@ -259,6 +269,7 @@ Partial Class frm_Pos
     Friend WithEvents txt_sKodu As DevExpress.XtraEditors.TextEdit
     Friend WithEvents txt_lMiktar As DevExpress.XtraEditors.TextEdit
     Friend WithEvents btn_Stok As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btn_Ek As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents gridcontrol1 As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents colsKodu As DevExpress.XtraGrid.Columns.GridColumn

@@ -139,6 +139,28 @@ Public Class frm_Pos
         stok_sec()
     End Sub
 
+    ''' <summary>
+    ''' The extras of the focused line's stock: on Tamam the line's price grows by the ticked
+    ''' extras' sum and its description takes their names.
+    ''' </summary>
+    Private Sub btn_Ek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Ek.Click
+        Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dr Is Nothing Then Exit Sub
+        Dim frm As New frm_Stok_EkOzellik
+        frm.sConnection = Connection
+        frm.nFirmaNo = KeyCode.nFirmaNo
+        frm.nDonemNo = KeyCode.nDonemNo
+        frm.sKullanici = sKasiyerRumuzu
+        frm.nStokID = CLng(dr("nStokID"))
+        frm.sKodu = dr("sKodu").ToString
+        If frm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            dr("lFiyat") = CDec(dr("lFiyat")) + frm.lTutar
+            dr("sAciklama") = Trim(dr("sAciklama").ToString & " " & frm.sEkler)
+            toplam()
+        End If
+        frm.Dispose()
+    End Sub
+
     Private Function toplam() As Decimal
         Dim lToplam As Decimal = 0
         For Each dr As DataRow In ds_satir.Tables(0).Rows

@@ -59,6 +59,7 @@ Partial Class frm_Stok_Kart
         Me.Bar3 = New DevExpress.XtraBars.Bar
         Me.BarButtonItem1 = New DevExpress.XtraBars.BarButtonItem
         Me.BarButtonItem4 = New DevExpress.XtraBars.BarButtonItem
+        Me.BarButtonItem7 = New DevExpress.XtraBars.BarButtonItem
         Me.BarButtonItem2 = New DevExpress.XtraBars.BarButtonItem
         Me.BarButtonItem3 = New DevExpress.XtraBars.BarButtonItem
         Me.Bar1 = New DevExpress.XtraBars.Bar
@@ -403,9 +404,9 @@ Partial Class frm_Stok_Kart
         Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.BarManager1.DockControls.Add(Me.barDockControlRight)
         Me.BarManager1.Form = Me
-        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItem1, Me.BarButtonItem2, Me.BarButtonItem3, Me.BarButtonItem4, Me.BarButtonItem5, Me.BarButtonItem6})
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItem1, Me.BarButtonItem2, Me.BarButtonItem3, Me.BarButtonItem4, Me.BarButtonItem5, Me.BarButtonItem6, Me.BarButtonItem7})
         Me.BarManager1.MainMenu = Me.Bar1
-        Me.BarManager1.MaxItemId = 6
+        Me.BarManager1.MaxItemId = 7
         Me.BarManager1.StatusBar = Me.Bar3
         '
         'Bar3
@@ -415,7 +416,7 @@ Partial Class frm_Stok_Kart
         Me.Bar3.DockCol = 0
         Me.Bar3.DockRow = 0
         Me.Bar3.DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
-        Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarButtonItem1, "Klavye"), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem4, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarButtonItem2, "Tamam", True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem3, True)})
+        Me.Bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarButtonItem1, "Klavye"), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem4, True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem7, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarButtonItem2, "Tamam", True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem3, True)})
         Me.Bar3.OptionsBar.AllowQuickCustomization = False
         Me.Bar3.OptionsBar.DrawDragBorder = False
         Me.Bar3.OptionsBar.UseWholeRow = True
@@ -435,6 +436,12 @@ Partial Class frm_Stok_Kart
         Me.BarButtonItem4.ItemAppearance.Normal.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.BarButtonItem4.ItemAppearance.Normal.Options.UseFont = True
         Me.BarButtonItem4.Name = "BarButtonItem4"
+        '
+        'BarButtonItem7
+        '
+        Me.BarButtonItem7.Caption = "Son Kod"
+        Me.BarButtonItem7.Id = 6
+        Me.BarButtonItem7.Name = "BarButtonItem7"
         '
         'BarButtonItem2
         '
@@ -621,6 +628,7 @@ Partial Class frm_Stok_Kart
     Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
     Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
     Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem

@@ -1791,6 +1791,21 @@ Public Class frm_Stok_Kart
     End Sub
 
     ''' <summary>
+    ''' Shows the highest short name in use with a prefix when the user is on the short name,
+    ''' otherwise the highest model code, for a new one to be typed.
+    ''' </summary>
+    Private Sub BarButtonItem7_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem7.ItemClick
+        Dim frm As New frm_tbSonKod
+        frm.sConnection = sConnection
+        frm.nFirmaNo = nFirmaNo
+        frm.nDonemNo = nDonemNo
+        frm.sKullanici = sKullanici
+        frm.islem = If(ActiveControl Is txt_sKisaAdi, "sKisaAdi", "tbStok")
+        frm.ShowDialog()
+        frm.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' The timer is enabled in the designer with the default 100 ms interval, so the clock caption
     ''' updates several times a second.
     ''' </summary>

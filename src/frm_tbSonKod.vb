@@ -82,11 +82,11 @@ Public Class frm_tbSonKod
         conn.Close()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BarButtonItem2.ItemClick
         Me.Close()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BarButtonItem1.ItemClick
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

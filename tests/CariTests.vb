@@ -210,6 +210,21 @@ Public Class CariTests
     End Sub
 
     <Test>
+    Public Sub YeniKartSonKodIleOnekinSonFirmaKodunuGosterir()
+        Firma("H29F01", "Son Kod Bir")
+        Firma("H29F09", "Son Kod Dokuz")
+        Dim gorulen As String = Nothing
+        FirmaListesinde(Sub(l) Cevapla(Sub() BarTikla(l, "Y"), adim:=Sub(f) Cevapla(Sub() BarTikla(f, "Son Kod"), adim:=Sub(d)
+                                                                                                                          Dim s As frm_tbSonKod = CType(d, frm_tbSonKod)
+                                                                                                                          s.txt_sKodu.Text = "H29F"
+                                                                                                                          Tikla(s.btn_Ara)
+                                                                                                                          BarTikla(s, "Tamam")
+                                                                                                                          gorulen = s.lbl_kod.Text & " " & s.DialogResult.ToString
+                                                                                                                      End Sub)))
+        Assert.AreEqual("H29F09 OK", gorulen)
+    End Sub
+
+    <Test>
     Public Sub YeniKartKullanilmisKoduKaydetmezVazgecKapatirKlavyeAcar()
         Firma("CKUL01", "Cari Kullanilan")
         Dim mesajlar As New List(Of String)

@@ -222,6 +222,58 @@ Public Class PerakendeTests
         Assert.AreEqual(1, acilan, "Düzelt reopens it with its line")
     End Sub
 
+    ''' <summary>Clicks a cell of the grid and types the text into it, or ticks its box when no text is given.</summary>
+    Private Shared Sub Hucre(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal satir As Integer, ByVal baslik As String, Optional ByVal metin As String = Nothing)
+        Dim dgv As DataGridView = grid.Controls.OfType(Of DataGridView)().Single()
+        dgv.CurrentCell = dgv(dgv.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.HeaderText = baslik).Index, satir)
+        If metin Is Nothing Then
+            Cagir(dgv, "OnCellContentClick", New DataGridViewCellEventArgs(dgv.CurrentCell.ColumnIndex, satir))
+        Else
+            dgv.EditingControl.Text = metin
+            dgv.EndEdit()
+        End If
+    End Sub
+
+    <Test>
+    Public Sub SatirinEkleriEklenirSilinirSecilenlerFiyataVeAciklamayaGecer()
+        Dim pos As frm_Pos = Nothing, vazgecte As String = Nothing, ikinci As String = Nothing, satir As String = Nothing
+        Satista(Sub(k) MusteriSec(k, ""),
+                Sub(l) Cevapla(Sub() BarTikla(l, "Yeni"), adim:=Sub(f)
+                                                                    pos = CType(f, frm_Pos)
+                                                                    SatirGir(pos, "PRK-A", "2")
+                                                                    ' Three extras added and filled in, the third deleted; Vazgeç changes nothing.
+                                                                    Cevapla(Sub() Tikla(pos.btn_Ek), adim:=Sub(e)
+                                                                                                               Dim ek As frm_Stok_EkOzellik = CType(e, frm_Stok_EkOzellik)
+                                                                                                               For Each x As String In {"Cam 10", "Kapak 5.5", "Kutu 1"}
+                                                                                                                   BarTikla(ek, "Ekle")
+                                                                                                                   Hucre(ek.GridControl1, ek.GridView1.RowCount - 1, "Açıklama", x.Split(" "c)(0))
+                                                                                                                   Hucre(ek.GridControl1, ek.GridView1.RowCount - 1, "Fiyat", x.Split(" "c)(1))
+                                                                                                               Next
+                                                                                                               Hucre(ek.GridControl1, 0, "Seç")
+                                                                                                               ek.GridView1.FocusedRowHandle = 2
+                                                                                                               Cevapla(Sub() BarTikla(ek, "Sil"), DialogResult.Yes)
+                                                                                                               BarTikla(ek, "Vazgeç")
+                                                                                                               vazgecte = ek.Visible.ToString
+                                                                                                           End Sub)
+                                                                    ' Opened again it lists the two kept; both ticked and taken with Tamam.
+                                                                    Cevapla(Sub() Tikla(pos.btn_Ek), adim:=Sub(e)
+                                                                                                               Dim ek As frm_Stok_EkOzellik = CType(e, frm_Stok_EkOzellik)
+                                                                                                               ikinci = String.Join(" ", CType(ek.GridControl1.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) r("sAciklama") & ":" & CDec(r("lFiyat")).ToString("0.00")))
+                                                                                                               Hucre(ek.GridControl1, 0, "Seç")
+                                                                                                               Hucre(ek.GridControl1, 1, "Seç")
+                                                                                                               ek.GridView1.FocusedRowHandle = 0
+                                                                                                               BarTikla(ek, "Tamam")
+                                                                                                           End Sub)
+                                                                    Dim dr As DataRow = pos.GridView1.GetDataRow(0)
+                                                                    satir = dr("sAciklama") & " " & CDec(dr("lFiyat")).ToString("0.00") & " " & pos.lbl_lToplam.Text
+                                                                    Tikla(pos.btn_Kaydet)
+                                                                End Sub))
+        Assert.AreEqual("False", vazgecte)
+        Assert.AreEqual("Cam:10.00 Kapak:5.50", ikinci)
+        Assert.AreEqual("Perakende A Cam,Kapak 28.00 56.00", satir)
+        Assert.AreEqual("28.00", Format(CDec(TestDatabase.Scalar("SELECT lBrutFiyat FROM tbStokFisiDetayi WHERE nAlisverisID = " & pos.nAlisVerisID)), "0.00"))
+    End Sub
+
     ''' <summary>A receipt of store PRKM and till 1 dated days from today, with the rows given (@id is its id).</summary>
     Private Shared Function Fis(ByVal lFaturaNo As Integer, ByVal kasiyer As String, ByVal gun As Integer, ByVal nMusteriID As Long, ByVal tutar As String, ByVal ParamArray ekler() As String) As Long
         TestDatabase.Run(TestDatabase.Name, String.Format("INSERT INTO tbAlisVeris (nMusteriID, lFaturaNo, dteFaturaTarihi, dteKayitTarihi, sFisTipi, sMagaza, sKasiyerRumuzu, nKasaNo, nGirisCikis, lToplamMiktar, lNetTutar, lVadeFarki, sYaziIle) VALUES ({0}, {1}, '{2}', GETDATE(), 'P', 'PRKM', '{3}', 1, 3, 1, {4}, 0, '')",
