@@ -112,7 +112,7 @@ Public Class frm_Stok_Kart
         sec_sKdvTipi.DisplayMember = "nKdvOrani"
         sec_sKdvTipi.ValueMember = "sKdvTipi"
         ' SelectedIndex = 0 throws when the lookup table returned no rows. The same applies to the
-        ' other lookups that set it.
+        ' other lookups that set it; BUSINESS.sql gives each of them a row.
         sec_sKdvTipi.SelectedIndex = 0
     End Sub
 
@@ -1788,6 +1788,21 @@ Public Class frm_Stok_Kart
         If MsgBox("Kaydı Silmek İstediğinize Eminmisiniz...?", MsgBoxStyle.YesNo, "Onay") = MsgBoxResult.Yes Then
             tbStok_sil(sModel)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the highest short name in use with a prefix when the user is on the short name,
+    ''' otherwise the highest model code, for a new one to be typed.
+    ''' </summary>
+    Private Sub BarButtonItem7_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem7.ItemClick
+        Dim frm As New frm_tbSonKod
+        frm.sConnection = sConnection
+        frm.nFirmaNo = nFirmaNo
+        frm.nDonemNo = nDonemNo
+        frm.sKullanici = sKullanici
+        frm.islem = If(ActiveControl Is txt_sKisaAdi, "sKisaAdi", "tbStok")
+        frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
