@@ -95,9 +95,19 @@ Public Module Ekran
         Return If(alan Is Nothing, f.Text, CStr(alan.GetValue(f)))
     End Function
 
-    ''' <summary>Clicks the bar item that shows the caption, as a user clicks it on its bar.</summary>
+    ''' <summary>Clicks the bar item that shows the caption, as a user clicks it on its bar: only where no other control covers its middle.</summary>
     Public Sub BarTikla(ByVal form As Control, ByVal caption As String)
         Dim item As ToolStripItem = Araclar(form).SelectMany(Function(ts) ts.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Text = caption)
+        ' The login screen is held before its licence check: a form not shown has nothing on top.
+        If item.Owner.Visible Then
+            Dim nokta As Point = item.Owner.PointToScreen(New Point(item.Bounds.X + item.Bounds.Width \ 2, item.Bounds.Y + item.Bounds.Height \ 2))
+            Dim ustteki As Control = item.Owner.FindForm(), alt As Control = ustteki
+            Do While alt IsNot Nothing
+                ustteki = alt
+                alt = ustteki.GetChildAtPoint(ustteki.PointToClient(nokta), GetChildAtPointSkip.Invisible)
+            Loop
+            Assert.AreSame(item.Owner, ustteki, caption & " lies under " & ustteki.Name)
+        End If
         item.PerformClick()
     End Sub
 
