@@ -149,6 +149,7 @@ Public Class frm_Bordro_Liste
         frm.nGirisCikis = nGirisCikis
 
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
     ''' <summary>
@@ -170,6 +171,7 @@ Public Class frm_Bordro_Liste
             satir = GridView1.FocusedRowHandle
             frm.ShowDialog()
             frm.Close()
+            frm.Dispose()
             frm = Nothing
             row = Nothing
             ara(satir)
@@ -192,9 +194,9 @@ Public Class frm_Bordro_Liste
             frm.nDonemNo = CInt(nDonemNo)
             frm.sConnection = sConnection
 
-            frm.sKodu = CStr(row("sFirmaKodu"))
-            frm.lbl_sKodu.Text = CStr(row("sFirmaKodu"))
-            frm.lbl_sAciklama.Text = CStr(row("sFirmaAciklama"))
+            frm.sKodu = row("sFirmaKodu").ToString()
+            frm.lbl_sKodu.Text = row("sFirmaKodu").ToString()
+            frm.lbl_sAciklama.Text = row("sFirmaAciklama").ToString()
 
             frm.ShowDialog()
             frm.Close()
@@ -213,9 +215,9 @@ Public Class frm_Bordro_Liste
             frm.nDonemNo = CInt(nDonemNo)
             frm.sConnection = sConnection
 
-            frm.sKodu = CStr(row("sFirmaKodu"))
-            frm.lbl_sKodu.Text = CStr(row("sFirmaKodu"))
-            frm.lbl_sAciklama.Text = CStr(row("sFirmaAciklama"))
+            frm.sKodu = row("sFirmaKodu").ToString()
+            frm.lbl_sKodu.Text = row("sFirmaKodu").ToString()
+            frm.lbl_sAciklama.Text = row("sFirmaAciklama").ToString()
 
             frm.ShowDialog()
             frm.Close()
@@ -234,8 +236,8 @@ Public Class frm_Bordro_Liste
             frm.nDonemNo = CInt(nDonemNo)
             frm.sConnection = sConnection
             frm.nFirmaID = CStr(row("nFirmaID"))
-            frm.lbl_sKodu.Text = CStr(row("sFirmaKodu"))
-            frm.lbl_sAciklama.Text = CStr(row("sFirmaAciklama"))
+            frm.lbl_sKodu.Text = row("sFirmaKodu").ToString()
+            frm.lbl_sAciklama.Text = row("sFirmaAciklama").ToString()
 
             frm.ShowDialog()
             frm.Close()
