@@ -124,13 +124,18 @@ Public Class frm_Cari_Bakiye
         komutNesnesi.Connection = baglanti
         ' A timeout of 0 waits indefinitely for the query.
         komutNesnesi.CommandTimeout = 0
-        If baglanti.State = ConnectionState.Closed Then
-            baglanti.Open()
-        End If
-        Dim dataSet As New DataSet
-        Dim recordsAffected As Integer = veriAdaptoru.Fill(dataSet, "TABLE1")
-        baglanti.Close()
-        Return dataSet
+        Try
+            If baglanti.State = ConnectionState.Closed Then
+                baglanti.Open()
+            End If
+            Dim dataSet As New DataSet
+            Dim recordsAffected As Integer = veriAdaptoru.Fill(dataSet, "TABLE1")
+            Return dataSet
+        Finally
+            baglanti.Close()
+            komutNesnesi.Dispose()
+            veriAdaptoru.Dispose()
+        End Try
 
     End Function
     ''' <summary>
