@@ -171,6 +171,7 @@ Public Class frm_Cari_Kart
         If mySqlConnection.State = ConnectionState.Closed Then mySqlConnection.Open()
         mySqlCommand.CommandText = sorgu_query("SET DATEFORMAT DMY SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " + "SELECT     ISNULL(COUNT(*), 0) AS KAYIT " + " FROM         " & Tablo & "  " & whereclause + "")
         Dim myobject As Object = mySqlCommand.ExecuteScalar()
+        mySqlConnection.Close()
         sorgu_tbFirmaTablo_kontrol = myobject
     End Function
 
@@ -190,6 +191,7 @@ Public Class frm_Cari_Kart
         mySqlCommand.Parameters.AddWithValue("@kod", If(kod, ""))
         mySqlCommand.CommandText = sorgu_query("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT     ISNULL(COUNT(sKodu), 0) AS nKayit FROM         tbFirma WHERE     (sKodu = @kod) ")
         Dim myobject As Object = mySqlCommand.ExecuteScalar()
+        sqlConnection1.Close()
         If myobject = 0 Then
             sorgu_sKodu_kontrol = True
         Else
