@@ -191,7 +191,7 @@ Public Class frm_Musteri_Liste_Bekleyen
                                 "tbMusteri.sAciklama1 + ' ' + tbMusteri.sAciklama2 + ' ' + tbMusteri.sAciklama3 + ' ' + tbMusteri.sAciklama4 + ' ' + tbMusteri.sAciklama5 AS ISTIHBARAT, " & _
                                 "tbMusteri.sGSM, tbMusteri.sFax, " & _
                                 "(SELECT TOP 1 nKartNo FROM tbMusteriKarti WHERE nMusteriID = tbMusteri.nMusteriID ORDER BY dteKayitTarihi DESC) AS SOZLESME, " & _
-                                "tbMSinif1.sAciklama AS Sınıf1, tbMSinif2.sSinifKodu AS Sınıf2, tbMSinif3.sAciklama AS Sınıf3, " & _
+                                "tbMSinif1.sAciklama AS Sınıf1, tbMSinif2.sAciklama AS Sınıf2, tbMSinif3.sAciklama AS Sınıf3, " & _
                                 "tbMSinif4.sAciklama AS Sınıf4, tbMSinif5.sAciklama AS Sınıf5," & _
                                 "(SELECT ISNULL(COUNT(*),0) AS KefilSayisi FROM (SELECT * FROM tbMusteriKefil1 WHERE sAdi <> '' UNION ALL" & _
                                                 " SELECT * FROM tbMusteriKefil2 WHERE sAdi <> '') Kefil WHERE (nMusteriID = tbMusteri.nMusteriID)) as KefilSayisi " & _
@@ -240,13 +240,16 @@ Public Class frm_Musteri_Liste_Bekleyen
         command.CommandText = query
         command.Connection = sArabirim
 
-        If sArabirim.State = ConnectionState.Closed Then
-            sArabirim.Open()
-        End If
+        Try
+            If sArabirim.State = ConnectionState.Closed Then
+                sArabirim.Open()
+            End If
 
-        ds = New DataSet
-        i = adapter.Fill(ds, "TABLE1")
-        sArabirim.Close()
+            ds = New DataSet
+            i = adapter.Fill(ds, "TABLE1")
+        Finally
+            sArabirim.Close()
+        End Try
 
         Return ds
 
@@ -301,6 +304,7 @@ Public Class frm_Musteri_Liste_Bekleyen
                 txt_sAra.SelectAll()
             End If
         End If
+        hrm_yeni.Dispose()
     End Sub
 #End Region
 
