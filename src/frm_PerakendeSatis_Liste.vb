@@ -52,7 +52,7 @@ Public Class frm_PerakendeSatis_Liste
 
     ''' <summary>
     ''' Reloads the grid from the filter controls. sSatir is accepted but not used, and any error
-    ''' during loading is swallowed, leaving the grid as sorgu left it.
+    ''' during loading is shown in a message, leaving the grid as sorgu left it.
     ''' </summary>
     Private Sub ara(Optional ByVal sSatir As Integer = 0)
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -63,6 +63,7 @@ Public Class frm_PerakendeSatis_Liste
             dataload(CDate(DateEdit1.EditValue), CDate(DateEdit2.EditValue), Me.sKasiyerRumuzu, txt_sAra.Text, "", "", "", "", sec_FisTipi.Text)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         Cursor.Hide()
@@ -231,12 +232,17 @@ Public Class frm_PerakendeSatis_Liste
         If parametreler IsNot Nothing Then
             cm.Parameters.AddRange(parametreler)
         End If
-        If cn.State = ConnectionState.Closed Then
-            cn.Open()
-        End If
         ds = New DataSet
-        lngRegsAffected = da.Fill(ds, "TABLE1")
-        cn.Close()
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            lngRegsAffected = da.Fill(ds, "TABLE1")
+        Finally
+            cn.Close()
+            cm.Dispose()
+            da.Dispose()
+        End Try
 
 
         Return ds
