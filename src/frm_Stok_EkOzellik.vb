@@ -121,6 +121,7 @@ Public Class frm_Stok_EkOzellik
         ' last identity value generated on that connection.
         myCMD.CommandText = "SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT @@identity"
         nKayitID = myCMD.ExecuteScalar()
+        myConnection.Close()
         Return nKayitID
 
     End Function
@@ -245,6 +246,8 @@ Public Class frm_Stok_EkOzellik
             GridView1.PostEditor()
             Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
             dr.EndEdit()
+            dr("dteSonUpdateTarihi") = Now
+            dr("sSonKullaniciAdi") = sKullanici
             tbStokEkOzellik_kaydet_degistir(CLng(dr("nKayitID")), CLng(dr("nStokID")), dr("sAciklama"), CDec(dr("lFiyat")), CDate(dr("dteKayitTarihi")), dr("sKullaniciAdi"), CDate(dr("dteSonUpdateTarihi")), dr("sSonKullaniciAdi"))
         End If
     End Sub
