@@ -576,7 +576,7 @@ Partial Class frm_Stok_Envanter
         Me.colIADE.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colIADE.FieldName = "IADE"
         Me.colIADE.Name = "colIADE"
-        Me.colIADE.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Min, "IADE", "{0:#,0.###}")})
+        Me.colIADE.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "IADE", "{0:#,0.###}")})
         Me.colIADE.Visible = True
         Me.colIADE.VisibleIndex = 13
         Me.colIADE.Width = 37
