@@ -46,6 +46,7 @@ Public Class frm_Stok_Envanter
         Cursor.Show()
 
         SplashScreenManager.ShowForm(GetType(WaitForm1), False, True)
+        Try
 
         ' A pending row is an order line with nGirisCikis = 3, on a slip of type SP or SK, with
         ' dteOnayTarihi equal to 01/01/1900. Its quantity is lGCMiktar - bEkAlan1, so 10 ordered
@@ -150,7 +151,7 @@ Public Class frm_Stok_Envanter
             ' branch has no @dteFisTarihi limit. Min/max levels come from tbStokAsgariAzami per
             ' warehouse and become 0 when no row exists, so all branches group on the same values.
             dataset1 = sorgu("SET DATEFORMAT DMY SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED SELECT sDepo,sAciklama, SUM(GIREN) AS GIREN, SUM(CIKAN) AS CIKAN, SUM(KALAN) AS KALAN,SUM(KALAN2) AS KALAN2,SUM(BEKLEYEN) AS BEKLEYEN, SUM(OAY) AS OAY," & _
-                             "SUM(GAY) AS GAY,SUM(BAY) BAY,SUM(H) AS H,SUM(HH) AS HH,MAX(SST) AS SST,SUM(lAS) lAS,SUM(lVS) AS lVS,SUM(KALAN-lAsgariMiktar-lVS+BEKLEYEN) as lIHTIYAC,nStokID,STOKKODU, STOKADI, sRenk, sBeden, lAsgariMiktar, lAzamiMiktar, nEn , nBoy , nYukseklik , nAgirlik, bBulunmasin,sModel" & _
+                             "SUM(GAY) AS GAY,SUM(BAY) BAY,SUM(H) AS H,SUM(HH) AS HH,MAX(SST) AS SST,SUM(lAS) lAS,SUM(lVS) AS lVS,SUM(KALAN-lVS+BEKLEYEN)-lAsgariMiktar as lIHTIYAC,nStokID,STOKKODU, STOKADI, sRenk, sBeden, lAsgariMiktar, lAzamiMiktar, nEn , nBoy , nYukseklik , nAgirlik, bBulunmasin,sModel" & _
                              " FROM (" & _
                                     "SELECT depo.sDepo,depo.sAciklama , " & _
                                            "0 AS GIREN , " & _
@@ -225,18 +226,15 @@ Public Class frm_Stok_Envanter
                                     " AND sDepo = depo.sDepo) AS BAY," & _
                                     "(SELECT ISNULL(SUM(lCikisMiktar1) , 0) AS lCikisMiktar1 " & _
                                     "FROM tbStokFisiDetayi " & _
-                                    "WHERE nStokID = stok.nStokID AND (sFisTipi IN ('K' , 'P' , 'FS' , 'PF')) AND YEAR(dteFisTarihi) = " & _
-                                    dteSistemTarihi.Year & _
+                                    "WHERE nStokID = stok.nStokID AND (sFisTipi IN ('K' , 'P' , 'FS' , 'PF')) " & _
                                     " and dteFisTarihi BETWEEN GETDATE()-10 AND GETDATE() AND sDepo = depo.sDepo) AS H," & _
                                     "(SELECT ISNULL(SUM(lCikisMiktar1) , 0) AS lCikisMiktar1 " & _
                                     "FROM tbStokFisiDetayi " & _
-                                    "WHERE nStokID = stok.nStokID AND (sFisTipi IN ('K' , 'P' , 'FS' , 'PF')) AND YEAR(dteFisTarihi) = " & _
-                                    dteSistemTarihi.Year & _
+                                    "WHERE nStokID = stok.nStokID AND (sFisTipi IN ('K' , 'P' , 'FS' , 'PF')) " & _
                                     " and dteFisTarihi BETWEEN GETDATE()-20 AND GETDATE()-10 AND sDepo = depo.sDepo) AS HH," & _
                                     "(SELECT MAX(dteFisTarihi) " & _
                                     "FROM tbStokFisiDetayi " & _
-                                    "WHERE nStokID = stok.nStokID AND (sFisTipi IN ('K' , 'P' , 'FS' , 'PF')) AND YEAR(dteFisTarihi) = " & _
-                                    dteSistemTarihi.Year & _
+                                    "WHERE nStokID = stok.nStokID AND (sFisTipi IN ('K' , 'P' , 'FS' , 'PF')) " & _
                                     "  AND sDepo = depo.sDepo) AS SST,  ISNULL(tbStokAsgariAzami.bBulunmasin, 0) AS bBulunmasin,0 as lAS,0 AS lVS " & _
                              "FROM tbStokBarkodu barkod INNER JOIN tbStok stok INNER JOIN tbStokFisiDetayi hareket ON stok.nStokID = hareket.nStokID " & _
                              "INNER JOIN tbDepo depo ON hareket.sDepo = depo.sDepo ON barkod.nStokID = stok.nStokID and barkod.nKisim = 0 " & _
@@ -265,7 +263,7 @@ Public Class frm_Stok_Envanter
                                          "THEN ISNULL(SUM(siparis.lMiktari) , 0) - ISNULL(SUM(tbStokFisiDetayi.lCikisMiktar1) , 0) ELSE 0 END AS lAS, CASE WHEN siparis.nSiparisTipi = 2 " & _
                                          "THEN ISNULL(SUM(siparis.lMiktari) , 0) - ISNULL(SUM(tbStokFisiDetayi.lGirisMiktar1) , 0) ELSE 0 END AS lVS " & _
                              "FROM tbFirma INNER JOIN tbSiparis siparis ON tbFirma.nFirmaID = siparis.nFirmaID INNER JOIN tbStok stok ON siparis.nStokID = stok.nStokID INNER JOIN tbDepo depo ON siparis.sDepo = depo.sDepo  " & _
-                             "LEFT OUTER JOIN tbStokFisiDetayi WITH (INDEX (tbStokFisiDetayi_index12)) ON tbStokFisiDetayi.nSiparisID = siparis.nSiparisID LEFT OUTER JOIN " & _
+                             "LEFT OUTER JOIN (SELECT nSiparisID, SUM(lCikisMiktar1) AS lCikisMiktar1, SUM(lGirisMiktar1) AS lGirisMiktar1 FROM tbStokFisiDetayi WITH (INDEX (tbStokFisiDetayi_index12)) GROUP BY nSiparisID) tbStokFisiDetayi ON tbStokFisiDetayi.nSiparisID = siparis.nSiparisID LEFT OUTER JOIN " & _
                              "tbStokAsgariAzami ON stok.nStokID = tbStokAsgariAzami.nStokID AND depo.sDepo = tbStokAsgariAzami.sDepo " & _
                              "WHERE (siparis.bKapandimi = 0) AND (siparis.lSiparisNo BETWEEN 1 AND 999999999) AND (siparis.dteSiparisTarihi BETWEEN '01/01/1900' AND '31/12/2078') AND (SUBSTRING(siparis.sSiparisiAlan, 1, 30) " & _
                              "BETWEEN '' AND 'zzzzzzzzzzzzzzzzzzzz') AND " & _
@@ -303,7 +301,9 @@ Public Class frm_Stok_Envanter
         kalan = 0
         bklyn = 0
 
+        Finally
         SplashScreenManager.CloseForm()
+        End Try
     End Sub
 
     ''' <summary>
@@ -326,8 +326,11 @@ Public Class frm_Stok_Envanter
         If (Conn.State = ConnectionState.Closed) Then Conn.Open()
 
         Dim ds As DataSet = New DataSet()
-        Dim reccount As Integer = myadapter.Fill(ds, "TABLE1")
-        Conn.Close()
+        Try
+            Dim reccount As Integer = myadapter.Fill(ds, "TABLE1")
+        Finally
+            Conn.Close()
+        End Try
 
         Return ds
     End Function
@@ -354,6 +357,7 @@ Public Class frm_Stok_Envanter
             sbform.lbl_sKodu.Text = sKodu
             sbform.lbl_sAciklama.Text = lbl_sAciklama.Text
             sbform.ShowDialog()
+            sbform.Dispose()
 
             SeciliSatir = Nothing
             sbform = Nothing

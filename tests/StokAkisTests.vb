@@ -149,6 +149,36 @@ Public Class StokAkisTests
                         {reyon.sConnection, reyon.sKullanici, reyon.sFisTipi, reyon.sFiyat1, reyon.sFiyat2, reyon.sFiyat3, reyon.sFiyatA, reyon.sFiyatM})
     End Sub
 
+    ''' <summary>Analiz on a stock with a minimum level and an open purchase order received in two lines: the order counts once, and the need subtracts the minimum once.</summary>
+    <Test>
+    Public Sub EnvanterAnaliziAcikSiparisiBirKezSayarVeIhtiyaciBulur()
+        Veriler()
+        TestDatabase.Run(TestDatabase.Name,
+            "INSERT INTO tbStok (sKodu, sAciklama, sRenk, sBeden) VALUES ('ANZ-1', 'Analiz Ceket', 'AKR', 'M')",
+            "INSERT INTO tbStokBarkodu (nStokID, sBarkod, nKisim) SELECT nStokID, '869ANZ-1', 0 FROM tbStok WHERE sKodu = 'ANZ-1'",
+            "INSERT INTO tbStokAsgariAzami (nStokID, sDepo, lAsgariMiktar, lAzamiMiktar, bBulunmasin) SELECT nStokID, 'AKS2', 4, 20, 0 FROM tbStok WHERE sKodu = 'ANZ-1'",
+            "INSERT INTO tbSiparis (nFirmaID, nStokID, sDepo, nSiparisTipi, lMiktari, bKapandimi, lSiparisNo, dteSiparisTarihi, sSiparisiAlan) " &
+            "SELECT f.nFirmaID, s.nStokID, 'AKS2', 2, 10, 0, 19191904, " & G(-1) & ", '' FROM tbFirma f, tbStok s WHERE f.sKodu = '3AKS01' AND s.sKodu = 'ANZ-1'",
+            Alis(0, 19191902, "ANZ-1", "AKS2", 6, 10),
+            Alis(0, 19191902, "ANZ-1", "AKS2", 2, 10),
+            Alis(0, 19191902, "ANZ-1", "AKS2", 3, 10),
+            "UPDATE tbStokFisiDetayi SET nSiparisID = (SELECT nSiparisID FROM tbSiparis WHERE lSiparisNo = 19191904) WHERE lGirisMiktar1 IN (2, 3) AND nStokID = (SELECT nStokID FROM tbStok WHERE sKodu = 'ANZ-1')")
+        Dim analiz As String = Nothing
+        Ekraninda(Of frm_Stok_Liste_Gelen)(Function(p) p.btn_GelenStoklar,
+                                            Sub(g)
+                                                g.txt_sMusteri.Text = "ANZ-"
+                                                g.sec_sDepo.SelectedValue = "AKS2"
+                                                Tikla(g.btn_ara)
+                                                Cevapla(Sub() BarTikla(g, "E"), adim:=Sub(f)
+                                                                                         Dim e As frm_Stok_Envanter = CType(f, frm_Stok_Envanter)
+                                                                                         Tikla(e.sec_bSatisli)
+                                                                                         analiz = Satirlar(CType(e.GridControl1.DataSource, DataTable), "sDepo", "KALAN", "lVS", "lAsgariMiktar", "lIHTIYAC")
+                                                                                     End Sub)
+                                            End Sub, Sub(p) KeyCode.dteSistemTarihi = Today)
+        ' Received 6, then 2 and 3 on the order of 10: 11 in stock, 5 still to come, need 11 - 5 - 4.
+        Assert.AreEqual("AKS2 11 5 4 2", analiz)
+    End Sub
+
     <Test>
     Public Sub SatisKalanGelenlerdenSatilmayaniListelerVeDepoDagiliminiAcar()
         Dim bir As String = Nothing, iki As String = Nothing, depolar As String = Nothing, bos As String = Nothing
