@@ -174,12 +174,11 @@ Public Class frm_Stok_Fiyatlandir
         End If
 
 
-        ' When bMaliyet is False, this filter takes the place of the nAST filter rather than
-        ' adding to it.
+        ' When bMaliyet is False, this filter is added to the nAST filter.
         If Not (bMaliyet) Then
 
             '-----------------------------------'
-            s_islem = " AND (tbFiyatTipi.sFiyatTipi NOT IN (@sFiyatM,@sFiyatA))"
+            s_islem = s_islem & " AND (tbFiyatTipi.sFiyatTipi NOT IN (@sFiyatM,@sFiyatA))"
             parametre_ekle(SelectCommand, "@sFiyatM", sFiyatM)
             parametre_ekle(SelectCommand, "@sFiyatA", sFiyatA)
         End If
@@ -197,8 +196,11 @@ Public Class frm_Stok_Fiyatlandir
         SelectCommand.Connection = con
 
         con.Open()
-        nRows = dataadapter.Fill(dataset1, "Table1")
-        con.Close()
+        Try
+            nRows = dataadapter.Fill(dataset1, "Table1")
+        Finally
+            con.Close()
+        End Try
 
         '----------------------------------------------------------------------------
         Dim dr As DataRow
@@ -263,8 +265,11 @@ Public Class frm_Stok_Fiyatlandir
         SelectCommand.Connection = con
 
         con.Open()
-        nRows = dataadapter.Fill(dataset1, "Table1")
-        con.Close()
+        Try
+            nRows = dataadapter.Fill(dataset1, "Table1")
+        Finally
+            con.Close()
+        End Try
 
         '----------------------------------------------------------------------------
         Dim dr As DataRow
@@ -325,8 +330,11 @@ Public Class frm_Stok_Fiyatlandir
         SelectCommand.Connection = con
 
         con.Open()
-        nRows = dataadapter.Fill(dataset1, "Table1")
-        con.Close()
+        Try
+            nRows = dataadapter.Fill(dataset1, "Table1")
+        Finally
+            con.Close()
+        End Try
         '----------------------------------------------------------------------------
         Dim dr As DataRow
         Dim dr_orj As DataRow
@@ -423,6 +431,7 @@ Public Class frm_Stok_Fiyatlandir
         End If
 
 
+        Try
         ' With implicit transactions on, the INSERT opens a transaction that stays open until the
         ' COMMIT below. The @@TRANCOUNT test commits only if one was opened.
         SelectCommand.CommandText = "set implicit_transactions on "
@@ -455,7 +464,9 @@ Public Class frm_Stok_Fiyatlandir
 
         SelectCommand.CommandText = "set implicit_transactions off "
         SelectCommand.ExecuteNonQuery()
-        baglanti.Close()
+        Finally
+            baglanti.Close()
+        End Try
 
         SelectCommand = Nothing
         baglanti = Nothing
@@ -481,6 +492,7 @@ Public Class frm_Stok_Fiyatlandir
             baglanti.Open()
         End If
 
+        Try
         SelectCommand.CommandText = "set implicit_transactions on "
         SelectCommand.ExecuteNonQuery()
 
@@ -510,7 +522,9 @@ Public Class frm_Stok_Fiyatlandir
 
         SelectCommand.CommandText = "set implicit_transactions off "
         SelectCommand.ExecuteNonQuery()
-        baglanti.Close()
+        Finally
+            baglanti.Close()
+        End Try
 
         SelectCommand = Nothing
         baglanti = Nothing
@@ -533,6 +547,7 @@ Public Class frm_Stok_Fiyatlandir
         End If
 
 
+        Try
         SelectCommand.CommandText = "set implicit_transactions on "
         SelectCommand.ExecuteNonQuery()
 
@@ -560,7 +575,9 @@ Public Class frm_Stok_Fiyatlandir
 
         SelectCommand.CommandText = "set implicit_transactions off "
         SelectCommand.ExecuteNonQuery()
-        baglanti.Close()
+        Finally
+            baglanti.Close()
+        End Try
 
         SelectCommand = Nothing
         baglanti = Nothing
@@ -594,7 +611,7 @@ Public Class frm_Stok_Fiyatlandir
                 ' 0 deletes the stored price, a positive value inserts or updates it, and a
                 ' negative value is set to 0 and deleted.
                 If dr("lFiyat") = 0 Then
-                    tbStokFiyati_ekle_sil(0, sModel, sRenk, sBeden, dr("sFiyatTipi"), dr("lFiyat"), Today())
+                    tbStokFiyati_ekle_sil(nFiyatlandirma, sModel, sRenk, sBeden, dr("sFiyatTipi"), dr("lFiyat"), Today())
                 ElseIf dr("lFiyat") > 0 Then
                     nSayi = sorgu_tbStokFiyati_kontrol(nFiyatlandirma, sModel, sRenk, sBeden, dr("sFiyatTipi"))
                     If nSayi = 0 Then
@@ -699,11 +716,11 @@ Public Class frm_Stok_Fiyatlandir
                 degistir(txt_lFiyat1.Text)
 
             Case 40
-                If GridView2.FocusedRowHandle < dataset1.Tables(0).Rows.Count Then
+                If GridView2.FocusedRowHandle < dataset1.Tables(0).Rows.Count - 1 Then
                     GridView2.FocusedRowHandle = GridView2.FocusedRowHandle + 1
                 End If
             Case 38
-                If GridView2.FocusedRowHandle >= 0 Then
+                If GridView2.FocusedRowHandle > 0 Then
                     GridView2.FocusedRowHandle = GridView2.FocusedRowHandle - 1
                 End If
 

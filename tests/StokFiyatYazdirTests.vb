@@ -10,7 +10,7 @@ Public Class StokFiyatYazdirTests
         TestDatabase.GirisKulturu()
     End Sub
 
-    ''' <summary>Models FY23 (unpriced) and FY23B (its two items priced 10 and 11), each with two items; a supplier, a depot and a return line for an item of each.</summary>
+    ''' <summary>Models FY23 (unpriced) and FY23B (its two items priced 10 and 11), each with two items; a supplier, a depot, a return line for an item of each and a price type of nAST 4.</summary>
     <OneTimeSetUp>
     Public Sub Veriler()
         TestDatabase.Run(TestDatabase.Name,
@@ -18,6 +18,7 @@ Public Class StokFiyatYazdirTests
             "INSERT INTO tbDepo (sDepo, sAciklama) VALUES ('FY23D', 'Depo FY23')",
             "INSERT INTO tbFirma (sKodu, sAciklama) VALUES ('FY23F', 'Tedarikçi FY23')",
             "INSERT INTO tbFiyatTipi (sFiyatTipi, sAciklama, nAST) VALUES ('FY23S', 'Satış FY23', 1)",
+            "INSERT INTO tbFiyatTipi (sFiyatTipi, sAciklama, nAST) VALUES ('FY23A', 'Alış FY23', 4)",
             "INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden) VALUES ('FY23-36', 'FY23', 'Gömlek FY23', 'FY23R', '36')",
             "INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden) VALUES ('FY23-38', 'FY23', 'Gömlek FY23', 'FY23R', '38')",
             "INSERT INTO tbStok (sKodu, sModel, sAciklama, sRenk, sBeden) VALUES ('FY23B-1', 'FY23B', 'Etek FY23', 'FY23R', '1')",
@@ -87,12 +88,13 @@ Public Class StokFiyatYazdirTests
         Assert.AreEqual({"Satış FY23: 0.00", "2 12.5 / 12.50", "2 15 / 15.00", "0 0 / 0.00"}, goruldu.ToArray())
     End Sub
 
-    ''' <summary>A text that is no number is refused; items priced apart show the type twice, and a new price leaves them as they are.</summary>
+    ''' <summary>A text that is no number is refused; items priced apart show the type twice, a type of nAST 4 not at all, and a new price leaves them as they are.</summary>
     <Test>
     Public Sub SayiOlmayanReddedilirAyriFiyatlarDegismez()
         Dim goruldu As New List(Of String)
         Fiyatlandirda("FY23B-1", Sub(fiyat)
                                       goruldu.Add(CType(fiyat.dg.DataSource, DataTable).Select("sFiyatTipi = 'FY23S'").Length.ToString)
+                                      goruldu.Add(CType(fiyat.dg.DataSource, DataTable).Select("sFiyatTipi = 'FY23A'").Length.ToString)
                                       fiyat.txt_lFiyat1.Text = "on"
                                       Dim acilan = Cevapla(Sub() Tikla(fiyat.btn_degistir))
                                       goruldu.Add(Metin(acilan(0)))
@@ -101,8 +103,9 @@ Public Class StokFiyatYazdirTests
                                       goruldu.Add(Fiyatlar("FY23B"))
                                   End Sub)
         Assert.AreEqual("2", goruldu(0))
-        StringAssert.Contains("Lütfen Sayısal Veri Giriniz", goruldu(1))
-        Assert.AreEqual("2 11", goruldu(2))
+        Assert.AreEqual("0", goruldu(1))
+        StringAssert.Contains("Lütfen Sayısal Veri Giriniz", goruldu(2))
+        Assert.AreEqual("2 11", goruldu(3))
     End Sub
 
     ''' <summary>Clicks the button of a grid cell, at its right end, as the mouse does.</summary>
