@@ -29,9 +29,8 @@ Public Class frm_tbSonKod
 
    
     Private Sub ara()
-        ' Whitespace-only input passes this check and trims to "", so LIKE '%' then matches every
-        ' code.
-        If txt_sKodu.Text <> "" Then sorgu_sKodu_kontrol(Trim(txt_sKodu.Text))
+        ' Whitespace-only input trims to "" and is skipped, like empty input.
+        If Trim(txt_sKodu.Text) <> "" Then sorgu_sKodu_kontrol(Trim(txt_sKodu.Text))
     End Sub
 
     'Kisaltma isimlendirmesinin kullanildigi SQL cumlerin icerisindeki kisaltmayi try eden function...
@@ -52,6 +51,7 @@ Public Class frm_tbSonKod
         Dim conn As New SqlClient.SqlConnection(sConnection)
 
         sql_da.SelectCommand = sql_cmd : sql_cmd.Connection = conn
+        Try
         If conn.State = ConnectionState.Closed Then conn.Open()
         Dim Sonuc As String
 
@@ -79,7 +79,9 @@ Public Class frm_tbSonKod
         ' ISNULL turns the no-match NULL into '', so the label shows blank.
         Sonuc = CStr(sql_cmd.ExecuteScalar)
         lbl_kod.Text = Sonuc
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BarButtonItem2.ItemClick
