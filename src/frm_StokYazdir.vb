@@ -242,6 +242,8 @@ Public Class frm_StokYazdir
             drRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
 
             drRow.EndEdit()
+            drRow("dteSonUpdateTarihi") = Now
+            drRow("sSonKullaniciAdi") = sKullanici
             ' Saves whatever the focused row holds now. Callers must commit their edit to the row
             ' before calling.
             tbStokYazdir_kaydet_degistir(drRow("nKayitID"), drRow("nStokID"), drRow("sPrinter"), drRow("sFile"), drRow("dteKayitTarihi"), drRow("sKullaniciAdi"), drRow("dteSonUpdateTarihi"), drRow("sSonKullaniciAdi"))
