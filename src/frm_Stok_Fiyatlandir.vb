@@ -706,20 +706,19 @@ Public Class frm_Stok_Fiyatlandir
         InputKeyboard.ShowKeyboard(Me)
     End Sub
     Private Sub txt_lFiyat1_KeyDown1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_lFiyat1.KeyDown
-        ' Key code 13 is Enter, 40 is the down arrow and 38 is the up arrow.
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 ' An empty box becomes 0, so Enter on an empty box deletes the focused price.
                 If txt_lFiyat1.Text = "" Then
                     txt_lFiyat1.Text = 0
                 End If
                 degistir(txt_lFiyat1.Text)
 
-            Case 40
+            Case Keys.Down
                 If GridView2.FocusedRowHandle < dataset1.Tables(0).Rows.Count - 1 Then
                     GridView2.FocusedRowHandle = GridView2.FocusedRowHandle + 1
                 End If
-            Case 38
+            Case Keys.Up
                 If GridView2.FocusedRowHandle > 0 Then
                     GridView2.FocusedRowHandle = GridView2.FocusedRowHandle - 1
                 End If
@@ -748,7 +747,7 @@ Public Class frm_Stok_Fiyatlandir
     End Sub
 
     Private Sub btn_degistir_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btn_degistir.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             degistir(txt_lFiyat1.Text)
         End If
     End Sub
