@@ -468,21 +468,21 @@ Public Class frm_Fatura_Liste
     Private Sub analiz_bekleyen()
         If dataset1.Tables(0).Rows.Count > 0 Then
             Dim CurrentRow As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-            Dim tahsilatodeme As New frm_satis_bekleyen_onaysiz
-            tahsilatodeme.nFirmaNo = nFirmaNo
-            tahsilatodeme.nDonemNo = nDonemNo
-            tahsilatodeme.sConnection = sConnection
-            tahsilatodeme.lKodu = CurrentRow.Item("sKodu")
+            Dim sbform As New frm_satis_bekleyen_onaysiz
+            sbform.nFirmaNo = nFirmaNo
+            sbform.nDonemNo = nDonemNo
+            sbform.sConnection = sConnection
+            sbform.lKodu = CurrentRow.Item("sKodu")
             ' The wide date range shows every pending item for the customer. The literals put the
             ' day first.
-            tahsilatodeme.tarih1 = "01/01/1900"
-            tahsilatodeme.tarih2 = "31/12/2048"
-            tahsilatodeme.sKullanici = sKullanici
-            tahsilatodeme.lbl_sKodu.Text = CurrentRow.Item("sKodu")
-            tahsilatodeme.lbl_sAciklama.Text = CurrentRow.Item("sAciklama")
-            tahsilatodeme.ShowDialog()
+            sbform.tarih1 = "01/01/1900"
+            sbform.tarih2 = "31/12/2048"
+            sbform.sKullanici = sKullanici
+            sbform.lbl_sKodu.Text = CurrentRow.Item("sKodu")
+            sbform.lbl_sAciklama.Text = CurrentRow.Item("sAciklama")
+            sbform.ShowDialog()
             CurrentRow = Nothing
-            tahsilatodeme = Nothing
+            sbform = Nothing
         End If
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -253,27 +253,27 @@ Public Class frm_PerakendeSatis_Liste
     ''' an unknown word returns an empty string.
     ''' </summary>
     Private Function sorgu_kriter_string(ByVal deger As String, ByVal kriter As String) As String
-        Dim kopyala As String = ""
+        Dim kosul As String = ""
         If kriter = "Başlar" Then
-            kopyala = " LIKE '" & deger & "%' "
+            kosul = " LIKE '" & deger & "%' "
         ElseIf kriter = "Biter" Then
-            kopyala = " LIKE '%" & deger & "' "
+            kosul = " LIKE '%" & deger & "' "
         ElseIf kriter = "İçerir" Then
-            kopyala = " LIKE '%" & deger & "%' "
+            kosul = " LIKE '%" & deger & "%' "
         ElseIf kriter = "Boş" Then
-            kopyala = " IS NULL "
+            kosul = " IS NULL "
         ElseIf kriter = "Dolu" Then
-            kopyala = " <> '' "
+            kosul = " <> '' "
         ElseIf kriter = "Farklı" Then
-            kopyala = " <> '" & deger & "' "
+            kosul = " <> '" & deger & "' "
         ElseIf kriter = "Büyük" Then
-            kopyala = " >  '" & deger & "' "
+            kosul = " >  '" & deger & "' "
         ElseIf kriter = "Küçük" Then
-            kopyala = " < '" & deger & "' "
+            kosul = " < '" & deger & "' "
         ElseIf kriter = "Eşittir" Then
-            kopyala = " = '" & deger & "' "
+            kosul = " = '" & deger & "' "
         End If
-        Return kopyala
+        Return kosul
     End Function
 
 

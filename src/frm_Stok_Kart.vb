@@ -320,7 +320,7 @@ Public Class frm_Stok_Kart
             connection.Open()
         End If
 
-        Dim sqlKantar As Object = "WHERE (sKodu like @kod + '%') "
+        Dim sWhere As Object = "WHERE (sKodu like @kod + '%') "
         command.Parameters.Add(sorgu_parametre("@kod", kod))
         Dim Sonuc As Long = 0
         Dim SonucKontrol As Object
@@ -328,7 +328,7 @@ Public Class frm_Stok_Kart
         command.CommandText = sorgu_query("SET DATEFORMAT DMY " & _
                                           "SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                                           "SELECT     ISNULL(COUNT(*), 0) AS KAYIT  " & _
-                                          "FROM         tbStok " & sqlKantar & "")
+                                          "FROM         tbStok " & sWhere & "")
         SonucKontrol = command.ExecuteScalar
         connection.Close()
 
@@ -338,8 +338,8 @@ Public Class frm_Stok_Kart
         Return SonucKontrol
     End Function
     Private Sub dataload_stok(ByVal kod As String)
-        Dim sqlKantar As Object = "WHERE (sKodu like  @kod + '%') "
-        ds_stok = sorgu_parametreli(sorgu_query("SELECT     top 1 nStokID,sKodu,sAciklama,sModel FROM         tbStok " & sqlKantar & ""), sorgu_parametre("@kod", kod))
+        Dim sWhere As Object = "WHERE (sKodu like  @kod + '%') "
+        ds_stok = sorgu_parametreli(sorgu_query("SELECT     top 1 nStokID,sKodu,sAciklama,sModel FROM         tbStok " & sWhere & ""), sorgu_parametre("@kod", kod))
     End Sub
     ''' <summary>
     ''' Opening a card writes to the database. Every item of the model that has no tbStokSinifi row
@@ -390,7 +390,7 @@ Public Class frm_Stok_Kart
         If connection.State = ConnectionState.Closed Then
             connection.Open()
         End If
-        Dim sqlkantar As Object = " WHERE     (Personel.PersonelNo = " & kasiyerno & ") AND (Forms.Form = @Form) "
+        Dim sWhere As Object = " WHERE     (Personel.PersonelNo = " & kasiyerno & ") AND (Forms.Form = @Form) "
         Dim Sonuc As Long = 0
         Dim SonucKontrol As Long = 0
         command.Parameters.Add(sorgu_parametre("@Form", Form))
@@ -407,7 +407,7 @@ Public Class frm_Stok_Kart
         command.CommandText = sorgu_query("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                                           "SELECT     ISNULL(CAST(Personel.Yetki AS int), 0) AS Yetki " & _
                                           "FROM         aPersonelYetki Personel INNER JOIN " & _
-                                          "                      aEmirForms Forms ON Personel.Form = Forms.Form  " & sqlkantar & "")
+                                          "                      aEmirForms Forms ON Personel.Form = Forms.Form  " & sWhere & "")
         ' When the person has no permission row, ExecuteScalar returns Nothing, which becomes 0 in
         ' the Long variable.
         SonucKontrol = command.ExecuteScalar
@@ -816,7 +816,7 @@ Public Class frm_Stok_Kart
             connection.Open()
         End If
 
-        Dim sqlKantar As Object = "WHERE (nStokID = @nStokID) "
+        Dim sWhere As Object = "WHERE (nStokID = @nStokID) "
         command.Parameters.Add(sorgu_parametre("@nStokID", nStokID))
         Dim Sonuc As Long = 0
         Dim SonucKontrol As Object
@@ -824,7 +824,7 @@ Public Class frm_Stok_Kart
                                           "SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                                           "SELECT     ISNULL(COUNT(*), 0) AS KAYIT  " & _
                                           "FROM         " & Tablo & "  " & _
-                                          "" & sqlKantar & "")
+                                          "" & sWhere & "")
         SonucKontrol = command.ExecuteScalar
         connection.Close()
 

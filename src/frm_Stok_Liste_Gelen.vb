@@ -419,7 +419,7 @@ Public Class frm_Stok_Liste_Gelen
             row = dataset1.Tables(0).Rows(dg.CurrentRowIndex)
 
             Dim frmEnvanter As frm_Stok_Envanter
-            Dim rowingah As Integer = dg.CurrentRowIndex
+            Dim nSatir As Integer = dg.CurrentRowIndex
             frmEnvanter = New frm_Stok_Envanter()
             frmEnvanter.nFirmaNo = nFirmaNo
             frmEnvanter.nDonemNo = nDonemNo
@@ -432,7 +432,7 @@ Public Class frm_Stok_Liste_Gelen
             frmEnvanter.Dispose()
             frmEnvanter = Nothing
             dg.Focus()
-            dg.CurrentRowIndex = rowingah
+            dg.CurrentRowIndex = nSatir
 
         End If
 

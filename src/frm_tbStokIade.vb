@@ -83,51 +83,51 @@ Public Class frm_tbStokIade
     ''' added here must also start with a space and AND.
     ''' </summary>
     Private Sub dataload_tbStokIade(ByVal nFirmaID As String, ByVal ara As String, ByVal konum As String, ByVal ara_kriter As String, ByVal sTarihTipi As String, ByVal dteFisTarihi1 As Date, ByVal dteFisTarihi2 As Date, ByVal sDepo As String, ByVal bIadeEdildi As Boolean)
-        Dim sWhereasWhere As String
-        sWhereasWhere = " AND (tbStok.sKodu <> '') "
+        Dim sWhere As String
+        sWhere = " AND (tbStok.sKodu <> '') "
 
         If Trim(ara).ToString <> "" Then
             If konum = "Kod" Then
-                sWhereasWhere = sWhereasWhere & " AND( tbStok.sKodu " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND( tbStok.sKodu " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Ad" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbStok.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbStok.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Barkod" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbStokBarkodu.sBarkod " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbStokBarkodu.sBarkod " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf1" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif1.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif1.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf2" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif2.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif2.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf3" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif3.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif3.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf4" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif4.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif4.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf5" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif5.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif5.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf6" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif6.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif6.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf7" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif7.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif7.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf8" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif8.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif8.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf9" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif9.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif9.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf10" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif10.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif10.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf11" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif11.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif11.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf12" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif12.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif12.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf13" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif13.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif13.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf14" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif14.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif14.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Sınıf15" Then
-                sWhereasWhere = sWhereasWhere & " AND ( tbSSinif15.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
+                sWhere = sWhere & " AND ( tbSSinif15.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & " )"
             End If
         End If
         ' "[Tümü]" or an empty combo text means every depot.
         If sDepo <> "[Tümü]" And Trim(sDepo) <> "" Then
-            sWhereasWhere = sWhereasWhere & " AND tbStokIade.sDepo IN ( '" & Replace(sDepo, "'", "''") & "' )"
+            sWhere = sWhere & " AND tbStokIade.sDepo IN ( '" & Replace(sDepo, "'", "''") & "' )"
         End If
 
         ' sTarihTipi holds the combo index as text, and VB compares it numerically. 0 is the
@@ -135,13 +135,13 @@ Public Class frm_tbStokIade
         ' culture's date text are taken and widened to the whole day. This needs a day-first
         ' ten-character short date such as dd.MM.yyyy to match SET DATEFORMAT DMY.
         If sTarihTipi = 0 Then
-            sWhereasWhere = sWhereasWhere & " AND tbStokIade.dteKayitTarihi Between '" & Strings.Left(dteFisTarihi1, 10) & " 00:00:00' and '" & Strings.Left(dteFisTarihi2, 10) & " 23:59:59' "
+            sWhere = sWhere & " AND tbStokIade.dteKayitTarihi Between '" & Strings.Left(dteFisTarihi1, 10) & " 00:00:00' and '" & Strings.Left(dteFisTarihi2, 10) & " 23:59:59' "
         ElseIf sTarihTipi = 1 Then
             ' Types 1 and 2 compare against the full picker values, time of day included, with no
             ' widening to the day's end.
-            sWhereasWhere = sWhereasWhere & " AND tbStokIade.dteIadeEdilecek Between '" & dteFisTarihi1 & "' and '" & dteFisTarihi2 & "' "
+            sWhere = sWhere & " AND tbStokIade.dteIadeEdilecek Between '" & dteFisTarihi1 & "' and '" & dteFisTarihi2 & "' "
         ElseIf sTarihTipi = 2 Then
-            sWhereasWhere = sWhereasWhere & " AND tbStokIade.dteIadeEdilen Between '" & dteFisTarihi1 & "' and '" & dteFisTarihi2 & "' "
+            sWhere = sWhere & " AND tbStokIade.dteIadeEdilen Between '" & dteFisTarihi1 & "' and '" & dteFisTarihi2 & "' "
         End If
 
         ' When filtering by returned date, the checkbox is ignored. Otherwise a checked box keeps
@@ -150,19 +150,19 @@ Public Class frm_tbStokIade
 
         Else
             If bIadeEdildi = True Then
-                sWhereasWhere = sWhereasWhere & " AND tbStokIade.bIadeEdildi = 1"
+                sWhere = sWhere & " AND tbStokIade.bIadeEdildi = 1"
             End If
         End If
 
         ' Uses the form field nStokID, set by the caller, not a parameter.
         If nStokID <> 0 Then
-            sWhereasWhere = sWhereasWhere & " AND tbStokIade.nStokID = " & nStokID & " "
+            sWhere = sWhere & " AND tbStokIade.nStokID = " & nStokID & " "
         End If
 
         ' nFirmaID arrives here as text and is compared with 0 numerically; 0 means every
         ' supplier.
         If nFirmaID <> 0 Then
-            sWhereasWhere = sWhereasWhere & " AND tbStokIade.nFirmaID = " & nFirmaID & " "
+            sWhere = sWhere & " AND tbStokIade.nFirmaID = " & nFirmaID & " "
         End If
 
         ' SET DATEFORMAT DMY makes the date strings above parse day first. lMiktar is cast to
@@ -177,7 +177,7 @@ Public Class frm_tbStokIade
                                     "                      tbStok ON tbStokIade.nStokID = tbStok.nStokID INNER JOIN " & _
                                     "                      tbRenk ON tbStok.sRenk = tbRenk.sRenk INNER JOIN " & _
                                     "                      tbFirma ON tbStokIade.nFirmaID = tbFirma.nFirmaID " & _
-                                    "" & sWhereasWhere & "" & _
+                                    "" & sWhere & "" & _
                                     ""))
         dg.DataSource = ds_tbStokIade.Tables(0)
     End Sub
