@@ -317,7 +317,7 @@ Public Class frm_Bordro_Liste
     ''' <summary>
     ''' The timer is stopped and disposed here so that Tick does not fire while the form is closing.
     ''' </summary>
-    Private Sub frm_Fatura_Liste_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frm_Bordro_Liste_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Timer1.Enabled = False
         Timer1.Dispose()
     End Sub
@@ -326,7 +326,7 @@ Public Class frm_Bordro_Liste
 
     End Sub
 
-    Private Sub frm_Fatura_Liste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frm_Bordro_Liste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         sec_konum.Text = "Adı"
         sec_kriter.Text = "Başlar"
 

@@ -480,14 +480,14 @@ Public Class frm_Musteri_Liste_Bekleyen
 #End Region
 
 #Region "Form.Closing"
-    Private Sub frm_Cari_Liste_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frm_Musteri_Liste_Bekleyen_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Timer1.Enabled = False
         Timer1.Dispose()
     End Sub
 #End Region
 
 #Region "Form.Load"
-    Private Sub frm_Cari_Liste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_Musteri_Liste_Bekleyen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txt_dteFisTarihi1.Value = Today
         txt_dteFisTarihi2.Value = Today
         sec_tarih.Text = "Satış:"

@@ -386,7 +386,7 @@ Public Class frm_Perakende
         frm.Dispose()
         frm = Nothing
     End Sub
-    Private Sub frm_Main_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frm_Perakende_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
     End Sub
 
@@ -413,7 +413,7 @@ Public Class frm_Perakende
         Call cari()
     End Sub
 
-    Private Sub frm_Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_Perakende_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Private Sub mdl3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

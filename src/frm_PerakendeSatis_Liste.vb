@@ -450,7 +450,7 @@ Public Class frm_PerakendeSatis_Liste
     ''' The timer is stopped before the form is disposed so a late Tick cannot touch disposed bar
     ''' items.
     ''' </summary>
-    Private Sub frm_Fatura_Liste_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frm_PerakendeSatis_Liste_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Timer1.Enabled = False
         Timer1.Dispose()
 
@@ -460,7 +460,7 @@ Public Class frm_PerakendeSatis_Liste
     ''' Both dates start at today. The lookups are loaded before the first search so their default
     ''' selections are in place.
     ''' </summary>
-    Private Sub frm_Fatura_Liste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_PerakendeSatis_Liste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DateEdit1.EditValue = Today
         DateEdit2.EditValue = Today
 

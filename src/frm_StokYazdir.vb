@@ -151,7 +151,7 @@ Public Class frm_StokYazdir
     End Sub
 
     '------------------------------------------------------------------------------------------
-    Private Sub frm_Stok_EkOzellik_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frm_StokYazdir_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ara(nStokID)
     End Sub
 

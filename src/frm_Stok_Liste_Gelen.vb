@@ -360,17 +360,17 @@ Public Class frm_Stok_Liste_Gelen
     Private Sub btn_ara_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ara.Click
         ara()
     End Sub
-    Private Sub frm_tbTalep_Liste_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frm_Stok_Liste_Gelen_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Timer1.Enabled = False
         Timer1.Dispose()
     End Sub
-    Private Sub frm_tbReyon_Liste_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frm_Stok_Liste_Gelen_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Timer1.Enabled = False
         Timer1.Dispose()
 
     End Sub
-    Private Sub frm_tbTalep_Liste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_Stok_Liste_Gelen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         txt_dteFisTarihi1.Value = Today
         txt_dteFisTarihi2.Value = Today

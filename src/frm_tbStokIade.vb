@@ -292,7 +292,7 @@ Public Class frm_tbStokIade
     ''' <summary>
     ''' Stops the clock timer before the form goes away, so Tick no longer touches the status bar.
     ''' </summary>
-    Private Sub frm_Stok_Envanter_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frm_tbStokIade_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Timer1.Enabled = False
         Timer1.Dispose()
     End Sub
@@ -301,7 +301,7 @@ Public Class frm_tbStokIade
     ''' Depots load first because ara reads sec_depo.Text. The range from 1900 to today covers all
     ''' records by default.
     ''' </summary>
-    Private Sub frm_Stok_Envanter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frm_tbStokIade_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         dataload_Depo()
         ' The string is converted under the current culture. Day and month are both 01, so their
         ' order does not matter.
