@@ -13,7 +13,7 @@ Partial Class InputKeyboard
         Else
             AlphaKeyDescriptors = Nothing
             AlphaShiftKeyDescriptors = Nothing
-            NumricKeyDescriptors = Nothing
+            NumericKeyDescriptors = Nothing
             SymbolsKeyDescriptors = Nothing
         End If
         If disposing AndAlso (components IsNot Nothing) Then

@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 Partial Public Class InputKeyboard
     Inherits CustomKeyboard
 
-#Region "Custum Laout Towing"
+#Region "Custom Layouts"
     ''' <summary>
     ''' Order matches AlphaKeysBounds index for index (33 entries). Strings are sent as text, Keys
     ''' values as key codes. The Alpha and AlphaShift layouts share this array.
@@ -76,7 +76,7 @@ Partial Public Class InputKeyboard
 
         LoadLayout(MyBase.KeyboardLayouts(InputModeType.Alpha), AlphaKeys, AlphaKeysBounds, AlphaKeyDescriptors)
         LoadLayout(MyBase.KeyboardLayouts(InputModeType.AlphaShift), AlphaKeys, AlphaKeysBounds, AlphaShiftKeyDescriptors, True)
-        LoadLayout(MyBase.KeyboardLayouts(InputModeType.Numeric), NumericKeys, NumericKeysBounds, NumricKeyDescriptors)
+        LoadLayout(MyBase.KeyboardLayouts(InputModeType.Numeric), NumericKeys, NumericKeysBounds, NumericKeyDescriptors)
         LoadLayout(MyBase.KeyboardLayouts(InputModeType.Symbols), SymbolsKeys, SymbolsKeysBounds, SymbolsKeyDescriptors)
 
         ' The keyboard starts with capitals.
@@ -87,7 +87,7 @@ Partial Public Class InputKeyboard
 
     Private Shared AlphaKeyDescriptors() As KeyDescriptor
     Private Shared AlphaShiftKeyDescriptors() As KeyDescriptor
-    Private Shared NumricKeyDescriptors() As KeyDescriptor
+    Private Shared NumericKeyDescriptors() As KeyDescriptor
     Private Shared SymbolsKeyDescriptors() As KeyDescriptor
 
     ''' <summary>

@@ -362,7 +362,7 @@ Public Class frm_Calculator
     End Sub
 
     Private m_dFirstNumber As Double = 0
-    Private m_dSecundNumber As Double = 0
+    Private m_dSecondNumber As Double = 0
     Private m_dMemory As Double = 0
     Private m_EnterPressed As Boolean = False
     Private m_bExponent As Boolean = False
@@ -387,7 +387,7 @@ Public Class frm_Calculator
             Return m_Operator
         End Get
         Set(ByVal value As OperatorType)
-            m_dSecundNumber = Calculate()
+            m_dSecondNumber = Calculate()
             m_Operator = value
             OnOperatorChanged()
         End Set
@@ -398,8 +398,8 @@ Public Class frm_Calculator
     ''' into m_dFirstNumber and starts a new entry at 0.
     ''' </summary>
     Private Sub OnOperatorChanged()
-        m_dFirstNumber = m_dSecundNumber
-        m_dSecundNumber = 0.0
+        m_dFirstNumber = m_dSecondNumber
+        m_dSecondNumber = 0.0
         m_bExponent = False
         m_EnterPressed = False
         Display("0")
@@ -435,18 +435,18 @@ Public Class frm_Calculator
             textbox1.Text = textbox1.Text + SecondNumberToString() + "; "
         ElseIf (aKeyDescriptor.KeyText.Equals("MPlus")) Then
             ' RefreshCalc redraws the display so the M marker follows m_dMemory.
-            m_dMemory += m_dSecundNumber
+            m_dMemory += m_dSecondNumber
             m_EnterPressed = True 'whole number was written
             RefreshCalc()
         ElseIf (aKeyDescriptor.KeyText.Equals("MR")) Then
-            m_dSecundNumber = m_dMemory
+            m_dSecondNumber = m_dMemory
             m_EnterPressed = True 'whole number was written
             RefreshCalc()
         ElseIf (aKeyDescriptor.KeyText.Equals("MC")) Then
             m_dMemory = 0.0
             RefreshCalc()
         ElseIf (aKeyDescriptor.KeyText.Equals("CE")) Then
-            m_dSecundNumber = 0.0
+            m_dSecondNumber = 0.0
             Display("0")
             m_bExponent = False
             m_EnterPressed = False
@@ -454,10 +454,10 @@ Public Class frm_Calculator
             ClearCalculator()
             Display("0")
         ElseIf (aKeyDescriptor.KeyText.Equals("Enter")) Then
-            m_dSecundNumber = Calculate()
+            m_dSecondNumber = Calculate()
             m_dFirstNumber = 0
             ' Assigned to the field, not the Operator property, so OnOperatorChanged does not run
-            ' and the result stays in m_dSecundNumber and on the display.
+            ' and the result stays in m_dSecondNumber and on the display.
             m_Operator = OperatorType.None
             m_EnterPressed = True
             RefreshCalc()
@@ -470,7 +470,7 @@ Public Class frm_Calculator
         ElseIf (aKeyDescriptor.KeyText.Equals("Divide")) Then
             [Operator] = OperatorType.Divide
         ElseIf (aKeyDescriptor.KeyText.Equals("PlusMinus")) Then
-            m_dSecundNumber *= -1
+            m_dSecondNumber *= -1
             RefreshCalc()
         ElseIf (aKeyDescriptor.KeyText.Equals("Comma")) Then
             If (m_EnterPressed) Then
@@ -489,23 +489,23 @@ Public Class frm_Calculator
     Private Function Calculate() As Double
         Select Case m_Operator
             Case OperatorType.Plus
-                Return m_dFirstNumber + m_dSecundNumber
+                Return m_dFirstNumber + m_dSecondNumber
             Case OperatorType.Minus
-                Return m_dFirstNumber - m_dSecundNumber
+                Return m_dFirstNumber - m_dSecondNumber
             Case OperatorType.Multiply
-                Return m_dFirstNumber * m_dSecundNumber
+                Return m_dFirstNumber * m_dSecondNumber
             Case OperatorType.Divide
                 ' Double division by zero yields Infinity or NaN, not an exception.
-                Return m_dFirstNumber / m_dSecundNumber
+                Return m_dFirstNumber / m_dSecondNumber
             Case Else
                 ' With no operator, Enter keeps the entry unchanged.
-                Return m_dSecundNumber
+                Return m_dSecondNumber
         End Select
     End Function
 
     Private Sub ClearCalculator()
         m_dFirstNumber = 0
-        m_dSecundNumber = 0
+        m_dSecondNumber = 0
         m_bExponent = False
         m_Exponent = 10
         m_EnterPressed = False
@@ -519,7 +519,7 @@ Public Class frm_Calculator
             ClearCalculator()
         End If
 
-        Dim maxdigit As Double = Math.Abs(m_dSecundNumber)
+        Dim maxdigit As Double = Math.Abs(m_dSecondNumber)
         Dim strmaxdigit As String = maxdigit.ToString()
         ' The test reads the value before the new digit is added, so a 7-digit entry still takes
         ' an eighth. ToString follows the current culture, and the second branch matches only
@@ -531,15 +531,15 @@ Public Class frm_Calculator
         Dim number As Integer = Convert.ToInt32(aKeyDescriptor.Text)
         ' Digits are added with the entry's sign so a negative entry grows away from zero: -12
         ' then 3 gives -12 * 10 + 3 * -1 = -123. IIf returns Object, hence the conversion.
-        Dim dSign As Double = Convert.ToDouble(IIf(m_dSecundNumber < 0, -1D, 1D))
+        Dim dSign As Double = Convert.ToDouble(IIf(m_dSecondNumber < 0, -1D, 1D))
         If m_bExponent Then
             ' m_Exponent is 10 right after the comma. Typing 5 then 3 gives 5/10 = 0.5, then 0.5 +
             ' 3/100 = 0.53, leaving m_Exponent at 1000.
-            m_dSecundNumber += (number / m_Exponent) * dSign
+            m_dSecondNumber += (number / m_Exponent) * dSign
             m_Exponent *= 10
         Else
-            m_dSecundNumber *= 10
-            m_dSecundNumber += (number * dSign)
+            m_dSecondNumber *= 10
+            m_dSecondNumber += (number * dSign)
         End If
         RefreshCalc()
     End Sub
@@ -551,7 +551,7 @@ Public Class frm_Calculator
     Private Function SecondNumberToString() As String
         ' Up to seven decimals without trailing zeros, so 12.50 shows "12.5" and a comma just
         ' pressed shows no point until a digit follows.
-        Return String.Format("{0:0.#######}", m_dSecundNumber)
+        Return String.Format("{0:0.#######}", m_dSecondNumber)
     End Function
 
     Private Sub Display(ByVal aTextOnDisplay As String)
