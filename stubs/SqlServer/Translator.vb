@@ -402,7 +402,7 @@ Class Translator
             For Each row In rest.Where(Function(x) x.Kind = TK.Group)
                 Dim values = SplitCommas(row.Items)
                 For k = 0 To Math.Min(values.Count, cols.Count) - 1
-                    Blank(values(k), TypeOf0(info, cols(k)))
+                    Blank(values(k), ColumnType(info, cols(k)))
                 Next
                 row.Items = Join(values)
             Next
@@ -427,7 +427,7 @@ Class Translator
             If eq > 1 AndAlso s(eq - 2).Kind = TK.Dot Then s.RemoveRange(0, eq - 1) : eq = 1
             If eq = 1 AndAlso s.Count = 3 AndAlso s(2).Kind = TK.Str AndAlso s(2).Text.Trim() = "" Then
                 If info Is Nothing Then info = _ctx.TableColumns(FromTable(list, fromAt, whereAt, targetName))
-                If info IsNot Nothing Then Blank(s.GetRange(2, 1), TypeOf0(info, s(0).Text.ToLowerInvariant()), s, 2)
+                If info IsNot Nothing Then Blank(s.GetRange(2, 1), ColumnType(info, s(0).Text.ToLowerInvariant()), s, 2)
             End If
         Next
         Dim r As New List(Of Tok) From {New Tok(TK.Raw, "UPDATE")}
@@ -526,7 +526,7 @@ Class Translator
         If owner IsNot Nothing Then owner(at) = t Else value(0) = t
     End Sub
 
-    Private Shared Function TypeOf0(info As List(Of KeyValuePair(Of String, String)), col As String) As String
+    Private Shared Function ColumnType(info As List(Of KeyValuePair(Of String, String)), col As String) As String
         For Each c In info
             If c.Key = col Then Return c.Value
         Next
