@@ -133,7 +133,7 @@ Partial Public Class InputKeyboard
                     Else
                         ' Only letter keys A to Z get the Shift modifier; ShiftKey, Back, Space
                         ' and the other special keys stay as they are.
-                        Dim shiftPressed As Boolean = IIf((shift AndAlso keyValues(i) >= Keys.A AndAlso keyValues(i) <= Keys.Z), True, False)
+                        Dim shiftPressed As Boolean = shift AndAlso keyValues(i) >= Keys.A AndAlso keyValues(i) <= Keys.Z
                         .Keys = keyValues(i) Or IIf(shiftPressed, Keys.Shift, Keys.None)
                         .KeyValueSource = KeyDescriptor.KeyDataSource.Keys
                     End If
@@ -241,8 +241,7 @@ Partial Public Class InputKeyboard
     ''' </summary>
     Public Shared Property InputMode() As InputModeType
         Get
-            Dim input As InputModeType = CType(InputPanelInstance.ActiveLayoutIndex, InputModeType)
-            Return input
+            Return CType(InputPanelInstance.ActiveLayoutIndex, InputModeType)
         End Get
         Set(ByVal value As InputModeType)
             InputPanelInstance.ActiveLayoutIndex = CType(value, Integer)

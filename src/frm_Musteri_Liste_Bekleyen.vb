@@ -70,21 +70,21 @@ Public Class frm_Musteri_Liste_Bekleyen
             vAdi = ""
             vSoyadi = ""
             If ara.ToString <> "" Then
-                Dim empty As Object = ara.IndexOf(" ", 1, ara.Length - 1)
-                If empty = -1 Then
+                Dim bosluk As Integer = ara.IndexOf(" ", 1, ara.Length - 1)
+                If bosluk = -1 Then
                     vAdi = ara
                 Else
-                    vAdi = ara.Substring(0, CInt(empty))
-                    vSoyadi = ara.Substring(CInt(empty + 1), CInt(ara.Length - (empty + 1)))
+                    vAdi = ara.Substring(0, bosluk)
+                    vSoyadi = ara.Substring(bosluk + 1, ara.Length - (bosluk + 1))
                     If IsNumeric(ara) Then
                     Else
                     End If
                 End If
             End If
-            If Not vAdi.ToString = "" Then
+            If Not vAdi = "" Then
                 dinamikSorgu = dinamikSorgu & " AND ( tbMusteri.sAdi " & sorgu_kriter_string(vAdi, ara_kriter) & " )"
             End If
-            If Not vSoyadi.ToString = "" Then
+            If Not vSoyadi = "" Then
                 dinamikSorgu = dinamikSorgu & " AND ( tbMusteri.sSoyadi " & sorgu_kriter_string(vSoyadi, ara_kriter) & " )"
             End If
         ElseIf sec_konum.Text = "Musteri" Then

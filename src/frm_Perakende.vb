@@ -112,7 +112,7 @@ Public Class frm_Perakende
             frm1.nKasaNo = CType(frm.sec_kasa.EditValue, Long)
             frm1.sMagaza = CType(frm.sec_magaza.EditValue, String)
             frm1.nMusteriID = frm.nMusteriID
-            frm1.lKodu = CType(frm.lKodu, Long)
+            frm1.lKodu = frm.lKodu
             frm1.sAdi = frm.sAdi
             frm1.sSoyadi = frm.sSoyadi
             frm1.sAdres1 = frm.sAdres1

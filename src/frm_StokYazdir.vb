@@ -287,7 +287,7 @@ Public Class frm_StokYazdir
             OpenFileDialog1.InitialDirectory = "c:\Formlar\Raporlar\Dokumler"
 
             If OpenFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                drRow("sFile") = OpenFileDialog1.FileName.ToString
+                drRow("sFile") = OpenFileDialog1.FileName
 
                 drRow.EndEdit()
                 tbStokYazdir_hesapla()
@@ -309,7 +309,7 @@ Public Class frm_StokYazdir
             If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Stores only the printer's name as text. Other settings chosen in the dialog are
                 ' not kept.
-                drRow("sPrinter") = PrintDialog1.PrinterSettings.PrinterName.ToString
+                drRow("sPrinter") = PrintDialog1.PrinterSettings.PrinterName
                 drRow.EndEdit()
                 tbStokYazdir_hesapla()
             End If

@@ -40,10 +40,10 @@ Public Class frm_Stok_Etiket_Yazdir
                 "ISNULL((SELECT isnull(lFiyat, 0) FROM tbStokFiyati WHERE nStokID = tbStok.nStokID AND sFiyatTipi = @sFiyat4), 0) AS lFiyat4 " & _
                 "FROM tbStok WHERE tbStok.nStokID = @nStokID"))
         command.Parameters.AddWithValue("@nStokID", nStokID)
-        command.Parameters.AddWithValue("@sFiyat1", Convert.ToString(sFiyat1))
-        command.Parameters.AddWithValue("@sFiyat2", Convert.ToString(sFiyat2))
-        command.Parameters.AddWithValue("@sFiyat3", Convert.ToString(sFiyat3))
-        command.Parameters.AddWithValue("@sFiyat4", Convert.ToString(sFiyat4))
+        command.Parameters.AddWithValue("@sFiyat1", sFiyat1)
+        command.Parameters.AddWithValue("@sFiyat2", sFiyat2)
+        command.Parameters.AddWithValue("@sFiyat3", sFiyat3)
+        command.Parameters.AddWithValue("@sFiyat4", sFiyat4)
         Return KeyCode.sorgu(command, sConnection)
     End Function
 

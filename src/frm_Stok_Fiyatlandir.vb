@@ -730,7 +730,7 @@ Public Class frm_Stok_Fiyatlandir
         ' Every "*" becomes ".". Setting Text raises this event again, but then there is nothing
         ' left to replace, so it stops. The caret is then moved to the end.
         txt_lFiyat1.Text = Replace(txt_lFiyat1.Text, "*", ".")
-        txt_lFiyat1.Select(Trim(Len(txt_lFiyat1.Text)) - 0, 1)
+        txt_lFiyat1.Select(Len(txt_lFiyat1.Text), 1)
         txt_lFiyat1.ScrollToCaret()
 
     End Sub
@@ -801,7 +801,7 @@ Public Class frm_Stok_Fiyatlandir
             ' After an edit in the margin column, the price is worked back from cost. With cost 80
             ' and Oran 25, 80 * (25 + 100) / 100 = 100. Without a cost row the price stays as it
             ' was.
-            If GridView2.FocusedColumn.Name.ToString = colOran.Name.ToString Then
+            If GridView2.FocusedColumn.Name = colOran.Name Then
                 If Not lMaliyet = 0 Then
                     dr("lFiyat") = (lMaliyet * ((dr("Oran") + 100) / 100))
                 End If

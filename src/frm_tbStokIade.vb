@@ -86,7 +86,7 @@ Public Class frm_tbStokIade
         Dim sWhere As String
         sWhere = " AND (tbStok.sKodu <> '') "
 
-        If Trim(ara).ToString <> "" Then
+        If Trim(ara) <> "" Then
             If konum = "Kod" Then
                 sWhere = sWhere & " AND( tbStok.sKodu " & sorgu_kriter_string(ara, ara_kriter) & " )"
             ElseIf konum = "Ad" Then
@@ -487,14 +487,14 @@ Public Class frm_tbStokIade
             ' the active cell.
             If lbl_info.Text = "Ekle" Then
                 If IsNumeric(Trim(txt_sAra.Text)) = True Then
-                    If Len(Trim(txt_sAra.Text).ToString) < 2 Then txt_sAra.Text = Trim(txt_sAra.Text) & "  "
+                    If Len(Trim(txt_sAra.Text)) < 2 Then txt_sAra.Text = Trim(txt_sAra.Text) & "  "
                     ' A numeric code whose first two characters equal KeyCode.sBarcodeStd is read
                     ' as a weighed-item barcode. Characters 2–6 are the item code. From character
                     ' 7 come sBarcodeStd_Kg whole digits, then sBarcodeStd_Gr fraction digits.
                     ' With Kg 2 and Gr 3, characters 7–11 "01250" give "01.250", which is 1.25
                     ' only when '.' is the current culture's decimal separator.
                     If Trim(Strings.Left(Trim(txt_sAra.Text), 2)) = KeyCode.sBarcodeStd Then
-                        Dim USBarcode As String = Trim(Trim(txt_sAra.Text))
+                        Dim USBarcode As String = Trim(txt_sAra.Text)
                         If IsNumeric(USBarcode) = True Then
                             mevcut = String.Format("{0}.{1}", USBarcode.Substring(7, KeyCode.sBarcodeStd_Kg), USBarcode.Substring(7 + KeyCode.sBarcodeStd_Kg, KeyCode.sBarcodeStd_Gr))
                             txt_sAra.Text = USBarcode.Substring(2, 5)
@@ -503,16 +503,16 @@ Public Class frm_tbStokIade
                         mevcut = 1
                     End If
                 Else
-                    If Trim(txt_sAra.Text).ToString <> "" Then
+                    If Trim(txt_sAra.Text) <> "" Then
                         ' Handles "quantity*code" input. The search starts at index 1, so a
                         ' leading '*' is not taken as a separator. "3*ABC" gives mevcut 3 and code
                         ' "ABC". A single character gives an empty search range and -1.
-                        Dim Konum As String = Trim(txt_sAra.Text).ToString.IndexOf("*", 1, Trim(txt_sAra.Text).ToString.Length - 1)
+                        Dim Konum As Integer = Trim(txt_sAra.Text).IndexOf("*", 1, Trim(txt_sAra.Text).Length - 1)
                         If Konum = -1 Then
                             mevcut = 1
                         Else
-                            mevcut = Trim(txt_sAra.Text).ToString.Substring(0, Konum)
-                            txt_sAra.Text = Trim(txt_sAra.Text).ToString.Substring(Konum + 1, Trim(txt_sAra.Text).ToString.Length - (Konum + 1))
+                            mevcut = Trim(txt_sAra.Text).Substring(0, Konum)
+                            txt_sAra.Text = Trim(txt_sAra.Text).Substring(Konum + 1, Trim(txt_sAra.Text).Length - (Konum + 1))
                         End If
                     End If
                 End If
