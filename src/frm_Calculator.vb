@@ -300,12 +300,10 @@ Public Class frm_Calculator
     End Sub
      
     Private Sub CalculateTotals()
-        Dim calc As String
         valHolder2 = CDbl(textbox1.Text)
-        calc = calcFunc
         ' These strings must match those set by the operator handlers. An empty or unknown
         ' calcFunc leaves valHolder1 as it was and just shows it.
-        Select Case calc
+        Select Case calcFunc
             Case "Add"
                 valHolder1 += valHolder2
             Case "Subtract"

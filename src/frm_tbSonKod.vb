@@ -35,13 +35,12 @@ Public Class frm_tbSonKod
 
     'Kisaltma isimlendirmesinin kullanildigi SQL cumlerin icerisindeki kisaltmayi try eden function...
     Private Function sorgu_query(ByVal query As String) As String
-        Dim ret_str As String
         ' Fixed prefixes, not padded to a width: nFirmaNo 5 gives "F05" and 12 gives "F012";
         ' nDonemNo 3 gives "D0003". The queries below hold neither token, so they pass through
         ' unchanged.
-        ret_str = Replace(query, "*!F", "F0" + nFirmaNo.ToString) : query = ret_str
-        ret_str = Replace(query, "!D", "D000" + nDonemNo.ToString) : query = ret_str
-        Return ret_str
+        query = Replace(query, "*!F", "F0" + nFirmaNo.ToString)
+        query = Replace(query, "!D", "D000" + nDonemNo.ToString)
+        Return query
     End Function
 
     Sub sorgu_sKodu_kontrol(ByVal kod As String)
@@ -53,7 +52,6 @@ Public Class frm_tbSonKod
         sql_da.SelectCommand = sql_cmd : sql_cmd.Connection = conn
         Try
         If conn.State = ConnectionState.Closed Then conn.Open()
-        Dim Sonuc As String
 
         ' islem must be tbFirma, tbStok or sKisaAdi; any other value leaves CommandText empty.
         If islem = "tbFirma" Then
@@ -77,8 +75,7 @@ Public Class frm_tbSonKod
         sql_cmd.Parameters.AddWithValue("@kod", kod)
 
         ' ISNULL turns the no-match NULL into '', so the label shows blank.
-        Sonuc = CStr(sql_cmd.ExecuteScalar)
-        lbl_kod.Text = Sonuc
+        lbl_kod.Text = CStr(sql_cmd.ExecuteScalar)
         Finally
             conn.Close()
         End Try

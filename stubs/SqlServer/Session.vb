@@ -454,8 +454,7 @@ Class Session
     Private Function Evaluate(expr As List(Of Tok), Optional pgType As String = Nothing) As Object
         Dim sql = New Translator(Me).Expression(expr)
         If pgType IsNot Nothing Then sql = "CAST(" & sql & " AS " & pgType & ")"
-        Dim v = PgScalar("SELECT " & sql)
-        Return v
+        Return PgScalar("SELECT " & sql)
     End Function
 
     ''' <summary>EXEC of a procedure, of sp_executesql, or of a string of T-SQL.</summary>
