@@ -285,7 +285,7 @@ Public Class frm_Stok_Kart
     ''' code starts with it counts.
     ''' </summary>
     Private Sub stok_kontrol()
-        If Trim(txt_sKodu.Text).ToString <> "" Then
+        If Trim(txt_sKodu.Text) <> "" Then
             Dim sayi As Long = 0
             ' COUNT always yields one row, so the result is 0 rather than Nothing when nothing
             ' matches.
@@ -343,8 +343,8 @@ Public Class frm_Stok_Kart
     End Sub
     ''' <summary>
     ''' Opening a card writes to the database. Every item of the model that has no tbStokSinifi row
-    ''' gets one with all 15 class codes empty, and this happens before the class rows are read at
-    ''' 922.
+    ''' gets one with all 15 class codes empty, and this happens before Dataload_tbStokSinifi reads
+    ''' the class rows.
     ''' </summary>
     Private Sub dataload(ByVal sModel As String)
         Call Dataload_tbStok(sModel)
@@ -1149,7 +1149,7 @@ Public Class frm_Stok_Kart
                                   "", myDataRow.Item("sKavalaTipi").ToString, "", "", "", _
                                   sec_sBirimCinsi.SelectedValue.ToString(), sec_sBirimCinsi2.SelectedValue.ToString(), _
                                   txt_ToptanIskonto.Value, sec_sKdvTipi.SelectedValue.ToString(), txt_nTeminSuresi.Value, _
-                                  txt_nAsgari.Value, txt_nAzami.Value, txt_sNot.Text.ToString(), sec_nFiyatlandirma.SelectedValue, sModel, sKullanici, _
+                                  txt_nAsgari.Value, txt_nAzami.Value, txt_sNot.Text, sec_nFiyatlandirma.SelectedValue, sModel, sKullanici, _
                                   Now(), bEksiyeDusulebilir.Checked, myDataRow.Item("sDefaultAsortiTipi").ToString, _
                                   bEksiyeDusunceUyar.Checked, myDataRow.Item("bOTVVar"), myDataRow.Item("sOTVTipi").ToString, _
                                   txt_PerakendeIskonto.Value, myDataRow.Item("bEk1"), myDataRow.Item("nEk2"))
