@@ -129,7 +129,7 @@ Public Class frm_Stok_Liste_Gelen
                                 " tbRenk ON tbStok.sRenk = tbRenk.sRenk " & kriter_string & "")
 
 
-        dataset1 = sorgu(s_query, sMusteri)
+        dataset1 = sorgu(s_query, sMusteri, sDepo)
         dataset1.Tables(0).DefaultView.AllowNew = False ' a read-only grid has no new row to edit when the list is empty
         dg.DataSource = dataset1.Tables(0)
 
@@ -269,7 +269,7 @@ Public Class frm_Stok_Liste_Gelen
 
         Return ds
     End Function
-    Private Function sorgu(ByVal query As String, Optional ByVal sParametre As String = Nothing) As DataSet
+    Private Function sorgu(ByVal query As String, Optional ByVal sParametre As String = Nothing, Optional ByVal sDepo As String = Nothing) As DataSet
         Try
             dataset1.Clear()
         Catch ex As Exception
@@ -284,6 +284,7 @@ Public Class frm_Stok_Liste_Gelen
 
         command.CommandText = query
         If sParametre IsNot Nothing Then command.Parameters.AddWithValue("@sMusteri", sParametre)
+        If sDepo IsNot Nothing Then command.Parameters.AddWithValue("@sDepo", sDepo)
         command.Connection = conn
         If conn.State = ConnectionState.Closed Then conn.Open()
 
@@ -303,15 +304,16 @@ Public Class frm_Stok_Liste_Gelen
     Private Function sorgu_kriter_string(ByVal deger As String, ByVal kriter As String) As String
 
         Dim sonuc As String = ""
+        ' The value goes to the query as the parameter @sDepo, which sorgu adds; the depot is its only caller.
 
         If kriter = "Başlar" Then
-            sonuc = " LIKE '" & deger & "%' "
+            sonuc = " LIKE @sDepo + '%' "
 
         ElseIf kriter = "Biter" Then
-            sonuc = " LIKE '%" & deger & "' "
+            sonuc = " LIKE '%' + @sDepo "
 
         ElseIf kriter = "İçerir" Then
-            sonuc = " LIKE '%" & deger & "%' "
+            sonuc = " LIKE '%' + @sDepo + '%' "
 
         ElseIf kriter = "Boş" Then
             sonuc = " IS NULL "
@@ -320,16 +322,16 @@ Public Class frm_Stok_Liste_Gelen
             sonuc = " <> '' "
 
         ElseIf kriter = "Farklı" Then
-            sonuc = " <> '" & deger & "' "
+            sonuc = " <> @sDepo "
 
         ElseIf kriter = "Büyük" Then
-            sonuc = " >  '" & deger & "' "
+            sonuc = " > @sDepo "
 
         ElseIf kriter = "Küçük" Then
-            sonuc = " < '" & deger & "' "
+            sonuc = " < @sDepo "
 
         ElseIf kriter = "Eşittir" Then
-            sonuc = " = '" & deger & "' "
+            sonuc = " = @sDepo "
 
         End If
 

@@ -17,7 +17,7 @@ Public Class StokAkisTests
     End Function
 
     ''' <summary>
-    ''' Two stocks (AKS-001, AKS-002; AKS-003 is bought and sold out), two depots (AKS1, AKS2), a supplier coded 3…, purchases five
+    ''' Two stocks (AKS-001, AKS-002; AKS-003 is bought and sold out), depots AKS1, AKS2 and AKS3', a supplier coded 3…, purchases five
     ''' days ago and today, sales and a pending order.
     ''' </summary>
     Private Shared Sub Veriler()
@@ -27,6 +27,7 @@ Public Class StokAkisTests
             "IF NOT EXISTS (SELECT * FROM tbFisTipi WHERE sFisTipi = 'FA') INSERT INTO tbFisTipi (sFisTipi) VALUES ('FA')",
             "INSERT INTO tbDepo (sDepo, sAciklama) VALUES ('AKS1', 'Akış Depo 1')",
             "INSERT INTO tbDepo (sDepo, sAciklama) VALUES ('AKS2', 'Akış Depo 2')",
+            "INSERT INTO tbDepo (sDepo, sAciklama) VALUES ('AKS3''', 'Akış Depo 3')",
             "INSERT INTO tbRenk (sRenk, sRenkAdi) VALUES ('AKR', 'Akış Mavi')",
             "INSERT INTO tbStok (sKodu, sAciklama, sRenk, sBeden) VALUES ('AKS-001', 'Akış Gömlek', 'AKR', 'M')",
             "INSERT INTO tbStok (sKodu, sAciklama, sRenk, sBeden) VALUES ('AKS-002', 'Akış Pantolon', 'AKR', 'L')",
@@ -88,7 +89,7 @@ Public Class StokAkisTests
 
     <Test>
     Public Sub GelenStoklarDepodakiAlislariOncekiAlisFiyatiylaKarsilastirir()
-        Dim bir As String = Nothing, iki As String = Nothing, etiket As String = Nothing, bos As String = Nothing
+        Dim bir As String = Nothing, iki As String = Nothing, etiket As String = Nothing, bos As String = Nothing, tirnakli As String = Nothing
         Ekraninda(Of frm_Stok_Liste_Gelen)(Function(p) p.btn_GelenStoklar,
                                             Sub(g)
                                                 bir = Gelenler(g, "AKS1")
@@ -98,11 +99,14 @@ Public Class StokAkisTests
                                                 bos = Gelenler(g, "AKS2", 1)
                                                 Tikla(g.dg)
                                                 Tikla(g.btn_ara)
+                                                ' A depot whose code holds an apostrophe is sought as it is; nothing came in there.
+                                                tirnakli = Gelenler(g, "AKS3'")
                                             End Sub)
         Assert.AreEqual("AKS-001 8 13 2 11 12 10 Pahalı", bir)
         Assert.AreEqual("AKS-001         |Akış Gömlek|M: 13|B: 2|N: 11", etiket)
         Assert.AreEqual("AKS-002 4 8 0 8 18 20 Ucuz", iki)
         Assert.AreEqual("", bos)
+        Assert.AreEqual("", tirnakli)
     End Sub
 
     <Test>
