@@ -492,8 +492,9 @@ Public Class frm_tbStokIade
                     ' as a weighed-item barcode. Characters 2–6 are the item code. From character
                     ' 7 come sBarcodeStd_Kg whole digits, then sBarcodeStd_Gr fraction digits.
                     ' With Kg 2 and Gr 3, characters 7–11 "01250" give "01.250", which is 1.25
-                    ' only when '.' is the current culture's decimal separator.
-                    If Trim(Strings.Left(Trim(txt_sAra.Text), 2)) = KeyCode.sBarcodeStd Then
+                    ' only when '.' is the current culture's decimal separator. A code too short
+                    ' for these digits is sought as an ordinary code.
+                    If Trim(Strings.Left(Trim(txt_sAra.Text), 2)) = KeyCode.sBarcodeStd AndAlso Len(Trim(txt_sAra.Text)) >= 7 + KeyCode.sBarcodeStd_Kg + KeyCode.sBarcodeStd_Gr Then
                         Dim USBarcode As String = Trim(txt_sAra.Text)
                         If IsNumeric(USBarcode) = True Then
                             mevcut = String.Format("{0}.{1}", USBarcode.Substring(7, KeyCode.sBarcodeStd_Kg), USBarcode.Substring(7 + KeyCode.sBarcodeStd_Kg, KeyCode.sBarcodeStd_Gr))
@@ -753,11 +754,12 @@ Public Class frm_tbStokIade
     End Function
 
     ''' <summary>
-    ''' Only barcodes with nKisim = 0 are joined. A stock without one is not returned, and a stock
+    ''' Matches as sorgu_stok_kontrol counts, on code, description, short name and any barcode, so
+    ''' the one stock it counted is loaded. A stock without a barcode is not returned, and a stock
     ''' with several gives several rows; satir_ekle_stok_tek uses only the first.
     ''' </summary>
     Private Sub dataload_stok(ByVal ara As String, Optional ByVal ara_kriter As String = "Başlar")
-        Dim where As Object = "WHERE (tbStok.sKodu  " & sorgu_kriter_string(ara, ara_kriter) & ") or (tbStok.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & ") OR tbStok.nStokID IN (Select nStokID from tbStokBarkodu where sBarkod " & sorgu_kriter_string(ara, ara_kriter) & ") "
+        Dim where As Object = "WHERE (tbStok.sKodu  " & sorgu_kriter_string(ara, ara_kriter) & ") or (tbStok.sAciklama " & sorgu_kriter_string(ara, ara_kriter) & ") or (tbStok.sKisaAdi " & sorgu_kriter_string(ara, ara_kriter) & ") OR tbStok.nStokID IN (Select nStokID from tbStokBarkodu where sBarkod " & sorgu_kriter_string(ara, ara_kriter) & ") "
         ds_stok = sorgu(sorgu_query("SET TRANSACTION ISOLATION LEVEL READ UNCOMMITTED " & _
                                      "SELECT tbStok.*, tbStokBarkodu.sBarkod AS sBarkod, " & _
                                      "ISNULL((SELECT isnull(lfiyat , 0) FROM tbstokfiyati WHERE nStokId = tbStok.NstokId AND sFiyatTipi = '" & sFiyat1 & "'), 0) AS lFiyat1, " & _
@@ -772,7 +774,7 @@ Public Class frm_tbStokIade
                                         "(SELECT sSinifKodu1 FROM tbStokSinifi WHERE nStokID = tbStok.nStokID) AS sSinifKodu1," & _
                                         "CAST(0 AS Money) AS lMiktar " & _
                                         "FROM tbStok " & _
-                                        "INNER JOIN tbStokBarkodu ON tbStok.nStokID = tbStokBarkodu.nStokID AND tbStokBarkodu.nKisim =0 " & where & _
+                                        "INNER JOIN tbStokBarkodu ON tbStok.nStokID = tbStokBarkodu.nStokID " & where & _
                                         " ORDER BY tbStok.sKodu"))
     End Sub
 
@@ -1101,6 +1103,7 @@ Public Class frm_tbStokIade
         ' insert. It also counts inserts made by triggers in other scopes. Later updates and
         ' deletes of the row target the ID returned here.
         nStokIadeID = cmd.ExecuteScalar
+        con.Close()
         Return nStokIadeID
     End Function
 
