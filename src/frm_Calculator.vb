@@ -104,11 +104,12 @@ Public Class frm_Calculator
         ' ignored, so the first choice stands.
         If textbox1.Text.Length <> 0 Then
             ' The first operator stores the entry and empties the box. A later one first evaluates
-            ' the pending operation, so 2 + 3 * shows 5 and then waits for the multiplier.
+            ' the pending operation, so 2 + 3 * shows 5 and then waits for the multiplier. While a
+            ' result is shown, an operator only replaces the pending one.
             If calcFunc = String.Empty Then
                 valHolder1 = CDbl(textbox1.Text)
                 textbox1.Text = String.Empty
-            Else
+            ElseIf inputStatus = False Then
                 Call CalculateTotals()
             End If
             calcFunc = "Divide"
@@ -123,7 +124,7 @@ Public Class frm_Calculator
             If calcFunc = String.Empty Then
                 valHolder1 = CDbl(textbox1.Text)
                 textbox1.Text = String.Empty
-            Else
+            ElseIf inputStatus = False Then
                 Call CalculateTotals()
             End If
             calcFunc = "PowerOf"
@@ -159,7 +160,7 @@ Public Class frm_Calculator
             If calcFunc = String.Empty Then
                 valHolder1 = CDbl(textbox1.Text)
                 textbox1.Text = String.Empty
-            Else
+            ElseIf inputStatus = False Then
                 Call CalculateTotals()
             End If
             calcFunc = "Multiply"
@@ -214,7 +215,7 @@ Public Class frm_Calculator
             If calcFunc = String.Empty Then
                 valHolder1 = CDbl(textbox1.Text)
                 textbox1.Text = String.Empty
-            Else
+            ElseIf inputStatus = False Then
                 Call CalculateTotals()
             End If
             calcFunc = "Subtract"
@@ -281,7 +282,7 @@ Public Class frm_Calculator
             If calcFunc = String.Empty Then
                 valHolder1 = CDbl(textbox1.Text)
                 textbox1.Text = String.Empty
-            Else
+            ElseIf inputStatus = False Then
                 Call CalculateTotals()
             End If
             calcFunc = "Add"
@@ -317,8 +318,8 @@ Public Class frm_Calculator
         End Select
         textbox1.Text = CStr(valHolder1)
         ' tutar is set only here, so results reached through the touch keypad do not change it. An
-        ' infinite or NaN result, as from x / 0, has no Decimal form, and CDec throws.
-        tutar = CDec(textbox1.Text)
+        ' infinite or NaN result, as from x / 0, has no Decimal form and leaves tutar as it was.
+        If Not Double.IsInfinity(valHolder1) AndAlso Not Double.IsNaN(valHolder1) Then tutar = CDec(textbox1.Text)
         ' Marks the text as a result. The next digit replaces it, and sign, point and 0 are
         ' ignored until then.
         inputStatus = True
@@ -430,7 +431,8 @@ Public Class frm_Calculator
     Private Sub OperationKeyUp(ByVal aKeyDescriptor As Resco.Controls.Keyboard.KeyDescriptor)
         ' This is the only path by which keypad values reach textbox1.
         If (aKeyDescriptor.KeyText.Equals("Display")) Then
-            textbox1.Text = textbox1.Text + SecondNumberToString() + "; "
+            textbox1.Text = SecondNumberToString()
+            hasDecimal = textbox1.Text.Contains(".")
         ElseIf (aKeyDescriptor.KeyText.Equals("MPlus")) Then
             ' RefreshCalc redraws the display so the M marker follows m_dMemory.
             m_dMemory += m_dSecondNumber

@@ -149,6 +149,8 @@ Public Class frm_Login
         sec_sSaticiRumuzu.ValueMember = "sSaticiRumuzu"
     End Sub
     Private Sub dataload_tbUser()
+        sqlDatabase = txt_sDatabase.SelectedValue
+        sConnection = "Data Source=" & sqlServer & ";Initial Catalog=" & sqlDatabase & ";Persist Security Info=False;User ID=" & sqlLoginName & " ;Password=" & sqlPassword & ";Current Language=Türkçe;Packet Size=4096;Application Name=BusinessMobile"
         Dim UserName As String = txt_sKullanici.Text
         Dim sDepo As String = sec_sDepo.Text
         Dim sSaticiRumuzu = sec_sSaticiRumuzu.Text
@@ -236,34 +238,48 @@ Public Class frm_Login
             sqlServer = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("SERVER").ToString
         Catch ex As Exception
             sqlServer = "(LOCAL)"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("SERVER", sqlServer)
+            ' Only an administrator may write the machine's settings; for anyone else the default
+            ' serves this start and is not kept.
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("SERVER", sqlServer)
+            Catch
+            End Try
         End Try
 
         Try
             sqlDatabase = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("DATABASE").ToString
         Catch ex As Exception
             sqlDatabase = "BUSINESS"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("DATABASE", sqlDatabase)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("DATABASE", sqlDatabase)
+            Catch
+            End Try
         End Try
         Try
             sqlLoginName = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("USER").ToString
         Catch ex As Exception
             sqlLoginName = "SA"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("USER", sqlLoginName)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("USER", sqlLoginName)
+            Catch
+            End Try
         End Try
         Try
             sqlPassword = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("PASSWORD").ToString
         Catch ex As Exception
             sqlPassword = "YOUR_SQL_PASSWORD"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("PASSWORD", sqlPassword)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("PASSWORD", sqlPassword)
+            Catch
+            End Try
         End Try
 
 
@@ -271,90 +287,120 @@ Public Class frm_Login
             sFiyat1 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat1").ToString
         Catch ex As Exception
             sFiyat1 = "1"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("sFiyat1", sFiyat1)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("sFiyat1", sFiyat1)
+            Catch
+            End Try
         End Try
 
         Try
             sFiyat2 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat2").ToString
         Catch ex As Exception
             sFiyat2 = "2"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("sFiyat2", sFiyat2)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("sFiyat2", sFiyat2)
+            Catch
+            End Try
         End Try
 
         Try
             sFiyat3 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat3").ToString
         Catch ex As Exception
             sFiyat3 = "3"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("sFiyat3", sFiyat3)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("sFiyat3", sFiyat3)
+            Catch
+            End Try
         End Try
 
         Try
             sFiyat4 = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyat4").ToString
         Catch ex As Exception
             sFiyat4 = "4"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("sFiyat4", sFiyat4)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("sFiyat4", sFiyat4)
+            Catch
+            End Try
         End Try
 
         Try
             sFiyatA = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyatA").ToString
         Catch ex As Exception
             sFiyatA = "A"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("sFiyatA", sFiyatA)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("sFiyatA", sFiyatA)
+            Catch
+            End Try
         End Try
 
         Try
             sFiyatM = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sFiyatM").ToString
         Catch ex As Exception
             sFiyatM = "M"
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("sFiyatM", sFiyatM)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("sFiyatM", sFiyatM)
+            Catch
+            End Try
         End Try
 
         Try
             sAltFiyatTipi = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("CONNECT").GetValue("sAltFiyatTipi").ToString
         Catch ex As Exception
             sAltFiyatTipi = ""
-            Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
-            sReg2.SetValue("sAltFiyatTipi", sAltFiyatTipi)
+            Try
+                Dim sReg1 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg2 As RegistryKey = sReg1.CreateSubKey("CONNECT")
+                sReg2.SetValue("sAltFiyatTipi", sAltFiyatTipi)
+            Catch
+            End Try
         End Try
 
         Try
             sBarcodeStd = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD").ToString
         Catch ex As Exception
             sBarcodeStd = "28"
-            Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg22 As RegistryKey = sReg11.CreateSubKey("FATURA")
-            sReg22.SetValue("BARCODESTD", sBarcodeStd)
+            Try
+                Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg22 As RegistryKey = sReg11.CreateSubKey("FATURA")
+                sReg22.SetValue("BARCODESTD", sBarcodeStd)
+            Catch
+            End Try
         End Try
 
         Try
             sBarcodeStd_Kg = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD_KG").ToString
         Catch ex As Exception
             sBarcodeStd_Kg = "2"
-            Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg22 As RegistryKey = sReg11.CreateSubKey("FATURA")
-            sReg22.SetValue("BARCODESTD_KG", sBarcodeStd_Kg)
+            Try
+                Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg22 As RegistryKey = sReg11.CreateSubKey("FATURA")
+                sReg22.SetValue("BARCODESTD_KG", sBarcodeStd_Kg)
+            Catch
+            End Try
         End Try
 
         Try
             sBarcodeStd_Gr = Registry.LocalMachine.OpenSubKey("Software").OpenSubKey("FENNOVEL").OpenSubKey("FATURA").GetValue("BARCODESTD_GR").ToString
         Catch ex As Exception
             sBarcodeStd_Gr = "3"
-            Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
-            Dim sReg22 As RegistryKey = sReg11.CreateSubKey("FATURA")
-            sReg22.SetValue("BARCODESTD_GR", sBarcodeStd_Gr)
+            Try
+                Dim sReg11 As RegistryKey = Registry.LocalMachine.CreateSubKey("Software").CreateSubKey("FENNOVEL")
+                Dim sReg22 As RegistryKey = sReg11.CreateSubKey("FATURA")
+                sReg22.SetValue("BARCODESTD_GR", sBarcodeStd_Gr)
+            Catch
+            End Try
         End Try
 
         Try
@@ -552,7 +598,7 @@ Public Class frm_Login
 
     End Sub
 
-    Private Sub txt_sDatabase_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_sDatabase.SelectedValueChanged
+    Private Sub txt_sDatabase_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_sDatabase.SelectionChangeCommitted
         dataload_tbUser()
     End Sub
     Private Sub license()

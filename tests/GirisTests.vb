@@ -77,6 +77,26 @@ Public Class GirisTests
     End Sub
 
     <Test>
+    Public Sub SecilenVeritabanininKullanicilariListelenir()
+        TestDatabase.Run(TestDatabase.Name, "INSERT INTO APERSONEL (PERSONELADI, SIFRE) VALUES ('Ikinci Kasiyer', '1')")
+        ' The login screen as Load fills it from the database of the settings, here BUSINESS.
+        KeyCode.sConnection = TestDatabase.Connection.Replace(TestDatabase.Name, "BUSINESS")
+        Dim f As New frm_Login
+        Try
+            Cagir(f, "dataload_tbUsers", "")
+            Dim kullanicilar = Function() String.Join(",", CType(f.txt_sKullanici.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) r("PERSONELADI")))
+            StringAssert.DoesNotContain("Ikinci Kasiyer", kullanicilar())
+            ' The user picks the test database in its list.
+            f.txt_sDatabase.SelectedValue = TestDatabase.Name
+            Cagir(f.txt_sDatabase, "OnSelectionChangeCommitted", EventArgs.Empty)
+            StringAssert.Contains("Ikinci Kasiyer", kullanicilar())
+        Finally
+            KeyCode.sConnection = TestDatabase.Connection
+            TestDatabase.Run(TestDatabase.Name, "DELETE FROM APERSONEL WHERE PERSONELADI = 'Ikinci Kasiyer'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub KlavyeDugmesiGirisEkranindaKlavyeyiAcar()
         Dim f As frm_Login = GirisEkrani()
         BarTikla(f, "Klavye")
@@ -146,6 +166,10 @@ Public Class GirisTests
         Assert.AreEqual("2", Hesapla("5 + 3 +/- ="))
         ' A left operand of 0 is still a left operand: 0 - 3 = -3.
         Assert.AreEqual("-3", Hesapla("5 - 5 = - 3 ="))
+        ' An operator pressed while a worked-out result is shown replaces the pending one: 5 + 4 = 9.
+        Assert.AreEqual("9", Hesapla("2 + 3 * + 4 ="))
+        ' Division by zero ("." on an empty box gives "0.") shows infinity and does not fail.
+        Assert.AreEqual(CStr(Double.PositiveInfinity), Hesapla("8 / . ="))
     End Sub
 
     ''' <summary>Presses, with the mouse, the key at the given place of the keyboard's active layout.</summary>
@@ -168,10 +192,15 @@ Public Class GirisTests
                              Next
                              ekran = duzen.KeyDescriptors(0).Text
                              kutu = h.textbox1.Text
+                             ' The buttons go on from it: 9 + 1 = 10.
+                             For Each tus As Control In {h.cmdAdd, h.cmd1, h.cmdEqual}
+                                 Tikla(tus)
+                             Next
+                             kutu &= " " & h.textbox1.Text
                          End Sub)
         ' An operator first works out the pending one: 2 + 3 + 4 = 9.
         Assert.AreEqual("9", ekran.Trim())
-        StringAssert.EndsWith("9; ", kutu)
+        Assert.AreEqual("9 10", kutu)
     End Sub
 
     <Test>
