@@ -109,7 +109,7 @@ Public Class frm_Stok_Liste_Gelen
         End If
 
         If Trim(sDepo) <> "" Then
-            kriter_string = kriter_string + " AND (tbStokFisiDetayi.sDepo " & sorgu_kriter_string(sDepo, qdepo) & " )"
+            kriter_string = kriter_string + " AND (tbStokFisiDetayi.sDepo " & sorgu_kriter_string("@sDepo", qdepo) & " )"
         End If
 
 
@@ -304,16 +304,16 @@ Public Class frm_Stok_Liste_Gelen
     Private Function sorgu_kriter_string(ByVal deger As String, ByVal kriter As String) As String
 
         Dim sonuc As String = ""
-        ' The value goes to the query as the parameter @sDepo, which sorgu adds; the depot is its only caller.
+        ' deger names the query parameter that holds the value, as @sDepo, which sorgu adds for the depot.
 
         If kriter = "Başlar" Then
-            sonuc = " LIKE @sDepo + '%' "
+            sonuc = " LIKE " & deger & " + '%' "
 
         ElseIf kriter = "Biter" Then
-            sonuc = " LIKE '%' + @sDepo "
+            sonuc = " LIKE '%' + " & deger
 
         ElseIf kriter = "İçerir" Then
-            sonuc = " LIKE '%' + @sDepo + '%' "
+            sonuc = " LIKE '%' + " & deger & " + '%' "
 
         ElseIf kriter = "Boş" Then
             sonuc = " IS NULL "
@@ -322,16 +322,16 @@ Public Class frm_Stok_Liste_Gelen
             sonuc = " <> '' "
 
         ElseIf kriter = "Farklı" Then
-            sonuc = " <> @sDepo "
+            sonuc = " <> " & deger
 
         ElseIf kriter = "Büyük" Then
-            sonuc = " > @sDepo "
+            sonuc = " > " & deger
 
         ElseIf kriter = "Küçük" Then
-            sonuc = " < @sDepo "
+            sonuc = " < " & deger
 
         ElseIf kriter = "Eşittir" Then
-            sonuc = " = @sDepo "
+            sonuc = " = " & deger
 
         End If
 
